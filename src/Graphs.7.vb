@@ -4,8 +4,6 @@ Partial Public Class Graphs
     ''' <summary>
     ''' The plot height is PageH - 60 - B_Margin - T_Margin, i.e. PageH - 300.
     ''' </summary>
-    Const B_Margin As Single = 200.0  'Space beneath graph for printing cycle results
-    Const T_Margin As Single = 40.0
 
     Sub ShowStatistics(ByVal OnScreen As Boolean, _
                        ByVal PageH As Integer, _

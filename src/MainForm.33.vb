@@ -8,8 +8,6 @@ Partial Public Class MainForm
   Inherits System.Windows.Forms.Form
 
   'Preset Definitions
-  Private Const B1MaxAmpsMax As Single = 14.0! 'Amps
-  Private Const BalanceStartVoltsStp As Single = 0.1! 'Volts
   Private Const VersionFormat As String = "V0.00"
   Private Const EndDischarge0Str As String = "Charge"
   Private Const EndDischarge1Str As String = "Discharge"
@@ -29,9 +27,6 @@ Partial Public Class MainForm
   Private Const CoolDown15Str As String = "180 min"
   '
   '*** CVTimeout Table Values
-  Private Const CVTimeout5Val As Single = 120.0! 'Sec.
-  Private Const CVTimeout6Val As Single = 240.0! 'Sec.
-  Private Const CVTimeout7Val As Single = 480.0! 'Sec.
 
   Public Function LoadMaxAutoAmpsVal(ByVal PNum As Short) As Single
     'No Validation Reqd

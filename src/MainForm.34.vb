@@ -26,7 +26,6 @@ Partial Public Class MainForm
     ''' <summary>
     ''' Top of the fuel table voltage list.
     ''' </summary>
-    Const FuelTableMax As Single = 4.35
 
 
     'Preset data

@@ -20,7 +20,6 @@ Partial Public Class MainForm
 #Region " Functions outputting lists "
 
 
-    Private Const B1MaxAmpsMax As Single = 14.0
     Private Const LowVoltRestoreA1Str As String = "8mA"
     Private Const LowVoltRestoreA1Val As Single = 0.008
     Private Const LowVoltRestoreA2Str As String = "16mA"

@@ -1,7 +1,6 @@
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Const CVTimeout5Val As Single = 120.0F         '5bitCV countTimeout
 
 #Region " Windows Form Designer generated code "
 

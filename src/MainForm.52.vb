@@ -5,7 +5,6 @@ Partial Public Class MainForm
     ''' The preset loops and bounds in MovePresets, CopyPresetsToArray and CopyArrayToPresets use 75
     ''' directly, so a change here must be made there as well.
     ''' </summary>
-    Public Const TotalPresets As Single = 75
 
 #Region "Screens"
 #End Region

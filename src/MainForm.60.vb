@@ -11,7 +11,6 @@ Imports System.IO.Ports
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Const OEMPassword1 As String = "OEM_PASSWORD_1"
 
     Private Const OEMPassword2 As String = "OEM_PASSWORD_2"
 
@@ -168,7 +167,7 @@ Partial Public Class MainForm
                 ' Each byte is turned into one character on its own.
                 Myint = RS.ReadByte()
                 If Myint <> -1 Then
-                    Diss += Chr$(Myint)
+                    Diss += Chr(Myint)
                 Else : Exit While
                 End If
             End While
@@ -221,7 +220,7 @@ Partial Public Class MainForm
             While True
                 Myint = RS.ReadByte()
                 If Myint <> -1 Then
-                    Diss += Chr$(Myint)
+                    Diss += Chr(Myint)
                 Else : Exit While
                 End If
             End While

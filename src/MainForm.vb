@@ -311,11 +311,11 @@ Partial Public Class MainForm
     Dim StartWin As New START
     Public ChooseCycleWin As New ChooseCycle
     Dim FuelWizardWin As New FuelWizard
-    Dim WebSubmitWin As New WebSubmit
+    Friend WebSubmitWin As New WebSubmit
     Dim WebEditWin As New WebEdit
     Dim SubmitWin As New SubmitError
     Dim SubmitPCWin As New SubmitPCError
-    Dim GraphsWin As New Graphs
+    Friend GraphsWin As New Graphs
     Dim CalibrationWin As New Calibration
     Dim VersionWin As New Calibration
     Dim IxtaroWin As New IXTARO
