@@ -473,6 +473,721 @@ Partial Public Class DataSetRenrafen
             End Set
         End Property
         
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property SinglePack() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.SinglePackColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.SinglePackColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UseNodes() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.UseNodesColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.UseNodesColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property UseFuel() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.UseFuelColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.UseFuelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property GenerateFuel() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.GenerateFuelColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.GenerateFuelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Chemistry() As Single
+            Get
+                Return CType(Me(Me.tableInfo.ChemistryColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.ChemistryColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RenrafenVolts() As Single
+            Get
+                Return CType(Me(Me.tableInfo.RenrafenVoltsColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.RenrafenVoltsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DschVolts() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DschVoltsColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DschVoltsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DschAhr() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DschAhrColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DschAhrColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RenrafenC() As Single
+            Get
+                Return CType(Me(Me.tableInfo.RenrafenCColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.RenrafenCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DschC() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DschCColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DschCColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Cells() As Short
+            Get
+                Return CType(Me(Me.tableInfo.CellsColumn),Short)
+            End Get
+            Set
+                Me(Me.tableInfo.CellsColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PSLimit() As Single
+            Get
+                Return CType(Me(Me.tableInfo.PSLimitColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.PSLimitColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property BananasConnected() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.BananasConnectedColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.BananasConnectedColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property OptimizedFastCharge() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.OptimizedFastChargeColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.OptimizedFastChargeColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CRC32() As Long
+            Get
+                Return CType(Me(Me.tableInfo.CRC32Column),Long)
+            End Get
+            Set
+                Me(Me.tableInfo.CRC32Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Charger() As String
+            Get
+                Return CType(Me(Me.tableInfo.ChargerColumn),String)
+            End Get
+            Set
+                Me(Me.tableInfo.ChargerColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property Firmware() As Single
+            Get
+                Return CType(Me(Me.tableInfo.FirmwareColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.FirmwareColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DataInterval() As Short
+            Get
+                Return CType(Me(Me.tableInfo.DataIntervalColumn),Short)
+            End Get
+            Set
+                Me(Me.tableInfo.DataIntervalColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property NamePlateAhr() As Single
+            Get
+                Return CType(Me(Me.tableInfo.NamePlateAhrColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.NamePlateAhrColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ChargeAhrCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.ChargeAhrCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.ChargeAhrCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DischargeAhrCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DischargeAhrCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DischargeAhrCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgRenrafenVoltsCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgRenrafenVoltsCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgRenrafenVoltsCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgRenrafenAmpsCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgRenrafenAmpsCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgRenrafenAmpsCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ManualAmpsCyc1() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.ManualAmpsCyc1Column),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.ManualAmpsCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgDschAmpsCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgDschAmpsCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgDschAmpsCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgDschVoltsCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgDschVoltsCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgDschVoltsCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgIRCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgIRCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgIRCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RenrafenCCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.RenrafenCCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.RenrafenCCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DschCCyc1() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DschCCyc1Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DschCCyc1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ChargeAhrCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.ChargeAhrCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.ChargeAhrCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DischargeAhrCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DischargeAhrCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DischargeAhrCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgRenrafenVoltsCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgRenrafenVoltsCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgRenrafenVoltsCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgRenrafenAmpsCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgRenrafenAmpsCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgRenrafenAmpsCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ManualAmpsCyc2() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.ManualAmpsCyc2Column),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.ManualAmpsCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgDschAmpsCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgDschAmpsCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgDschAmpsCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgDschVoltsCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgDschVoltsCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgDschVoltsCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgIRCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgIRCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgIRCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RenrafenCCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.RenrafenCCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.RenrafenCCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RenrafenMinCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.RenrafenMinCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.RenrafenMinCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DschCCyc2() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DschCCyc2Column),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DschCCyc2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ChargeAhrCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.ChargeAhrCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.ChargeAhrCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DischargeAhrCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DischargeAhrCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DischargeAhrCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgRenrafenVoltsCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgRenrafenVoltsCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgRenrafenVoltsCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgRenrafenAmpsCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgRenrafenAmpsCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgRenrafenAmpsCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ManualAmpsCycL() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.ManualAmpsCycLColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.ManualAmpsCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgDschAmpsCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgDschAmpsCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgDschAmpsCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgDschVoltsCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgDschVoltsCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgDschVoltsCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AvgIRCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AvgIRCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AvgIRCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RenrafenCCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.RenrafenCCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.RenrafenCCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DschCCycL() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DschCCycLColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DschCCycLColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CycLast() As Short
+            Get
+                Return CType(Me(Me.tableInfo.CycLastColumn),Short)
+            End Get
+            Set
+                Me(Me.tableInfo.CycLastColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property DischargeAhrCycM() As Single
+            Get
+                Return CType(Me(Me.tableInfo.DischargeAhrCycMColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.DischargeAhrCycMColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CycMax() As Short
+            Get
+                Return CType(Me(Me.tableInfo.CycMaxColumn),Short)
+            End Get
+            Set
+                Me(Me.tableInfo.CycMaxColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CyclesDecreased() As Short
+            Get
+                Return CType(Me(Me.tableInfo.CyclesDecreasedColumn),Short)
+            End Get
+            Set
+                Me(Me.tableInfo.CyclesDecreasedColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PercentRemaining() As Single
+            Get
+                Return CType(Me(Me.tableInfo.PercentRemainingColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.PercentRemainingColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property AhrPerCycle() As Single
+            Get
+                Return CType(Me(Me.tableInfo.AhrPerCycleColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.AhrPerCycleColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CycleLife80() As Integer
+            Get
+                Return CType(Me(Me.tableInfo.CycleLife80Column),Integer)
+            End Get
+            Set
+                Me(Me.tableInfo.CycleLife80Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RowsCalculated() As Integer
+            Get
+                Return CType(Me(Me.tableInfo.RowsCalculatedColumn),Integer)
+            End Get
+            Set
+                Me(Me.tableInfo.RowsCalculatedColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CalculatedError() As String
+            Get
+                Return CType(Me(Me.tableInfo.CalculatedErrorColumn),String)
+            End Get
+            Set
+                Me(Me.tableInfo.CalculatedErrorColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PersetVer() As Single
+            Get
+                Return CType(Me(Me.tableInfo.PersetVerColumn),Single)
+            End Get
+            Set
+                Me(Me.tableInfo.PersetVerColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property LCD1() As String
+            Get
+                Return CType(Me(Me.tableInfo.LCD1Column),String)
+            End Get
+            Set
+                Me(Me.tableInfo.LCD1Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property LCD2() As String
+            Get
+                Return CType(Me(Me.tableInfo.LCD2Column),String)
+            End Get
+            Set
+                Me(Me.tableInfo.LCD2Column) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property RatedCapacity() As String
+            Get
+                Return CType(Me(Me.tableInfo.RatedCapacityColumn),String)
+            End Get
+            Set
+                Me(Me.tableInfo.RatedCapacityColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property CustomFuel() As Boolean
+            Get
+                Return CType(Me(Me.tableInfo.CustomFuelColumn),Boolean)
+            End Get
+            Set
+                Me(Me.tableInfo.CustomFuelColumn) = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property PresetData() As Byte()
+            Get
+                Return CType(Me(Me.tableInfo.PresetDataColumn),Byte())
+            End Get
+            Set
+                Me(Me.tableInfo.PresetDataColumn) = value
+            End Set
+        End Property
+        
     End Class
     
 End Class

@@ -106,10 +106,10 @@ Partial Public Class MainForm
         ' settings, otherwise in My Documents with a default name.
         Select Case True
             Case DFile <> ""
-                OpenDialog.InitialDirectory = FileDirectory(DFile)
+                OpenDialog.InitialDirectory = GetDirectory(DFile)
                 OpenDialog.FileName = ShortFileNamewEXT(DFile)
             Case TempFile <> ""
-                OpenDialog.InitialDirectory = FileDirectory(TempFile)
+                OpenDialog.InitialDirectory = GetDirectory(TempFile)
                 OpenDialog.FileName = ShortFileNamewEXT(TempFile)
             Case Else
                 OpenDialog.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments

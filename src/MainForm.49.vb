@@ -274,7 +274,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub FileOpenPreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileOpenPreset.Click
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
         If Dir = "" Then Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         ' A locked preset can be loaded over only when AdvancedProperties is checked and
         ' ShowDeveloper is set.
@@ -286,7 +286,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub FileOpenGraphPreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileOpenGraphPreset.Click
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
         If Dir = "" Then Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         If LoadLockPresetVal(PresetSelected) And Not (AdvancedProperties.Checked And ShowDeveloper) Then
             MsgBox("Cannot edit or change a Locked Preset.", MsgBoxStyle.Information, Title)
@@ -296,7 +296,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub FileSavePreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileSavePreset.Click
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
         If Dir = "" Then Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         PresetToFile(Dir, True)
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class MainForm
         Dim Dir As String
         Dim R As Boolean
         R = False
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Options File", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Options File", ""))
         If Dir = "" Then Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         ChangePreset(PresetSelected, True)
         SaveDialog.InitialDirectory = Dir
@@ -343,7 +343,7 @@ Partial Public Class MainForm
     Private Sub LoadOptionsBUT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadOptionsBUT.Click
         Dim Dir As String
         Dim R As Boolean
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Options File", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Options File", ""))
         If Dir = "" Then Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         R = False
         ChangePreset(PresetSelected, True)

@@ -274,7 +274,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub FileBackupPresets_Click(sender As Object, e As EventArgs) Handles FileBackupPresets.Click
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
         If Dir = "" Then
             Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End If
@@ -374,7 +374,7 @@ Partial Public Class MainForm
     Private Sub FileRestorePresets_Click(sender As Object, e As EventArgs) Handles FileRestorePresets.Click
 
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
         If Dir = "" Then
             Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End If
@@ -453,7 +453,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub FileBackupTasks_Click(sender As Object, e As EventArgs) Handles FileBackupLibrary.Click
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
         If Dir = "" Then
             Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End If
@@ -511,7 +511,7 @@ Partial Public Class MainForm
     End Sub
     Private Sub FileRestoreTasks_Click(sender As Object, e As EventArgs)
         Dim Dir As String
-        Dir = FileDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
+        Dir = GetDirectory(GetSetting(RegTitle, "config", "Presets Backup", ""))
         If Dir = "" Then
             Dir = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         End If

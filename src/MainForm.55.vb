@@ -29,7 +29,7 @@ Partial Public Class MainForm
     Private Sub ImportFuelfromPreset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportFuelfromPreset.Click
         Dim Cancel As Boolean
         Dim N As Short
-        Dim D As String = FileDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
+        Dim D As String = GetDirectory(GetSetting(RegTitle, "config", "Preset File", ""))
         Dim i As Short
         Dim tmr As Short
 

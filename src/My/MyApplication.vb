@@ -1,7 +1,7 @@
 Namespace My
 Partial Friend Class MyApplication
    Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
-
+      SubmitPCError(e.Exception.Message, e.Exception.ToString)
    End Sub
 
    ''' <summary>

@@ -1,0 +1,59 @@
+Imports System.Reflection
+Imports NordaVo
+
+''' <summary>
+''' The main window built by InitializeComponent (MainForm.InitializeComponent.Designer.vb) and the
+''' handlers of MainForm.Handlers.vb. Designer members are Friend, so they are read by reflection.
+''' </summary>
+<Collection("MainForm")>
+Public Class MainFormViewTests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
+        Dim P As PropertyInfo = GetType(MainForm).GetProperty(Name, Flags)
+        If P IsNot Nothing Then Return P.GetValue(F, Nothing)
+        Return GetType(MainForm).GetField(Name, Flags).GetValue(F)
+    End Function
+
+    <Fact>
+    Public Sub FormConstructsAndLoads()
+        Dim F As New MainForm()
+        Try
+            F.Show()
+            Application.DoEvents()
+            Dim Tabs As TabControl = CType(Member(F, "ChargerTabs"), TabControl)
+            Assert.True(Tabs.Controls.ContainsKey("TabCell"))
+            Assert.True(Tabs.Controls.ContainsKey("TabPresets"))
+            Assert.Equal("TabCell", Tabs.SelectedTab.Name)
+            Dim Menu As MainMenu = CType(Member(F, "MainMenu1"), MainMenu)
+            Assert.Same(Menu, F.Menu)
+            Assert.Equal("&File", Menu.MenuItems(0).Text)
+            Dim Grid As DataGridView = CType(Member(F, "DataGridWeb"), DataGridView)
+            Assert.Same(Member(F, "WebPresetsBindingSource"), Grid.DataSource)
+            Assert.Equal(19200, CType(Member(F, "SerialPort1"), System.IO.Ports.SerialPort).BaudRate)
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ShowLogButtonAndFileExitMenuDoTheirJobs()
+        Dim F As New MainForm()
+        Try
+            F.Show()
+            Application.DoEvents()
+            CType(Member(F, "ChargerTabs"), TabControl).SelectTab("TabFirmware")
+            Application.DoEvents()
+            CType(Member(F, "ShowLog"), Button).PerformClick()
+            Assert.StartsWith("Software Started", CType(Member(F, "FirmwareBox"), TextBox).Text)
+
+            CType(Member(F, "FileExit"), MenuItem).PerformClick()
+            Application.DoEvents()
+            Assert.False(F.Visible)
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,115 @@
+Imports System.IO
+Imports System.Reflection
+Imports NordaVo
+
+''' <summary>
+''' Graph recording and graph files (MainForm.Recording.vb). The members are Private, so they are
+''' reached through reflection.
+''' </summary>
+<Collection("MainForm")>
+Public Class RecordingTests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
+    End Function
+
+    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
+        Dim P As PropertyInfo = GetType(MainForm).GetProperty(Name, Flags)
+        If P IsNot Nothing Then Return P.GetValue(F, Nothing)
+        Return GetType(MainForm).GetField(Name, Flags).GetValue(F)
+    End Function
+
+    <Fact>
+    Public Sub RecordSaveAndOpenGiveTheSameRows()
+        Dim F As New MainForm()
+        Dim FName As String = Path.Combine(Path.GetTempPath(), "RecordingTest.CP8")
+        Try
+            Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
+            DS.Clear()
+            DS.AcceptChanges()
+            F.Mode(0) = 6
+            F.CH1CELLS(0) = 2
+            For I As Integer = 1 To 3
+                F.ChargeSEC(0) = I * 10
+                F.B1Volts(0) = 3.9F + I / 100.0F
+                F.AHSUMIN(0) = I * 2160000.0F
+                Run(F, "OutputLine")
+            Next
+            Dim Volts As Single = F.B1Volts(0)
+            Run(F, "AttachChargeInfo")
+            Assert.Equal(3, DS.Data.Rows.Count)
+            Assert.Equal(1, DS.Info.Rows.Count)
+
+            File.Delete(FName)
+            MainForm.DFile = FName
+            Run(F, "SaveData", False)
+            Assert.True(File.Exists(FName))
+            Assert.False(DS.HasChanges())
+
+            F.OpenGraph(FName)
+            CType(Member(F, "Timer1"), Timer).Enabled = False
+            Assert.Equal(3, DS.Data.Rows.Count)
+            Assert.Equal(30, DS.Data(2).SecTimer)
+            Assert.Equal(Volts, DS.Data(2).Cell1Volts)
+            Assert.Equal(3.0F, DS.Data(2).AhrIN)
+            Assert.Equal(CShort(6), DS.Data(2).Mode)
+            Assert.Equal(1, DS.Info.Rows.Count)
+            Assert.Equal(102, DS.Info(0).PresetData.Length)
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CompressXMLAndUnCompressXMLGiveTheFileBack()
+        Dim F As New MainForm()
+        Dim Src As String = Path.Combine(Path.GetTempPath(), "RecordingTestSrc.xml")
+        Dim Packed As String = Path.Combine(Path.GetTempPath(), "RecordingTestPacked.xml")
+        Dim Dest As String = Path.Combine(Path.GetTempPath(), "RecordingTestDest.xml")
+        Dim Text As String = "<Errors><Row><IDNum>12</IDNum></Row></Errors>"
+        Try
+            File.WriteAllText(Src, Text)
+            Dim Args() As Object = {Src, Packed, False}
+            Run(F, "CompressXML", Args)
+            Assert.False(CBool(Args(2)))
+            Dim Bytes() As Byte = File.ReadAllBytes(Packed)
+            Assert.Equal(CByte(&H1F), Bytes(0))
+            Assert.Equal(CByte(&H8B), Bytes(1))
+
+            Args = New Object() {Packed, Dest, False}
+            Run(F, "UnCompressXML", Args)
+            Assert.False(CBool(Args(2)))
+            Assert.Equal(Text, File.ReadAllText(Dest))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DecompressDataKeepsEveryFactorthRowAndSetsTheRate()
+        Dim F As New MainForm()
+        Try
+            Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
+            DS.Clear()
+            For I As Integer = 0 To 29
+                F.ChargeSEC(0) = I
+                Run(F, "OutputLine")
+            Next
+            Run(F, "AttachChargeInfo")
+            DS.Info(0).DataInterval = 1
+
+            Run(F, "DecompressData", 10, 10)
+
+            Assert.Equal(3, DS.Data.Rows.Count)
+            Assert.Equal(0, DS.Data(0).SecTimer)
+            Assert.Equal(10, DS.Data(1).SecTimer)
+            Assert.Equal(20, DS.Data(2).SecTimer)
+            Assert.Equal(10, CInt(Run(F, "GraphUpdateRateInfo")))
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,155 @@
+Imports System.IO
+Imports System.Net
+Imports System.Reflection
+Imports System.Diagnostics
+
+' Round trips through the FTP stand-in (stubs/ftp/start.sh, started here if it is not running),
+' with the program's own upload and download code.
+Public Class WebLibraryTests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+    Private Shared StandInStarted As Boolean
+
+    Public Sub New()
+        If Not StandInStarted Then
+            Dim folder As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+            While folder IsNot Nothing AndAlso Not File.Exists(Path.Combine(folder.FullName, "stubs", "ftp", "start.sh"))
+                folder = folder.Parent
+            End While
+            Assert.NotNull(folder)
+            Dim info As New ProcessStartInfo("bash", """" & Path.Combine(folder.FullName, "stubs", "ftp", "start.sh") & """")
+            info.UseShellExecute = False
+            Using p As Process = Process.Start(info)
+                p.WaitForExit()
+                Assert.Equal(0, p.ExitCode)
+            End Using
+            StandInStarted = True
+        End If
+    End Sub
+
+    ' The MainForm instance the forms use (My.Forms.MainForm).
+    Private Shared Function DefaultMainForm() As NordaVo.MainForm
+        Dim forms As Object = GetType(NordaVo.MainForm).Assembly.GetType("NordaVo.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
+        Return CType(forms.GetType().GetProperty("MainForm").GetValue(forms, Nothing), NordaVo.MainForm)
+    End Function
+
+    ' A field, or a Friend designer member (WithEvents property), of any form.
+    Private Shared Function Member(ByVal O As Object, ByVal Name As String) As Object
+        Dim f As FieldInfo = O.GetType().GetField(Name, Flags)
+        If f IsNot Nothing Then Return f.GetValue(O)
+        Return O.GetType().GetProperty(Name, Flags).GetValue(O, Nothing)
+    End Function
+
+    Private Shared Function Run(ByVal O As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+        Return O.GetType().GetMethod(Name, Flags).Invoke(O, Args)
+    End Function
+
+    ' The code ends its uploads with a MsgBox; under Mono a message box is a form, and this timer
+    ' (ticking inside the box's modal loop) closes it as a user pressing OK would.
+    Private Shared Function CloseMessageBoxes() As Timer
+        Dim t As New Timer()
+        t.Interval = 200
+        AddHandler t.Tick, Sub(sender As Object, e As EventArgs)
+                               Dim open As New List(Of Form)
+                               For Each w As Form In Application.OpenForms
+                                   open.Add(w)
+                               Next
+                               For Each w As Form In open
+                                   If w.GetType().Name.Contains("MessageBox") Then w.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Sub DeleteOnServer(ByVal Url As String, ByVal User As String, ByVal Password As String)
+        Try
+            Dim request As FtpWebRequest = CType(WebRequest.Create(Url), FtpWebRequest)
+            request.Method = WebRequestMethods.Ftp.DeleteFile
+            request.Credentials = New NetworkCredential(User, Password)
+            request.GetResponse().Close()
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WebPresetUploadsAndDownloadsBack()
+        Dim main As NordaVo.MainForm = DefaultMainForm()
+        Dim web As NordaVo.WebSubmit = CType(Member(main, "WebSubmitWin"), NordaVo.WebSubmit)
+        Dim crc As Long = New Random().Next(100000000, 999999999)
+        Dim presetName As String = Format(crc, "0") & ".xml"
+        Dim description As String = "round trip " & Format(crc, "0")
+        Dim localFile As String = Path.GetTempFileName()
+        Dim backFile As String = Path.GetTempFileName()
+        Dim closer As Timer = CloseMessageBoxes()
+        Try
+            ' A single-row WebPresets file, as WebSubmit writes it for its upload.
+            Dim sent As DataSet = New NordaVo.DataSetWeb()
+            Dim row As DataRow = sent.Tables("WebPresets").NewRow()
+            row("CRC32") = crc
+            row("Description") = description
+            sent.Tables("WebPresets").Rows.Add(row)
+            sent.Tables("WebPresets").AcceptChanges()
+            sent.Tables("WebPresets").WriteXml(localFile)
+
+            Assert.True(main.UploadWebFile(web.EnglishPresetURL & presetName, localFile))
+
+            Assert.Contains(presetName, main.GetPresetFileNames())
+            Assert.True(main.DownloadWebFile(web.EnglishPresetURL & presetName, backFile))
+            Dim back As DataSet = New NordaVo.DataSetWeb()
+            back.Tables("WebPresets").ReadXml(backFile)
+            Dim found As DataRow = back.Tables("WebPresets").Rows.Find(crc)
+            Assert.NotNull(found)
+            Assert.Equal(description, CStr(found("Description")))
+
+            ' Download Presets: the listing, WebPresets.xml and every single preset file.
+            main.DownloadAllWeb(False)
+            Dim library As DataSet = CType(Member(main, "DataSetWeb"), DataSet)
+            found = library.Tables("WebPresets").Rows.Find(crc)
+            Assert.NotNull(found)
+            Assert.Equal(description, CStr(found("Description")))
+        Finally
+            closer.Stop()
+            DeleteOnServer(web.EnglishPresetURL & presetName, web.WebUsername, web.WebPassword)
+            File.Delete(localFile)
+            File.Delete(backFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PCErrorReportUploadsAndDownloadsBack()
+        Dim main As NordaVo.MainForm = DefaultMainForm()
+        Dim web As NordaVo.WebSubmit = CType(Member(main, "WebSubmitWin"), NordaVo.WebSubmit)
+        Dim pc As NordaVo.SubmitPCError = CType(Member(main, "SubmitPCWin"), NordaVo.SubmitPCError)
+        Dim log As Object = Member(main, "DataSetLog")
+        Dim idNum As Long = New Random().Next(100000000, 999999999)
+        Dim reportName As String = Format(idNum, "000000000") & ".xml"
+        Dim comments As String = "round trip " & reportName
+        Dim closer As Timer = CloseMessageBoxes()
+        Try
+            ' The record as MyApplication.SubmitPCError builds it.
+            log.PCErrorLog.Clear()
+            log.PCErrorLog.AcceptChanges()
+            log.PCErrorLog.AddPCErrorLogRow(idNum, Date.Now, False, CSng(main.FirmVersion(0) / 100), main.PCVersion, Environment.OSVersion.VersionString, "test report", "", "", False, main.NoDataCNT, "test exception")
+            log.PCErrorLog.AcceptChanges()
+
+            ' SubmitPCError's Upload button.
+            pc.IDNum = idNum
+            CType(Member(pc, "DescriptionBox"), TextBox).Text = comments
+            Run(pc, "UploadBut_Click", Nothing, EventArgs.Empty)
+            Assert.Contains(reportName, main.GetPCErrorFileNames())
+
+            ' The technical tab's Download PC Errors button.
+            log.Clear()
+            log.AcceptChanges()
+            Run(main, "DownloadPCErrorsBut_Click", Nothing, EventArgs.Empty)
+            Dim found As DataRow = CType(log.PCErrorLog, DataTable).Rows.Find(idNum)
+            Assert.NotNull(found)
+            Assert.Equal(comments, CStr(found("Comments")))
+        Finally
+            closer.Stop()
+            DeleteOnServer(pc.PCErrorLogURL & reportName, web.WebUsername, web.WebPassword)
+        End Try
+    End Sub
+
+End Class
