@@ -1,0 +1,287 @@
+' Charger stand-in (a plain stand-in for the charger device, not charger firmware): the state the
+' device holds and that Charger.vb answers from. The 75-preset memory, the options words and the
+' safety-code log, and one channel per charger (the master, 0, and expansion chargers 1 to 15) with
+' a plain charge model that makes the cell volts, amps and Ah move. Layouts and scales follow the
+' program's own code: ConvertData (src/MainForm.10.vb), ReadPresetSegments and ReadInfoSegments
+' (src/MainForm.11.vb), PStart, CRC16Byte and RollLeftC (src/Module1.vb), BADCMult and HADC.
+Module Device
+
+    ' Firmware version x100 in every status frame; the newest the program knows.
+    Public Const Version As Integer = 336
+
+    ' Presets: 15 segments of 256 words, each 5 presets of 51 words and a check word (255).
+    Public Presets(3839) As Integer
+    ' EEPROM words: calibration 0 to 63, options 64 to 95 (sent by PrsI, written by WrtC).
+    Public Options(127) As Integer
+    Public SafetyLog(1023) As Byte
+    Public LogLength As Integer
+    ' Zero-based index of the selected preset (SelP).
+    Public PresetIndex As Integer
+    ' Bits 1 to 15: the expansion chargers present, reported in the master's frames.
+    Public SlaveMask As Integer
+    Public Channels(15) As Channel
+
+    Public Sub Setup(ByVal Cells As Integer, ByVal Slaves As Integer, ByVal SafetyCode As Integer)
+        Dim P, Ch As Integer
+        ' User presets 1 to 25 hold a name, chemistry 1 and 1 A; library presets 26 to 75 are empty.
+        For P = 1 To 25
+            SetText(Presets, PStart(P) + 2, 14, "Preset " & P)
+            Presets(PStart(P) + 16) = 200 * 16
+            Presets(PStart(P) + 29) = 1 * 64
+        Next
+        For P = 1 To 75
+            Presets(PStart(P) + 50) = PresetChecksum(P)
+        Next
+        SegmentChecks()
+        SetText(Options, 66, 8, "Charger stand-in")
+        SetText(Options, 74, 8, "")
+        Options(63) = Sum(0, 62)
+        Options(95) = Sum(64, 92)
+        For Ch = 0 To 15
+            Channels(Ch) = New Channel(Cells)
+        Next
+        For Ch = 1 To Slaves
+            SlaveMask = SlaveMask Or (1 << Ch)
+        Next
+        If SafetyCode > 0 Then
+            Channels(0).Mode = 99
+            Channels(0).ErrorCode = SafetyCode
+            SafetyLog(0) = SafetyCode
+            SafetyLog(1) = PresetIndex + 1
+            LogLength = 2
+        End If
+    End Sub
+
+    ' The program's PStart: the first word of preset P (1 to 75).
+    Public Function PStart(ByVal P As Integer) As Integer
+        Return (P - 1) * 51 + (P - 1) \ 5
+    End Function
+
+    ' Text two characters per word, the first in the low byte, padded with spaces (preset names,
+    ' greeting lines).
+    Private Sub SetText(ByVal Words() As Integer, ByVal First As Integer, ByVal Count As Integer, ByVal Text As String)
+        Dim I As Integer
+        Text = Text.PadRight(Count * 2)
+        For I = 0 To Count - 1
+            Words(First + I) = Asc(Text(2 * I)) + 256 * Asc(Text(2 * I + 1))
+        Next
+    End Sub
+
+    Private Function Sum(ByVal First As Integer, ByVal Last As Integer) As Integer
+        Dim I, S As Integer
+        For I = First To Last
+            S = (S + Options(I)) And &HFFFF
+        Next
+        Return S
+    End Function
+
+    ' The program's preset checksums: from a seed, add each word (16 bits), then rotate left by 2.
+    Private Function RollSum(ByVal Seed As Integer, ByVal First As Integer, ByVal Last As Integer) As Integer
+        Dim I, S As Integer
+        S = Seed
+        For I = First To Last
+            S = (S + Presets(I)) And &HFFFF
+            S = ((S << 2) Or (S >> 14)) And &HFFFF
+        Next
+        Return S
+    End Function
+
+    Private Function PresetChecksum(ByVal P As Integer) As Integer
+        Return RollSum(45, PStart(P), PStart(P) + 49)
+    End Function
+
+    Public Sub SegmentChecks()
+        Dim K As Integer
+        For K = 0 To 14
+            Presets(K * 256 + 255) = RollSum(200, K * 256, K * 256 + 254)
+        Next
+    End Sub
+
+    ' The program's CRC16Byte: reflected, polynomial &H8408, no final XOR; the seed differs per reply.
+    Public Function Crc16(ByVal Data() As Byte, ByVal First As Integer, ByVal Count As Integer, ByVal Seed As Integer) As Integer
+        Dim I, Bit, B As Integer
+        Dim Crc As Integer = Seed
+        For I = First To First + Count - 1
+            B = Data(I)
+            For Bit = 1 To 8
+                If ((Crc Xor B) And 1) = 1 Then Crc = (Crc >> 1) Xor &H8408 Else Crc = Crc >> 1
+                B >>= 1
+            Next
+        Next
+        Return Crc
+    End Function
+
+    ' The selected preset's charge amps, as the program's LoadChargeAmpsVal decodes word 16.
+    Public Function PresetAmps() As Double
+        Dim Raw As Integer = (Presets(PStart(PresetIndex + 1) + 16) >> 4) And &H7FF
+        If Raw = 0 Or Raw = &H7FF Then Return 1
+        If Raw < 200 Then Return Raw * 0.005
+        Return 1 + (Raw - 200) * 0.05
+    End Function
+
+    Public Function PresetChemistry() As Integer
+        Return (Presets(PStart(PresetIndex + 1) + 29) >> 6) And 31
+    End Function
+
+End Module
+
+' One charger on the link. Mode codes as the program shows them (MainForm.13.vb): 0 waiting,
+' 6 charging, 8 discharging, 9 monitoring, 99 safety code.
+Public Class Channel
+    Public Mode, StartMode, ErrorCode, CycleCount As Integer
+    Public CellMv() As Double
+    Public Amps, SetAmps As Double
+    Public MahIn, MahOut, Seconds As Double
+    Public Complete, GenerateFuel As Boolean
+    ' Modes still to run after the present one (a cycle discharges, then charges).
+    Private NextModes As New List(Of Integer)
+    Private LastTick As Long = Clock.ElapsedMilliseconds
+    Private Shared Clock As Stopwatch = Stopwatch.StartNew()
+    ' Cell mV per amp-second, so that a 1 A charge visibly moves the volts.
+    Private Const MvPerAs As Double = 2
+
+    Public Sub New(ByVal Cells As Integer)
+        Dim I As Integer
+        ReDim CellMv(Cells - 1)
+        For I = 0 To Cells - 1
+            CellMv(I) = 3700 + (I Mod 3) * 3
+        Next
+    End Sub
+
+    ' The front-panel buttons (Se + pack letter + this letter).
+    Public Sub Button(ByVal Key As Char)
+        If Key = "E"c Then
+            ' Enter: stops a run or clears a safety code.
+            Mode = 0
+            ErrorCode = 0
+            Amps = 0
+            Complete = False
+            GenerateFuel = False
+            Exit Sub
+        End If
+        If Mode <> 0 Then Exit Sub
+        Select Case Char.ToUpper(Key)
+            Case "C"c : Start(0, 6)
+            Case "D"c : Start(1, 8)
+            Case "M"c : Start(2, 9)
+            Case "Y"c : Start(3, 8, 6)
+            Case "F"c
+                Start(0, 6)
+                GenerateFuel = True
+        End Select
+    End Sub
+
+    Private Sub Start(ByVal How As Integer, ByVal ParamArray Modes() As Integer)
+        StartMode = How
+        Mode = Modes(0)
+        NextModes = New List(Of Integer)(Modes)
+        NextModes.RemoveAt(0)
+        SetAmps = PresetAmps()
+        MahIn = 0
+        MahOut = 0
+        Seconds = 0
+        CycleCount = 0
+        Complete = False
+        GenerateFuel = False
+        LastTick = Clock.ElapsedMilliseconds
+    End Sub
+
+    ' Runs the charge model up to now.
+    Public Sub Advance()
+        Dim I As Integer
+        Dim Now As Long = Clock.ElapsedMilliseconds
+        Dim Dt As Double = (Now - LastTick) / 1000
+        LastTick = Now
+        If Complete Or (Mode <> 6 And Mode <> 8 And Mode <> 9) Then Exit Sub
+        Seconds += Dt
+        If Mode = 6 Then
+            ' Current ramps up over 5 s and tapers once the highest cell passes 4.15 V.
+            Amps = SetAmps * Math.Min(1, Seconds / 5)
+            If CellMv.Max() > 4150 Then Amps = Math.Min(Amps, SetAmps * (4200 - CellMv.Max()) / 50)
+            If Seconds > 5 And Amps < SetAmps / 10 Then NextMode()
+            MahIn += Amps * Dt / 3.6
+        ElseIf Mode = 8 Then
+            Amps = -SetAmps
+            If CellMv.Min() < 3300 Then NextMode()
+            MahOut += SetAmps * Dt / 3.6
+        End If
+        For I = 0 To CellMv.Length - 1
+            CellMv(I) = Math.Min(4200, CellMv(I) + Amps * Dt * MvPerAs * (1 + I / 50))
+        Next
+    End Sub
+
+    Private Sub NextMode()
+        If NextModes.Count > 0 Then
+            Mode = NextModes(0)
+            NextModes.RemoveAt(0)
+            CycleCount += 1
+        Else
+            Complete = True
+        End If
+        Amps = 0
+    End Sub
+
+    ' The 147 status bytes, at the offsets ConvertData reads (words high byte first).
+    Public Function Status(ByVal Master As Boolean) As Byte()
+        Dim P(146) As Byte
+        Dim I, Flags As Integer
+        Dim PackV As Double = CellMv.Sum() / 1000
+        Dim Secs As Integer = CInt(Math.Floor(Seconds))
+        Put(P, 0, Version)
+        For I = 0 To Math.Min(7, CellMv.Length - 1)
+            Put(P, 2 + 2 * I, CInt(CellMv(I) / 4550 * 65536))    ' x BADCMult (4.55 V) / 65536
+        Next
+        Put(P, 18, CInt(Math.Abs(Amps) * 100))                   ' PWM
+        If Mode = 6 Then Put(P, 20, CInt(SetAmps * 600))          ' CSET, 600 per A
+        Put(P, 22, 1200 * 16)                                    ' supply 12.00 V (x HADC / 4095 / 16)
+        Put(P, 24, 1200)                                         ' supply volts x 100
+        Put(P, 26, 1760)                                         ' CPU temperature, about 25 C
+        If Secs < 64799 Then
+            Put(P, 28, Secs)
+        Else
+            Put(P, 28, 64800 + Secs Mod 60)
+            Put(P, 78, Secs \ 60)
+        End If
+        Put(P, 30, CInt(Amps * 600))                             ' amps ADC
+        Put(P, 32, CInt(PackV * 100))                            ' battery + volts
+        Put32(P, 34, CLng(MahIn * 2160))                          ' Ah in, 2160 per mAh
+        Put(P, 38, CInt(Math.Max(0, Math.Min(1000, (CellMv.Min() - 3300) / 0.9))))  ' fuel x 10
+        Put(P, 42, CInt(Amps * 600))                             ' average amps
+        Flags = 0
+        If GenerateFuel Then Flags = Flags Or (1 << 5)
+        If Complete Then Flags = Flags Or (1 << 8)
+        Put(P, 44, Flags)
+        If Mode = 8 Then Put(P, 46, 1 << 1)                      ' discharge enabled
+        Put(P, 74, CInt(4.2 / 4.55 * 4095 * 16))                 ' highest allowed cell volts
+        Flags = 1 << 5                                           ' preset good
+        If Master And LogLength > 0 Then Flags = Flags Or (1 << 15)   ' safety codes logged
+        Put(P, 76, Flags)
+        Put(P, 80, CInt(Math.Abs(PackV * Amps) / 12 * 150))      ' supply amps x 150
+        Put(P, 82, CInt(PackV * 1600))                           ' battery + average volts
+        Put32(P, 84, CLng(MahOut * 2160))                         ' Ah out
+        If Mode = 8 Then Put(P, 92, CInt(SetAmps * 600))          ' DSET
+        Put(P, 104, 1200)                                        ' supply at start
+        Put(P, 116, CInt(Amps * 600))                            ' slow average amps
+        If Master Then Put(P, 120, SlaveMask)
+        P(132) = CellMv.Length
+        P(133) = Mode
+        P(134) = ErrorCode
+        P(135) = PresetChemistry()
+        P(136) = 1                                               ' parallel packs
+        P(137) = PresetIndex
+        P(142) = CycleCount
+        P(144) = StartMode
+        Return P
+    End Function
+
+    Private Shared Sub Put(ByVal P() As Byte, ByVal At As Integer, ByVal Value As Integer)
+        P(At) = (Value >> 8) And &HFF
+        P(At + 1) = Value And &HFF
+    End Sub
+
+    Private Shared Sub Put32(ByVal P() As Byte, ByVal At As Integer, ByVal Value As Long)
+        Put(P, At, CInt((Value >> 16) And &HFFFF))
+        Put(P, At + 2, CInt(Value And &HFFFF))
+    End Sub
+
+End Class
