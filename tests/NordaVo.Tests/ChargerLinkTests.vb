@@ -14,6 +14,8 @@ Public Class ChargerLine
 
     Public ReadOnly Port As String = Path.Combine(Path.GetTempPath(), "nordavo-charger-tests")
     Private ReadOnly Script As String
+    ' A good status frame saves its port as the program's last good port; the user's is put back.
+    Private ReadOnly LastGoodPort As String = GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "")
 
     Public Sub New()
         Dim Folder As String = AppDomain.CurrentDomain.BaseDirectory
@@ -46,6 +48,13 @@ Public Class ChargerLine
 
     Public Sub Dispose() Implements IDisposable.Dispose
         RunScript("--stop", "--port", Port)
+        If LastGoodPort = "" Then
+            If GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "") <> "" Then
+                DeleteSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port")
+            End If
+        Else
+            SaveSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", LastGoodPort)
+        End If
     End Sub
 
 End Class
@@ -84,6 +93,8 @@ Public Class ChargerLinkTests
         Dim F As New MainForm()
         Run(F, "openport", Line.Port)
         Assert.True(CType(Member(F, "SerialPort1"), IO.Ports.SerialPort).IsOpen)
+        ' The echo of the last speed probe may still be on its way; the next command drains it.
+        Threading.Thread.Sleep(500)
         Return F
     End Function
 
