@@ -254,7 +254,11 @@ Partial Public Class MainForm
             DisableCompression.Checked = False
         End If
 
-        CreateDesktopIcon()
+        Try
+            CreateDesktopIcon()
+        Catch ex As TypeLoadException
+            ' No ClickOnce (System.Deployment) where the program runs under Mono.
+        End Try
 
         'no preset selected to copy from to
         CopyPreset = 0
