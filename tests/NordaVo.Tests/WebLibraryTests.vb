@@ -86,6 +86,9 @@ Public Class WebLibraryTests
             ' A single-row WebPresets file, as WebSubmit writes it for its upload.
             Dim sent As DataSet = New NordaVo.DataSetWeb()
             Dim row As DataRow = sent.Tables("WebPresets").NewRow()
+            For Each column As DataColumn In sent.Tables("WebPresets").Columns
+                If column.DataType Is GetType(String) Then row(column) = "Test" Else If column.DataType Is GetType(Date) Then row(column) = Date.Now Else If column.DataType IsNot GetType(Byte()) Then row(column) = 0
+            Next
             row("CRC32") = crc
             row("Description") = description
             sent.Tables("WebPresets").Rows.Add(row)
