@@ -3,7 +3,8 @@
 # device. Builds the serial-line shim (stubs/ptyshim.c, gcc) and the stand-in (dotnet build) into
 # stubs/build/, makes a pseudo-terminal pair with socat (one end linked at the port the program
 # lists, the other opened by the stand-in), starts the FTP stand-in if stubs/ftp/start.sh exists,
-# then starts the program (mono, shim preloaded, working folder = its build output) and stops
+# then starts the program (mono, shim preloaded, the reader stand-in stubs/reader first on the
+# PATH, working folder = its build output) and stops
 # everything it started when the program ends.
 #
 #   stubs/run.sh [--port PATH] [stand-in options]    the program with the stand-in
@@ -61,6 +62,8 @@ mkdir -p "$BUILD"
 gcc -shared -fPIC -O2 -o "$SHIM" "$HERE/ptyshim.c" -ldl
 dotnet build "$HERE/charger/Charger.vbproj" -nologo -v q > "$BUILD/charger-build.log" 2>&1 \
     || { cat "$BUILD/charger-build.log" >&2; exit 1; }
+dotnet build "$HERE/reader/AcroRd32.vbproj" -nologo -v q > "$BUILD/reader-build.log" 2>&1 \
+    || { cat "$BUILD/reader-build.log" >&2; exit 1; }
 [ "$MODE" = build ] && exit 0
 
 # The line: socat keeps both pseudo-terminals; the stand-in's end is linked in the state folder.
@@ -107,4 +110,5 @@ fi
 dotnet build "$ROOT/src/NordaVo.vbproj" -nologo -v q
 echo "charger stand-in on $PORT (log: $STATE/charger.log)"
 cd "$PROGRAM_DIR"
-MONO_IOMAP=all LD_PRELOAD="$SHIM" mono NordaVo.exe
+# The reader stand-in (stubs/reader/AcroRd32.exe) answers the Help items.
+PATH="$HERE/reader:$PATH" MONO_IOMAP=all LD_PRELOAD="$SHIM" mono NordaVo.exe
