@@ -10,11 +10,11 @@ Partial Module Firmware
     Public D() As Byte
 
     ''' <summary>
-    ''' 16 blocks of 2048 bytes. OnTimedEvent sends 2048 bytes per block and judges the download
+    ''' 4 blocks of 2048 bytes. OnTimedEvent sends 2048 bytes per block and judges the download
     ''' from the reply to a full last block, so the length is a whole number of blocks. Zero bytes
     ''' reach the wire unchanged whatever the port encoding.
     ''' </summary>
-    Private Const PlaceholderLen As Integer = 16 * 2048
+    Private Const PlaceholderLen As Integer = 4 * 2048
 
     Private Sub LoadPlaceholder()
         ReDim D(PlaceholderLen - 1)

@@ -1893,623 +1893,1202 @@ Partial Class MainForm
         'SerialPort1
         '
         Me.SerialPort1.BaudRate = 19200
+        Me.SerialPort1.ReadTimeout = 100
         '
         'OpenDialog
         '
         Me.OpenDialog.FileName = ""
         '
-        'LogBox
-        '
-        Me.LogBox.Multiline = True
-        Me.LogBox.ReadOnly = True
-        Me.LogBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.LogBox.Location = New System.Drawing.Point(548, 42)
-        Me.LogBox.Name = "LogBox"
-        Me.LogBox.Size = New System.Drawing.Size(240, 300)
-        Me.LogBox.TabIndex = 0
-        Me.LogBox.Visible = False
-        '
-        'ProductionReady
-        '
-        Me.ProductionReady.Location = New System.Drawing.Point(4, 2)
-        Me.ProductionReady.Name = "ProductionReady"
-        Me.ProductionReady.Size = New System.Drawing.Size(140, 18)
-        Me.ProductionReady.TabIndex = 1
-        Me.ProductionReady.Text = "Production Ready"
-        Me.ProductionReady.Visible = False
-        '
-        'PresetsChangedOUT
-        '
-        Me.PresetsChangedOUT.Location = New System.Drawing.Point(630, 590)
-        Me.PresetsChangedOUT.Name = "PresetsChangedOUT"
-        Me.PresetsChangedOUT.Size = New System.Drawing.Size(150, 18)
-        Me.PresetsChangedOUT.TabIndex = 2
-        Me.PresetsChangedOUT.Text = ""
-        '
-        'GraphChangedOUT
-        '
-        Me.GraphChangedOUT.Location = New System.Drawing.Point(630, 562)
-        Me.GraphChangedOUT.Name = "GraphChangedOUT"
-        Me.GraphChangedOUT.Size = New System.Drawing.Size(150, 18)
-        Me.GraphChangedOUT.TabIndex = 3
-        Me.GraphChangedOUT.Text = ""
-        '
-        'OEMPasswordOUT
-        '
-        Me.OEMPasswordOUT.Location = New System.Drawing.Point(520, 562)
-        Me.OEMPasswordOUT.Name = "OEMPasswordOUT"
-        Me.OEMPasswordOUT.Size = New System.Drawing.Size(100, 18)
-        Me.OEMPasswordOUT.TabIndex = 4
-        Me.OEMPasswordOUT.Text = ""
-        '
-        'ProductionReady2
-        '
-        Me.ProductionReady2.Location = New System.Drawing.Point(150, 2)
-        Me.ProductionReady2.Name = "ProductionReady2"
-        Me.ProductionReady2.Size = New System.Drawing.Size(140, 18)
-        Me.ProductionReady2.TabIndex = 5
-        Me.ProductionReady2.Text = "Production Ready2"
-        Me.ProductionReady2.Visible = False
-        '
-        'Port1OPEN
-        '
-        Me.Port1OPEN.Location = New System.Drawing.Point(172, 562)
-        Me.Port1OPEN.Name = "Port1OPEN"
-        Me.Port1OPEN.Size = New System.Drawing.Size(110, 18)
-        Me.Port1OPEN.TabIndex = 6
-        Me.Port1OPEN.Text = "Port1 OPEN"
-        '
         'ChargerTabs
         '
-        Me.ChargerTabs.Controls.Add(Me.TabErrors)
-        Me.ChargerTabs.Controls.Add(Me.TabWeb)
-        Me.ChargerTabs.Controls.Add(Me.TabData)
-        Me.ChargerTabs.Controls.Add(Me.TabErrorLog)
-        Me.ChargerTabs.Controls.Add(Me.TabPCErrorLog)
-        Me.ChargerTabs.Controls.Add(Me.TabInfo)
-        Me.ChargerTabs.Controls.Add(Me.TabFirmware)
+        Me.ChargerTabs.Controls.Add(Me.TabCell)
+        Me.ChargerTabs.Controls.Add(Me.TabIR)
         Me.ChargerTabs.Controls.Add(Me.TabSupply)
         Me.ChargerTabs.Controls.Add(Me.TabPresets)
-        Me.ChargerTabs.Controls.Add(Me.TabIR)
-        Me.ChargerTabs.Controls.Add(Me.TabCell)
         Me.ChargerTabs.Controls.Add(Me.TabOptions)
+        Me.ChargerTabs.Controls.Add(Me.TabFirmware)
+        Me.ChargerTabs.Controls.Add(Me.TabErrors)
+        Me.ChargerTabs.Controls.Add(Me.TabWeb)
         Me.ChargerTabs.Controls.Add(Me.TabTechnical)
+        Me.ChargerTabs.Controls.Add(Me.TabData)
+        Me.ChargerTabs.Controls.Add(Me.TabInfo)
+        Me.ChargerTabs.Controls.Add(Me.TabErrorLog)
+        Me.ChargerTabs.Controls.Add(Me.TabPCErrorLog)
         Me.ChargerTabs.Location = New System.Drawing.Point(0, 22)
         Me.ChargerTabs.Name = "ChargerTabs"
         Me.ChargerTabs.SelectedIndex = 0
         Me.ChargerTabs.Size = New System.Drawing.Size(792, 530)
-        Me.ChargerTabs.TabIndex = 7
-        '
-        'TabErrors
-        '
-        Me.TabErrors.Controls.Add(Me.HelpErrors)
-        Me.TabErrors.Controls.Add(Me.ErrorBox)
-        Me.TabErrors.Location = New System.Drawing.Point(4, 22)
-        Me.TabErrors.Name = "TabErrors"
-        Me.TabErrors.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabErrors.Size = New System.Drawing.Size(784, 504)
-        Me.TabErrors.TabIndex = 0
-        Me.TabErrors.Text = "Errors"
-        Me.TabErrors.UseVisualStyleBackColor = True
-        '
-        'HelpErrors
-        '
-        Me.HelpErrors.Location = New System.Drawing.Point(6, 6)
-        Me.HelpErrors.Name = "HelpErrors"
-        Me.HelpErrors.Size = New System.Drawing.Size(110, 23)
-        Me.HelpErrors.TabIndex = 0
-        Me.HelpErrors.Text = "Help Errors"
-        Me.HelpErrors.UseVisualStyleBackColor = True
-        '
-        'ErrorBox
-        '
-        Me.ErrorBox.Multiline = True
-        Me.ErrorBox.ReadOnly = True
-        Me.ErrorBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.ErrorBox.Location = New System.Drawing.Point(6, 34)
-        Me.ErrorBox.Name = "ErrorBox"
-        Me.ErrorBox.Size = New System.Drawing.Size(772, 464)
-        Me.ErrorBox.TabIndex = 1
-        '
-        'TabWeb
-        '
-        Me.TabWeb.Controls.Add(Me.DataGridWeb)
-        Me.TabWeb.Controls.Add(Me.DownloadPresetsBut)
-        Me.TabWeb.Controls.Add(Me.UploadGraph)
-        Me.TabWeb.Controls.Add(Me.SaveWebBut)
-        Me.TabWeb.Controls.Add(Me.Panel5)
-        Me.TabWeb.Controls.Add(Me.WebFilter)
-        Me.TabWeb.Controls.Add(Me.TreeViewWeb)
-        Me.TabWeb.Location = New System.Drawing.Point(4, 22)
-        Me.TabWeb.Name = "TabWeb"
-        Me.TabWeb.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabWeb.Size = New System.Drawing.Size(784, 504)
-        Me.TabWeb.TabIndex = 1
-        Me.TabWeb.Text = "Web"
-        Me.TabWeb.UseVisualStyleBackColor = True
-        '
-        'DataGridWeb
-        '
-        Me.DataGridWeb.AllowUserToAddRows = False
-        Me.DataGridWeb.AllowUserToDeleteRows = False
-        Me.DataGridWeb.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.DataGridWeb.AutoGenerateColumns = False
-        Me.DataGridWeb.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridWeb.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.BrandNameDataGridViewTextBoxColumn, Me.RatedCapacityDataGridViewTextBoxColumn, Me.DescriptionDataGridViewTextBoxColumn, Me.RenrafenMinutesDataGridViewTextBoxColumn, Me.Cyc80DataGridViewTextBoxColumn, Me.CustomFuelDataGridViewCheckBoxColumn, Me.DschAhOUTDataGridViewTextBoxColumn, Me.AvgDschVoltsDataGridViewTextBoxColumn, Me.CostPerWhDataGridViewTextBoxColumn, Me.ChemistryDataGridViewTextBoxColumn, Me.InternalResDataGridViewTextBoxColumn, Me.CRC32DataGridViewTextBoxColumn, Me.DateTimeDataGridViewTextBoxColumn, Me.ChargeCRateDataGridViewTextBoxColumn, Me.RenrafenVoltsDataGridViewTextBoxColumn, Me.UserNameDataGridViewTextBoxColumn, Me.ManufacturerLinkDataGridViewTextBoxColumn, Me.DistributorLinkDataGridViewTextBoxColumn, Me.CostPerCellDataGridViewTextBoxColumn, Me.WhPerCellDataGridViewTextBoxColumn, Me.TestedByDataGridViewTextBoxColumn, Me.HasGraphDataGridViewCheckBoxColumn1, Me.HasPresetDataGridViewCheckBoxColumn, Me.LCD1DataGridViewTextBoxColumn, Me.LCD2DataGridViewTextBoxColumn, Me.PresetVerDataGridViewTextBoxColumn, Me.ChargerDataGridViewTextBoxColumn, Me.CopyCNTDataGridViewTextBoxColumn, Me.PresetDataDataGridViewImageColumn, Me.TempTestedDataGridViewTextBoxColumn, Me.DschCRateDataGridViewTextBoxColumn, Me.DschVoltsDataGridViewTextBoxColumn, Me.CyclesTestedDataGridViewTextBoxColumn, Me.DschCRatingDataGridViewTextBoxColumn, Me.DeleteDataGridViewCheckBoxColumn, Me.DataDataGridViewImageColumn})
-        Me.DataGridWeb.DataSource = Me.WebPresetsBindingSource
-        Me.DataGridWeb.Location = New System.Drawing.Point(232, 6)
-        Me.DataGridWeb.Name = "DataGridWeb"
-        Me.DataGridWeb.Size = New System.Drawing.Size(546, 430)
-        Me.DataGridWeb.TabIndex = 0
-        '
-        'DownloadPresetsBut
-        '
-        Me.DownloadPresetsBut.Location = New System.Drawing.Point(348, 442)
-        Me.DownloadPresetsBut.Name = "DownloadPresetsBut"
-        Me.DownloadPresetsBut.Size = New System.Drawing.Size(110, 23)
-        Me.DownloadPresetsBut.TabIndex = 1
-        Me.DownloadPresetsBut.Text = "Download Presets"
-        Me.DownloadPresetsBut.UseVisualStyleBackColor = True
-        '
-        'UploadGraph
-        '
-        Me.UploadGraph.Location = New System.Drawing.Point(232, 442)
-        Me.UploadGraph.Name = "UploadGraph"
-        Me.UploadGraph.Size = New System.Drawing.Size(110, 23)
-        Me.UploadGraph.TabIndex = 2
-        Me.UploadGraph.Text = "Upload Graph"
-        Me.UploadGraph.UseVisualStyleBackColor = True
-        '
-        'SaveWebBut
-        '
-        Me.SaveWebBut.Location = New System.Drawing.Point(464, 442)
-        Me.SaveWebBut.Name = "SaveWebBut"
-        Me.SaveWebBut.Size = New System.Drawing.Size(110, 23)
-        Me.SaveWebBut.TabIndex = 3
-        Me.SaveWebBut.Text = "Save Web"
-        Me.SaveWebBut.UseVisualStyleBackColor = True
-        Me.SaveWebBut.Visible = False
-        '
-        'Panel5
-        '
-        Me.Panel5.Controls.Add(Me.DownloadInstruction)
-        Me.Panel5.Controls.Add(Me.Label5)
-        Me.Panel5.Controls.Add(Me.Label3)
-        Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel5.Location = New System.Drawing.Point(232, 470)
-        Me.Panel5.Name = "Panel5"
-        Me.Panel5.Size = New System.Drawing.Size(546, 28)
-        Me.Panel5.TabIndex = 4
-        '
-        'DownloadInstruction
-        '
-        Me.DownloadInstruction.ReadOnly = True
-        Me.DownloadInstruction.Location = New System.Drawing.Point(4, 2)
-        Me.DownloadInstruction.Name = "DownloadInstruction"
-        Me.DownloadInstruction.Size = New System.Drawing.Size(300, 20)
-        Me.DownloadInstruction.TabIndex = 0
-        '
-        'Label5
-        '
-        Me.Label5.Location = New System.Drawing.Point(310, 2)
-        Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(150, 18)
-        Me.Label5.TabIndex = 1
-        Me.Label5.Text = "Label5"
-        '
-        'Label3
-        '
-        Me.Label3.Location = New System.Drawing.Point(4, 26)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(150, 18)
-        Me.Label3.TabIndex = 2
-        Me.Label3.Text = "Label3"
-        '
-        'WebFilter
-        '
-        Me.WebFilter.FormattingEnabled = True
-        Me.WebFilter.Items.AddRange(New Object() {"Select a Filter", "Only Show Factory Tested Presets", "Only Show Presets Not Factory Tested", "Only Show Presets for the PowerLab 8v2"})
-        Me.WebFilter.Location = New System.Drawing.Point(6, 444)
-        Me.WebFilter.Name = "WebFilter"
-        Me.WebFilter.Size = New System.Drawing.Size(220, 21)
-        Me.WebFilter.TabIndex = 5
-        Me.WebFilter.Text = "Select a Filter"
-        '
-        'TreeViewWeb
-        '
-        Me.TreeViewWeb.Location = New System.Drawing.Point(6, 6)
-        Me.TreeViewWeb.Name = "TreeViewWeb"
-        Me.TreeViewWeb.Size = New System.Drawing.Size(220, 430)
-        Me.TreeViewWeb.TabIndex = 6
-        '
-        'TabData
-        '
-        Me.TabData.Controls.Add(Me.DataGridView1)
-        Me.TabData.Controls.Add(Me.DataFilter)
-        Me.TabData.Location = New System.Drawing.Point(4, 22)
-        Me.TabData.Name = "TabData"
-        Me.TabData.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabData.Size = New System.Drawing.Size(784, 504)
-        Me.TabData.TabIndex = 2
-        Me.TabData.Text = "Data"
-        Me.TabData.UseVisualStyleBackColor = True
-        '
-        'DataGridView1
-        '
-        Me.DataGridView1.AllowUserToAddRows = False
-        Me.DataGridView1.AllowUserToDeleteRows = False
-        Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridView1.AutoGenerateColumns = False
-        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateTimeDataGridViewTextBoxColumn1, Me.SlaveNumDataGridViewTextBoxColumn, Me.CycleDataGridViewTextBoxColumn, Me.ModeDataGridViewTextBoxColumn, Me.SupplyVoltsDataGridViewTextBoxColumn, Me.LSupplyVoltsDataGridViewTextBoxColumn, Me.SupplyAmpsDataGridViewTextBoxColumn, Me.PWMDataGridViewTextBoxColumn, Me.SecTimerDataGridViewTextBoxColumn, Me.AvgCellVoltsDataGridViewTextBoxColumn, Me.MaxCellVoltsDataGridViewTextBoxColumn, Me.AvgIRDataGridViewTextBoxColumn, Me.FallBackVoltsDataGridViewTextBoxColumn, Me.CVStartedDataGridViewCheckBoxColumn, Me.SlowAmpsDataGridViewTextBoxColumn, Me.AvgAmpsDataGridViewTextBoxColumn, Me.FastAmpsDataGridViewTextBoxColumn, Me.SetAmpsDataGridViewTextBoxColumn, Me.AhrINDataGridViewTextBoxColumn, Me.AhrOUTDataGridViewTextBoxColumn, Me.PackVoltsDataGridViewTextBoxColumn, Me.AvgPackVoltsDataGridViewTextBoxColumn, Me.Fuel1DataGridViewTextBoxColumn, Me.SumErrorDataGridViewTextBoxColumn, Me.Cell1VoltsDataGridViewTextBoxColumn, Me.Cell2VoltsDataGridViewTextBoxColumn, Me.Cell3VoltsDataGridViewTextBoxColumn, Me.Cell4VoltsDataGridViewTextBoxColumn, Me.Cell5VoltsDataGridViewTextBoxColumn, Me.Cell6VoltsDataGridViewTextBoxColumn, Me.Cell7VoltsDataGridViewTextBoxColumn, Me.Cell8VoltsDataGridViewTextBoxColumn, Me.Cell9VoltsDataGridViewTextBoxColumn, Me.Cell10VoltsDataGridViewTextBoxColumn, Me.Cell11VoltsDataGridViewTextBoxColumn, Me.Cell12VoltsDataGridViewTextBoxColumn, Me.Cell13VoltsDataGridViewTextBoxColumn, Me.Cell14VoltsDataGridViewTextBoxColumn, Me.Cell15VoltsDataGridViewTextBoxColumn, Me.Cell16VoltsDataGridViewTextBoxColumn, Me.Cell1IRDataGridViewTextBoxColumn, Me.Cell2IRDataGridViewTextBoxColumn, Me.Cell3IRDataGridViewTextBoxColumn, Me.Cell4IRDataGridViewTextBoxColumn, Me.Cell5IRDataGridViewTextBoxColumn, Me.Cell6IRDataGridViewTextBoxColumn, Me.Cell7IRDataGridViewTextBoxColumn, Me.Cell8IRDataGridViewTextBoxColumn, Me.Cell9IRDataGridViewTextBoxColumn, Me.Cell10IRDataGridViewTextBoxColumn, Me.Cell11IRDataGridViewTextBoxColumn, Me.Cell12IRDataGridViewTextBoxColumn, Me.Cell13IRDataGridViewTextBoxColumn, Me.Cell14IRDataGridViewTextBoxColumn, Me.Cell15IRDataGridViewTextBoxColumn, Me.Cell16IRDataGridViewTextBoxColumn, Me.BP1PWMDataGridViewTextBoxColumn, Me.BP2PWMDataGridViewTextBoxColumn, Me.BP3PWMDataGridViewTextBoxColumn, Me.BP4PWMDataGridViewTextBoxColumn, Me.BP5PWMDataGridViewTextBoxColumn, Me.BP6PWMDataGridViewTextBoxColumn, Me.BP7PWMDataGridViewTextBoxColumn, Me.BP8PWMDataGridViewTextBoxColumn, Me.BP9PWMDataGridViewTextBoxColumn, Me.BP10PWMDataGridViewTextBoxColumn, Me.BP11PWMDataGridViewTextBoxColumn, Me.BP12PWMDataGridViewTextBoxColumn, Me.BP13PWMDataGridViewTextBoxColumn, Me.BP14PWMDataGridViewTextBoxColumn, Me.BP15PWMDataGridViewTextBoxColumn, Me.BP16PWMDataGridViewTextBoxColumn, Me.Debug1DataGridViewTextBoxColumn, Me.Debug2DataGridViewTextBoxColumn, Me.Debug3DataGridViewTextBoxColumn})
-        Me.DataGridView1.DataSource = Me.DataBindingSource
-        Me.DataGridView1.Location = New System.Drawing.Point(6, 6)
-        Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(772, 460)
-        Me.DataGridView1.TabIndex = 0
-        '
-        'DataFilter
-        '
-        Me.DataFilter.Location = New System.Drawing.Point(6, 472)
-        Me.DataFilter.Name = "DataFilter"
-        Me.DataFilter.Size = New System.Drawing.Size(150, 21)
-        Me.DataFilter.TabIndex = 1
-        '
-        'TabErrorLog
-        '
-        Me.TabErrorLog.Controls.Add(Me.DataGridErrors)
-        Me.TabErrorLog.Controls.Add(Me.DownloadErrorsBut)
-        Me.TabErrorLog.Controls.Add(Me.ErrorLogFilter)
-        Me.TabErrorLog.Controls.Add(Me.SaveErrorBut)
-        Me.TabErrorLog.Controls.Add(Me.CountErrorBut)
-        Me.TabErrorLog.Location = New System.Drawing.Point(4, 22)
-        Me.TabErrorLog.Name = "TabErrorLog"
-        Me.TabErrorLog.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabErrorLog.Size = New System.Drawing.Size(784, 504)
-        Me.TabErrorLog.TabIndex = 3
-        Me.TabErrorLog.Text = "Error Log"
-        Me.TabErrorLog.UseVisualStyleBackColor = True
-        '
-        'DataGridErrors
-        '
-        Me.DataGridErrors.AllowUserToAddRows = False
-        Me.DataGridErrors.AllowUserToDeleteRows = False
-        Me.DataGridErrors.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridErrors.AutoGenerateColumns = False
-        Me.DataGridErrors.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridErrors.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateTimeDataGridViewTextBoxColumn2, Me.FirmwareDataGridViewTextBoxColumn, Me.ErrorTextDataGridViewTextBoxColumn, Me.CommentsDataGridViewTextBoxColumn, Me.ResolutionDataGridViewTextBoxColumn, Me.PossibleCauseDataGridViewTextBoxColumn, Me.SerialNumberDataGridViewTextBoxColumn, Me.UserNameDataGridViewTextBoxColumn1, Me.BrandNameDataGridViewTextBoxColumn1, Me.ChemDataGridViewTextBoxColumn, Me.RunningDataGridViewCheckBoxColumn, Me.HasGraphDataGridViewCheckBoxColumn, Me.IgnoreErrorDataGridViewCheckBoxColumn, Me.ModeDataGridViewTextBoxColumn1, Me.PresetNumDataGridViewTextBoxColumn, Me.ErrorNumDataGridViewTextBoxColumn, Me.IDNumDataGridViewTextBoxColumn, Me.ErrorCNTDataGridViewTextBoxColumn, Me.SaveCNTDataGridViewTextBoxColumn, Me.ContactInfoDataGridViewTextBoxColumn, Me.PresetDataGridViewTextBoxColumn, Me.LCDDataGridViewTextBoxColumn, Me.DeleteDataGridViewCheckBoxColumn1})
-        Me.DataGridErrors.DataSource = Me.ErrorLogBindingSource
-        Me.DataGridErrors.Location = New System.Drawing.Point(6, 6)
-        Me.DataGridErrors.Name = "DataGridErrors"
-        Me.DataGridErrors.Size = New System.Drawing.Size(772, 460)
-        Me.DataGridErrors.TabIndex = 0
-        '
-        'DownloadErrorsBut
-        '
-        Me.DownloadErrorsBut.Location = New System.Drawing.Point(394, 472)
-        Me.DownloadErrorsBut.Name = "DownloadErrorsBut"
-        Me.DownloadErrorsBut.Size = New System.Drawing.Size(110, 23)
-        Me.DownloadErrorsBut.TabIndex = 1
-        Me.DownloadErrorsBut.Text = "Download Errors"
-        Me.DownloadErrorsBut.UseVisualStyleBackColor = True
-        '
-        'ErrorLogFilter
-        '
-        Me.ErrorLogFilter.FormattingEnabled = True
-        Me.ErrorLogFilter.Items.AddRange(New Object() {"Filter Error Log", "Last 7 Days", "Last 30 Days", "Latest Revision"})
-        Me.ErrorLogFilter.Location = New System.Drawing.Point(6, 472)
-        Me.ErrorLogFilter.Name = "ErrorLogFilter"
-        Me.ErrorLogFilter.Size = New System.Drawing.Size(150, 21)
-        Me.ErrorLogFilter.TabIndex = 2
-        Me.ErrorLogFilter.Text = "Filter Error Log"
-        '
-        'SaveErrorBut
-        '
-        Me.SaveErrorBut.Location = New System.Drawing.Point(278, 472)
-        Me.SaveErrorBut.Name = "SaveErrorBut"
-        Me.SaveErrorBut.Size = New System.Drawing.Size(110, 23)
-        Me.SaveErrorBut.TabIndex = 3
-        Me.SaveErrorBut.Text = "Save Errors"
-        Me.SaveErrorBut.UseVisualStyleBackColor = True
-        '
-        'CountErrorBut
-        '
-        Me.CountErrorBut.Location = New System.Drawing.Point(162, 472)
-        Me.CountErrorBut.Name = "CountErrorBut"
-        Me.CountErrorBut.Size = New System.Drawing.Size(110, 23)
-        Me.CountErrorBut.TabIndex = 4
-        Me.CountErrorBut.Text = "Count Errors"
-        Me.CountErrorBut.UseVisualStyleBackColor = True
-        '
-        'TabPCErrorLog
-        '
-        Me.TabPCErrorLog.Controls.Add(Me.DataGridPCErrors)
-        Me.TabPCErrorLog.Controls.Add(Me.DownloadPCErrorsBut)
-        Me.TabPCErrorLog.Location = New System.Drawing.Point(4, 22)
-        Me.TabPCErrorLog.Name = "TabPCErrorLog"
-        Me.TabPCErrorLog.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPCErrorLog.Size = New System.Drawing.Size(784, 504)
-        Me.TabPCErrorLog.TabIndex = 4
-        Me.TabPCErrorLog.Text = "PC Error Log"
-        Me.TabPCErrorLog.UseVisualStyleBackColor = True
-        '
-        'DataGridPCErrors
-        '
-        Me.DataGridPCErrors.AllowUserToAddRows = False
-        Me.DataGridPCErrors.AllowUserToDeleteRows = False
-        Me.DataGridPCErrors.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridPCErrors.AutoGenerateColumns = False
-        Me.DataGridPCErrors.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridPCErrors.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDNumDataGridViewTextBoxColumn1, Me.DateTimeDataGridViewTextBoxColumn3, Me.IgnoreErrorDataGridViewCheckBoxColumn1, Me.FirmwareDataGridViewTextBoxColumn1, Me.PCVersionDataGridViewTextBoxColumn, Me.OSVersionDataGridViewTextBoxColumn, Me.CommentsDataGridViewTextBoxColumn1, Me.PossibleCauseDataGridViewTextBoxColumn1, Me.ResolutionDataGridViewTextBoxColumn1, Me.DeleteDataGridViewCheckBoxColumn2, Me.NoDataCNTDataGridViewTextBoxColumn, Me.ExceptionDataGridViewTextBoxColumn})
-        Me.DataGridPCErrors.DataSource = Me.PCErrorLogBindingSource
-        Me.DataGridPCErrors.Location = New System.Drawing.Point(6, 6)
-        Me.DataGridPCErrors.Name = "DataGridPCErrors"
-        Me.DataGridPCErrors.Size = New System.Drawing.Size(772, 460)
-        Me.DataGridPCErrors.TabIndex = 0
-        '
-        'DownloadPCErrorsBut
-        '
-        Me.DownloadPCErrorsBut.Location = New System.Drawing.Point(6, 472)
-        Me.DownloadPCErrorsBut.Name = "DownloadPCErrorsBut"
-        Me.DownloadPCErrorsBut.Size = New System.Drawing.Size(110, 23)
-        Me.DownloadPCErrorsBut.TabIndex = 1
-        Me.DownloadPCErrorsBut.Text = "Download PC Errors"
-        Me.DownloadPCErrorsBut.UseVisualStyleBackColor = True
-        '
-        'TabInfo
-        '
-        Me.TabInfo.Controls.Add(Me.DataGridView2)
-        Me.TabInfo.Location = New System.Drawing.Point(4, 22)
-        Me.TabInfo.Name = "TabInfo"
-        Me.TabInfo.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabInfo.Size = New System.Drawing.Size(784, 504)
-        Me.TabInfo.TabIndex = 5
-        Me.TabInfo.Text = "Info"
-        Me.TabInfo.UseVisualStyleBackColor = True
-        '
-        'DataGridView2
-        '
-        Me.DataGridView2.AllowUserToAddRows = False
-        Me.DataGridView2.AllowUserToDeleteRows = False
-        Me.DataGridView2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridView2.AutoGenerateColumns = False
-        Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StartDateTimeDataGridViewTextBoxColumn, Me.SlaveNumDataGridViewTextBoxColumn1, Me.PresetLCDDataGridViewTextBoxColumn, Me.NotesDataGridViewTextBoxColumn, Me.SinglePackDataGridViewCheckBoxColumn, Me.UseNodesDataGridViewCheckBoxColumn, Me.UseFuelDataGridViewCheckBoxColumn, Me.GenerateFuelDataGridViewCheckBoxColumn, Me.ChemistryDataGridViewTextBoxColumn1, Me.RenrafenVoltsDataGridViewTextBoxColumn1, Me.DschVoltsDataGridViewTextBoxColumn1, Me.DschAhrDataGridViewTextBoxColumn, Me.RenrafenCDataGridViewTextBoxColumn, Me.DschCDataGridViewTextBoxColumn, Me.CellsDataGridViewTextBoxColumn, Me.PSLimitDataGridViewTextBoxColumn, Me.BananasConnectedDataGridViewCheckBoxColumn, Me.OptimizedFastChargeDataGridViewCheckBoxColumn, Me.CRC32DataGridViewTextBoxColumn1, Me.FirmwareDataGridViewTextBoxColumn2, Me.DataIntervalDataGridViewTextBoxColumn, Me.DataGridViewTextBoxColumn2, Me.ChargeAhrCyc1DataGridViewTextBoxColumn, Me.DischargeAhrCyc1DataGridViewTextBoxColumn, Me.AvgRenrafenVoltsCyc1DataGridViewTextBoxColumn, Me.AvgRenrafenAmpsCyc1DataGridViewTextBoxColumn, Me.ManualAmpsCyc1DataGridViewCheckBoxColumn, Me.AvgDschAmpsCyc1DataGridViewTextBoxColumn, Me.AvgDschVoltsCyc1DataGridViewTextBoxColumn, Me.AvgIRCyc1DataGridViewTextBoxColumn, Me.RenrafenCCyc1DataGridViewTextBoxColumn, Me.DschCCyc1DataGridViewTextBoxColumn, Me.ChargeAhrCyc2DataGridViewTextBoxColumn, Me.DischargeAhrCyc2DataGridViewTextBoxColumn, Me.AvgRenrafenVoltsCyc2DataGridViewTextBoxColumn, Me.AvgRenrafenAmpsCyc2DataGridViewTextBoxColumn, Me.ManualAmpsCyc2DataGridViewCheckBoxColumn, Me.AvgDschAmpsCyc2DataGridViewTextBoxColumn, Me.AvgDschVoltsCyc2DataGridViewTextBoxColumn, Me.AvgIRCyc2DataGridViewTextBoxColumn, Me.RenrafenCCyc2DataGridViewTextBoxColumn, Me.RenrafenMinCyc2DataGridViewTextBoxColumn, Me.DschCCyc2DataGridViewTextBoxColumn, Me.ChargeAhrCycLDataGridViewTextBoxColumn, Me.DischargeAhrCycLDataGridViewTextBoxColumn, Me.AvgRenrafenVoltsCycLDataGridViewTextBoxColumn, Me.AvgRenrafenAmpsCycLDataGridViewTextBoxColumn, Me.ManualAmpsCycLDataGridViewCheckBoxColumn, Me.AvgDschAmpsCycLDataGridViewTextBoxColumn, Me.AvgDschVoltsCycLDataGridViewTextBoxColumn, Me.AvgIRCycLDataGridViewTextBoxColumn, Me.RenrafenCCycLDataGridViewTextBoxColumn, Me.DschCCycLDataGridViewTextBoxColumn, Me.CycLastDataGridViewTextBoxColumn, Me.DischargeAhrCycMDataGridViewTextBoxColumn, Me.CycMaxDataGridViewTextBoxColumn, Me.CyclesDecreasedDataGridViewTextBoxColumn, Me.PercentRemainingDataGridViewTextBoxColumn, Me.AhrPerCycleDataGridViewTextBoxColumn, Me.DataGridViewTextBoxColumn3, Me.RowsCalculatedDataGridViewTextBoxColumn, Me.CalculatedErrorDataGridViewTextBoxColumn, Me.PersetVerDataGridViewTextBoxColumn, Me.LCD1DataGridViewTextBoxColumn1, Me.LCD2DataGridViewTextBoxColumn1, Me.RatedCapacityDataGridViewTextBoxColumn1, Me.CustomFuelDataGridViewCheckBoxColumn1, Me.PresetDataDataGridViewImageColumn1})
-        Me.DataGridView2.DataSource = Me.InfoBindingSource
-        Me.DataGridView2.Location = New System.Drawing.Point(6, 6)
-        Me.DataGridView2.Name = "DataGridView2"
-        Me.DataGridView2.Size = New System.Drawing.Size(772, 492)
-        Me.DataGridView2.TabIndex = 0
-        '
-        'TabFirmware
-        '
-        Me.TabFirmware.Controls.Add(Me.HelpFirmware)
-        Me.TabFirmware.Controls.Add(Me.Firmware19KBS)
-        Me.TabFirmware.Controls.Add(Me.FatboyWarning)
-        Me.TabFirmware.Controls.Add(Me.ShowLog)
-        Me.TabFirmware.Controls.Add(Me.UpdateFirm)
-        Me.TabFirmware.Controls.Add(Me.FirmwareOUT)
-        Me.TabFirmware.Controls.Add(Me.FirmwareList)
-        Me.TabFirmware.Controls.Add(Me.FirmwareBox)
-        Me.TabFirmware.Location = New System.Drawing.Point(4, 22)
-        Me.TabFirmware.Name = "TabFirmware"
-        Me.TabFirmware.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabFirmware.Size = New System.Drawing.Size(784, 504)
-        Me.TabFirmware.TabIndex = 6
-        Me.TabFirmware.Text = "Firmware"
-        Me.TabFirmware.UseVisualStyleBackColor = True
-        '
-        'HelpFirmware
-        '
-        Me.HelpFirmware.Location = New System.Drawing.Point(141, 362)
-        Me.HelpFirmware.Name = "HelpFirmware"
-        Me.HelpFirmware.Size = New System.Drawing.Size(125, 23)
-        Me.HelpFirmware.TabIndex = 0
-        Me.HelpFirmware.Text = "Help Firmware"
-        Me.HelpFirmware.UseVisualStyleBackColor = True
-        '
-        'Firmware19KBS
-        '
-        Me.Firmware19KBS.Location = New System.Drawing.Point(6, 392)
-        Me.Firmware19KBS.Name = "Firmware19KBS"
-        Me.Firmware19KBS.Size = New System.Drawing.Size(170, 20)
-        Me.Firmware19KBS.TabIndex = 1
-        Me.Firmware19KBS.Text = "Firmware19 KBS"
-        Me.Firmware19KBS.UseVisualStyleBackColor = True
-        Me.Firmware19KBS.Visible = False
-        '
-        'FatboyWarning
-        '
-        Me.FatboyWarning.Location = New System.Drawing.Point(6, 418)
-        Me.FatboyWarning.Name = "FatboyWarning"
-        Me.FatboyWarning.Size = New System.Drawing.Size(260, 18)
-        Me.FatboyWarning.TabIndex = 2
-        Me.FatboyWarning.Text = "Firmware warning"
-        '
-        'ShowLog
-        '
-        Me.ShowLog.Location = New System.Drawing.Point(6, 362)
-        Me.ShowLog.Name = "ShowLog"
-        Me.ShowLog.Size = New System.Drawing.Size(125, 23)
-        Me.ShowLog.TabIndex = 3
-        Me.ShowLog.Text = "Show Log"
-        Me.ShowLog.UseVisualStyleBackColor = True
-        '
-        'UpdateFirm
-        '
-        Me.UpdateFirm.Location = New System.Drawing.Point(6, 326)
-        Me.UpdateFirm.Name = "UpdateFirm"
-        Me.UpdateFirm.Size = New System.Drawing.Size(260, 30)
-        Me.UpdateFirm.TabIndex = 4
-        Me.UpdateFirm.Text = "UPDATE FIRMWARE"
-        Me.UpdateFirm.UseVisualStyleBackColor = True
-        '
-        'FirmwareOUT
-        '
-        Me.FirmwareOUT.Location = New System.Drawing.Point(6, 6)
-        Me.FirmwareOUT.Name = "FirmwareOUT"
-        Me.FirmwareOUT.Size = New System.Drawing.Size(300, 18)
-        Me.FirmwareOUT.TabIndex = 5
-        Me.FirmwareOUT.Text = ""
-        '
-        'FirmwareList
-        '
-        Me.FirmwareList.FormattingEnabled = True
-        Me.FirmwareList.Items.AddRange(New Object() {"Click to view instructions", "Click to install V3.20 firmware", "Click to install V3.21 firmware", "Click to install V3.22 firmware", "Click to install V3.24 firmware", "Click to install V3.25 firmware", "Click to install V3.29 firmware", "Click to install V3.30 firmware", "Click to install V3.31 firmware", "Click to install V3.32 firmware", "Click to install V3.33 firmware", "Click to install V3.34 firmware", "Click to install V3.35 firmware", "Click to install V3.36 firmware", "Click to view firmware history"})
-        Me.FirmwareList.FormattingEnabled = True
-        Me.FirmwareList.Location = New System.Drawing.Point(6, 28)
-        Me.FirmwareList.Name = "FirmwareList"
-        Me.FirmwareList.Size = New System.Drawing.Size(260, 290)
-        Me.FirmwareList.TabIndex = 6
-        '
-        'FirmwareBox
-        '
-        Me.FirmwareBox.Multiline = True
-        Me.FirmwareBox.ReadOnly = True
-        Me.FirmwareBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.FirmwareBox.Location = New System.Drawing.Point(272, 28)
-        Me.FirmwareBox.Name = "FirmwareBox"
-        Me.FirmwareBox.Size = New System.Drawing.Size(506, 470)
-        Me.FirmwareBox.TabIndex = 7
+        Me.ChargerTabs.TabIndex = 0
+        '
+        'TabCell
+        '
+        Me.TabCell.Controls.Add(Me.LoadedPresetPanel)
+        Me.TabCell.Controls.Add(Me.CellsMPanel)
+        Me.TabCell.Controls.Add(Me.CellsSPanel)
+        Me.TabCell.Controls.Add(Me.HelpCells)
+        Me.TabCell.Controls.Add(Me.ShowCells)
+        Me.TabCell.Location = New System.Drawing.Point(4, 22)
+        Me.TabCell.Name = "TabCell"
+        Me.TabCell.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabCell.Size = New System.Drawing.Size(784, 504)
+        Me.TabCell.TabIndex = 0
+        Me.TabCell.Text = "Cells"
+        Me.TabCell.UseVisualStyleBackColor = True
+        '
+        'LoadedPresetPanel
+        '
+        Me.LoadedPresetPanel.Controls.Add(Me.CurrentPresetOUTL1)
+        Me.LoadedPresetPanel.Controls.Add(Me.CurrentPresetOUTL2)
+        Me.LoadedPresetPanel.Controls.Add(Me.EditPresetBut)
+        Me.LoadedPresetPanel.Controls.Add(Me.StartStopBut)
+        Me.LoadedPresetPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.LoadedPresetPanel.Location = New System.Drawing.Point(6, 6)
+        Me.LoadedPresetPanel.Name = "LoadedPresetPanel"
+        Me.LoadedPresetPanel.Size = New System.Drawing.Size(770, 56)
+        Me.LoadedPresetPanel.TabIndex = 0
+        '
+        'CurrentPresetOUTL1
+        '
+        Me.CurrentPresetOUTL1.Location = New System.Drawing.Point(4, 4)
+        Me.CurrentPresetOUTL1.Name = "CurrentPresetOUTL1"
+        Me.CurrentPresetOUTL1.Size = New System.Drawing.Size(260, 21)
+        Me.CurrentPresetOUTL1.TabIndex = 0
+        '
+        'CurrentPresetOUTL2
+        '
+        Me.CurrentPresetOUTL2.Location = New System.Drawing.Point(4, 30)
+        Me.CurrentPresetOUTL2.Name = "CurrentPresetOUTL2"
+        Me.CurrentPresetOUTL2.Size = New System.Drawing.Size(260, 20)
+        Me.CurrentPresetOUTL2.TabIndex = 1
+        '
+        'EditPresetBut
+        '
+        Me.EditPresetBut.Location = New System.Drawing.Point(272, 4)
+        Me.EditPresetBut.Name = "EditPresetBut"
+        Me.EditPresetBut.Size = New System.Drawing.Size(110, 23)
+        Me.EditPresetBut.TabIndex = 2
+        Me.EditPresetBut.Text = "Edit Preset"
+        Me.EditPresetBut.UseVisualStyleBackColor = True
+        '
+        'StartStopBut
+        '
+        Me.StartStopBut.Location = New System.Drawing.Point(390, 4)
+        Me.StartStopBut.Name = "StartStopBut"
+        Me.StartStopBut.Size = New System.Drawing.Size(110, 46)
+        Me.StartStopBut.TabIndex = 3
+        Me.StartStopBut.Text = "START"
+        Me.StartStopBut.UseVisualStyleBackColor = True
+        '
+        'CellsMPanel
+        '
+        Me.CellsMPanel.Controls.Add(Me.VoltsMHeader)
+        Me.CellsMPanel.Controls.Add(Me.BypassMHeader)
+        Me.CellsMPanel.Controls.Add(Me.Batt1MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery1MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt2MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery2MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt3MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery3MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt4MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery4MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt5MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery5MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt6MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery6MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt7MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery7MOUT)
+        Me.CellsMPanel.Controls.Add(Me.Batt8MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Battery8MOUT)
+        Me.CellsMPanel.Controls.Add(Me.PackSumMOUT)
+        Me.CellsMPanel.Controls.Add(Me.CurrentMLabel)
+        Me.CellsMPanel.Controls.Add(Me.CurrentMOUT)
+        Me.CellsMPanel.Controls.Add(Me.SetAmpsMOUT)
+        Me.CellsMPanel.Controls.Add(Me.CyclesMOUT)
+        Me.CellsMPanel.Controls.Add(Me.Fuel1MLabel)
+        Me.CellsMPanel.Controls.Add(Me.Fuel1MOUT)
+        Me.CellsMPanel.Controls.Add(Me.AhInMLabel)
+        Me.CellsMPanel.Controls.Add(Me.AhInMOUT)
+        Me.CellsMPanel.Controls.Add(Me.AhOutMLabel)
+        Me.CellsMPanel.Controls.Add(Me.AhOutMOUT)
+        Me.CellsMPanel.Controls.Add(Me.TimerOUT)
+        Me.CellsMPanel.Controls.Add(Me.PowerStatusMOUT)
+        Me.CellsMPanel.Controls.Add(Me.ReducedAmps)
+        Me.CellsMPanel.Controls.Add(Me.ColdWeatherOUT)
+        Me.CellsMPanel.Controls.Add(Me.StartModeOUT)
+        Me.CellsMPanel.Controls.Add(Me.NodeChargingOUT)
+        Me.CellsMPanel.Controls.Add(Me.CellsExpOUT)
+        Me.CellsMPanel.Controls.Add(Me.Label28)
+        Me.CellsMPanel.Controls.Add(Me.Label21)
+        Me.CellsMPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CellsMPanel.Location = New System.Drawing.Point(6, 96)
+        Me.CellsMPanel.Name = "CellsMPanel"
+        Me.CellsMPanel.Size = New System.Drawing.Size(380, 388)
+        Me.CellsMPanel.TabIndex = 1
+        '
+        'VoltsMHeader
+        '
+        Me.VoltsMHeader.Location = New System.Drawing.Point(184, 364)
+        Me.VoltsMHeader.Name = "VoltsMHeader"
+        Me.VoltsMHeader.Size = New System.Drawing.Size(150, 18)
+        Me.VoltsMHeader.TabIndex = 0
+        Me.VoltsMHeader.Text = ""
+        '
+        'BypassMHeader
+        '
+        Me.BypassMHeader.Location = New System.Drawing.Point(4, 204)
+        Me.BypassMHeader.Name = "BypassMHeader"
+        Me.BypassMHeader.Size = New System.Drawing.Size(150, 18)
+        Me.BypassMHeader.TabIndex = 1
+        Me.BypassMHeader.Text = ""
+        '
+        'Batt1MLabel
+        '
+        Me.Batt1MLabel.Location = New System.Drawing.Point(4, 44)
+        Me.Batt1MLabel.Name = "Batt1MLabel"
+        Me.Batt1MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt1MLabel.TabIndex = 2
+        Me.Batt1MLabel.Text = "Batt1 M"
+        '
+        'Battery1MOUT
+        '
+        Me.Battery1MOUT.Location = New System.Drawing.Point(184, 44)
+        Me.Battery1MOUT.Name = "Battery1MOUT"
+        Me.Battery1MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery1MOUT.TabIndex = 3
+        Me.Battery1MOUT.Text = ""
+        '
+        'Batt2MLabel
+        '
+        Me.Batt2MLabel.Location = New System.Drawing.Point(4, 64)
+        Me.Batt2MLabel.Name = "Batt2MLabel"
+        Me.Batt2MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt2MLabel.TabIndex = 4
+        Me.Batt2MLabel.Text = "Batt2 M"
+        '
+        'Battery2MOUT
+        '
+        Me.Battery2MOUT.Location = New System.Drawing.Point(184, 64)
+        Me.Battery2MOUT.Name = "Battery2MOUT"
+        Me.Battery2MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery2MOUT.TabIndex = 5
+        Me.Battery2MOUT.Text = ""
+        '
+        'Batt3MLabel
+        '
+        Me.Batt3MLabel.Location = New System.Drawing.Point(4, 84)
+        Me.Batt3MLabel.Name = "Batt3MLabel"
+        Me.Batt3MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt3MLabel.TabIndex = 6
+        Me.Batt3MLabel.Text = "Batt3 M"
+        '
+        'Battery3MOUT
+        '
+        Me.Battery3MOUT.Location = New System.Drawing.Point(184, 84)
+        Me.Battery3MOUT.Name = "Battery3MOUT"
+        Me.Battery3MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery3MOUT.TabIndex = 7
+        Me.Battery3MOUT.Text = ""
+        '
+        'Batt4MLabel
+        '
+        Me.Batt4MLabel.Location = New System.Drawing.Point(4, 104)
+        Me.Batt4MLabel.Name = "Batt4MLabel"
+        Me.Batt4MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt4MLabel.TabIndex = 8
+        Me.Batt4MLabel.Text = "Batt4 M"
+        '
+        'Battery4MOUT
+        '
+        Me.Battery4MOUT.Location = New System.Drawing.Point(184, 104)
+        Me.Battery4MOUT.Name = "Battery4MOUT"
+        Me.Battery4MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery4MOUT.TabIndex = 9
+        Me.Battery4MOUT.Text = ""
+        '
+        'Batt5MLabel
+        '
+        Me.Batt5MLabel.Location = New System.Drawing.Point(4, 124)
+        Me.Batt5MLabel.Name = "Batt5MLabel"
+        Me.Batt5MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt5MLabel.TabIndex = 10
+        Me.Batt5MLabel.Text = "Batt5 M"
+        '
+        'Battery5MOUT
+        '
+        Me.Battery5MOUT.Location = New System.Drawing.Point(184, 124)
+        Me.Battery5MOUT.Name = "Battery5MOUT"
+        Me.Battery5MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery5MOUT.TabIndex = 11
+        Me.Battery5MOUT.Text = ""
+        '
+        'Batt6MLabel
+        '
+        Me.Batt6MLabel.Location = New System.Drawing.Point(4, 144)
+        Me.Batt6MLabel.Name = "Batt6MLabel"
+        Me.Batt6MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt6MLabel.TabIndex = 12
+        Me.Batt6MLabel.Text = "Batt6 M"
+        '
+        'Battery6MOUT
+        '
+        Me.Battery6MOUT.Location = New System.Drawing.Point(184, 144)
+        Me.Battery6MOUT.Name = "Battery6MOUT"
+        Me.Battery6MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery6MOUT.TabIndex = 13
+        Me.Battery6MOUT.Text = ""
+        '
+        'Batt7MLabel
+        '
+        Me.Batt7MLabel.Location = New System.Drawing.Point(4, 164)
+        Me.Batt7MLabel.Name = "Batt7MLabel"
+        Me.Batt7MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt7MLabel.TabIndex = 14
+        Me.Batt7MLabel.Text = "Batt7 M"
+        '
+        'Battery7MOUT
+        '
+        Me.Battery7MOUT.Location = New System.Drawing.Point(184, 164)
+        Me.Battery7MOUT.Name = "Battery7MOUT"
+        Me.Battery7MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery7MOUT.TabIndex = 15
+        Me.Battery7MOUT.Text = ""
+        '
+        'Batt8MLabel
+        '
+        Me.Batt8MLabel.Location = New System.Drawing.Point(4, 184)
+        Me.Batt8MLabel.Name = "Batt8MLabel"
+        Me.Batt8MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt8MLabel.TabIndex = 16
+        Me.Batt8MLabel.Text = "Batt8 M"
+        '
+        'Battery8MOUT
+        '
+        Me.Battery8MOUT.Location = New System.Drawing.Point(184, 184)
+        Me.Battery8MOUT.Name = "Battery8MOUT"
+        Me.Battery8MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery8MOUT.TabIndex = 17
+        Me.Battery8MOUT.Text = ""
+        '
+        'PackSumMOUT
+        '
+        Me.PackSumMOUT.Location = New System.Drawing.Point(184, 304)
+        Me.PackSumMOUT.Name = "PackSumMOUT"
+        Me.PackSumMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PackSumMOUT.TabIndex = 18
+        Me.PackSumMOUT.Text = ""
+        '
+        'CurrentMLabel
+        '
+        Me.CurrentMLabel.Location = New System.Drawing.Point(184, 224)
+        Me.CurrentMLabel.Name = "CurrentMLabel"
+        Me.CurrentMLabel.Size = New System.Drawing.Size(150, 18)
+        Me.CurrentMLabel.TabIndex = 19
+        Me.CurrentMLabel.Text = "Current M"
+        '
+        'CurrentMOUT
+        '
+        Me.CurrentMOUT.Location = New System.Drawing.Point(4, 244)
+        Me.CurrentMOUT.Name = "CurrentMOUT"
+        Me.CurrentMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.CurrentMOUT.TabIndex = 20
+        Me.CurrentMOUT.Text = ""
+        '
+        'SetAmpsMOUT
+        '
+        Me.SetAmpsMOUT.Location = New System.Drawing.Point(4, 344)
+        Me.SetAmpsMOUT.Name = "SetAmpsMOUT"
+        Me.SetAmpsMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SetAmpsMOUT.TabIndex = 21
+        Me.SetAmpsMOUT.Text = ""
+        '
+        'CyclesMOUT
+        '
+        Me.CyclesMOUT.Location = New System.Drawing.Point(184, 244)
+        Me.CyclesMOUT.Name = "CyclesMOUT"
+        Me.CyclesMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.CyclesMOUT.TabIndex = 22
+        Me.CyclesMOUT.Text = ""
+        '
+        'Fuel1MLabel
+        '
+        Me.Fuel1MLabel.Location = New System.Drawing.Point(4, 264)
+        Me.Fuel1MLabel.Name = "Fuel1MLabel"
+        Me.Fuel1MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Fuel1MLabel.TabIndex = 23
+        Me.Fuel1MLabel.Text = "Fuel1 M"
+        '
+        'Fuel1MOUT
+        '
+        Me.Fuel1MOUT.Location = New System.Drawing.Point(184, 264)
+        Me.Fuel1MOUT.Name = "Fuel1MOUT"
+        Me.Fuel1MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Fuel1MOUT.TabIndex = 24
+        Me.Fuel1MOUT.Text = ""
+        '
+        'AhInMLabel
+        '
+        Me.AhInMLabel.Location = New System.Drawing.Point(4, 4)
+        Me.AhInMLabel.Name = "AhInMLabel"
+        Me.AhInMLabel.Size = New System.Drawing.Size(150, 18)
+        Me.AhInMLabel.TabIndex = 25
+        Me.AhInMLabel.Text = "Ah In M"
+        '
+        'AhInMOUT
+        '
+        Me.AhInMOUT.Location = New System.Drawing.Point(184, 4)
+        Me.AhInMOUT.Name = "AhInMOUT"
+        Me.AhInMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.AhInMOUT.TabIndex = 26
+        Me.AhInMOUT.Text = ""
+        '
+        'AhOutMLabel
+        '
+        Me.AhOutMLabel.Location = New System.Drawing.Point(4, 24)
+        Me.AhOutMLabel.Name = "AhOutMLabel"
+        Me.AhOutMLabel.Size = New System.Drawing.Size(150, 18)
+        Me.AhOutMLabel.TabIndex = 27
+        Me.AhOutMLabel.Text = "Ah Out M"
+        '
+        'AhOutMOUT
+        '
+        Me.AhOutMOUT.Location = New System.Drawing.Point(184, 24)
+        Me.AhOutMOUT.Name = "AhOutMOUT"
+        Me.AhOutMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.AhOutMOUT.TabIndex = 28
+        Me.AhOutMOUT.Text = ""
+        '
+        'TimerOUT
+        '
+        Me.TimerOUT.Location = New System.Drawing.Point(4, 364)
+        Me.TimerOUT.Name = "TimerOUT"
+        Me.TimerOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TimerOUT.TabIndex = 29
+        Me.TimerOUT.Text = ""
+        '
+        'PowerStatusMOUT
+        '
+        Me.PowerStatusMOUT.Location = New System.Drawing.Point(4, 324)
+        Me.PowerStatusMOUT.Name = "PowerStatusMOUT"
+        Me.PowerStatusMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PowerStatusMOUT.TabIndex = 30
+        Me.PowerStatusMOUT.Text = ""
+        '
+        'ReducedAmps
+        '
+        Me.ReducedAmps.Location = New System.Drawing.Point(184, 324)
+        Me.ReducedAmps.Name = "ReducedAmps"
+        Me.ReducedAmps.Size = New System.Drawing.Size(150, 18)
+        Me.ReducedAmps.TabIndex = 31
+        Me.ReducedAmps.Text = "Reduced Amps"
+        '
+        'ColdWeatherOUT
+        '
+        Me.ColdWeatherOUT.Location = New System.Drawing.Point(4, 224)
+        Me.ColdWeatherOUT.Name = "ColdWeatherOUT"
+        Me.ColdWeatherOUT.Size = New System.Drawing.Size(150, 18)
+        Me.ColdWeatherOUT.TabIndex = 32
+        Me.ColdWeatherOUT.Text = ""
+        '
+        'StartModeOUT
+        '
+        Me.StartModeOUT.Location = New System.Drawing.Point(184, 344)
+        Me.StartModeOUT.Name = "StartModeOUT"
+        Me.StartModeOUT.Size = New System.Drawing.Size(150, 18)
+        Me.StartModeOUT.TabIndex = 33
+        Me.StartModeOUT.Text = ""
+        '
+        'NodeChargingOUT
+        '
+        Me.NodeChargingOUT.Location = New System.Drawing.Point(4, 304)
+        Me.NodeChargingOUT.Name = "NodeChargingOUT"
+        Me.NodeChargingOUT.Size = New System.Drawing.Size(150, 18)
+        Me.NodeChargingOUT.TabIndex = 34
+        Me.NodeChargingOUT.Text = ""
+        '
+        'CellsExpOUT
+        '
+        Me.CellsExpOUT.Location = New System.Drawing.Point(184, 204)
+        Me.CellsExpOUT.Name = "CellsExpOUT"
+        Me.CellsExpOUT.Size = New System.Drawing.Size(150, 18)
+        Me.CellsExpOUT.TabIndex = 35
+        Me.CellsExpOUT.Text = ""
+        '
+        'Label28
+        '
+        Me.Label28.Location = New System.Drawing.Point(184, 284)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(150, 18)
+        Me.Label28.TabIndex = 36
+        Me.Label28.Text = "Label28"
+        '
+        'Label21
+        '
+        Me.Label21.Location = New System.Drawing.Point(4, 284)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(150, 18)
+        Me.Label21.TabIndex = 37
+        Me.Label21.Text = "Label21"
+        '
+        'CellsSPanel
+        '
+        Me.CellsSPanel.Controls.Add(Me.CellsSlaveNumBox)
+        Me.CellsSPanel.Controls.Add(Me.VoltsSHeader)
+        Me.CellsSPanel.Controls.Add(Me.BypassSHeader)
+        Me.CellsSPanel.Controls.Add(Me.Batt1SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery1SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt2SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery2SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt3SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery3SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt4SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery4SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt5SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery5SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt6SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery6SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt7SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery7SOUT)
+        Me.CellsSPanel.Controls.Add(Me.Batt8SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Battery8SOUT)
+        Me.CellsSPanel.Controls.Add(Me.PackSumSLabel)
+        Me.CellsSPanel.Controls.Add(Me.PackSumSOUT)
+        Me.CellsSPanel.Controls.Add(Me.CurrentSLabel)
+        Me.CellsSPanel.Controls.Add(Me.CurrentSOUT)
+        Me.CellsSPanel.Controls.Add(Me.SetAmpsSLabel)
+        Me.CellsSPanel.Controls.Add(Me.SetAmpsSOUT)
+        Me.CellsSPanel.Controls.Add(Me.CyclesSLabel)
+        Me.CellsSPanel.Controls.Add(Me.CyclesSOUT)
+        Me.CellsSPanel.Controls.Add(Me.Fuel1SLabel)
+        Me.CellsSPanel.Controls.Add(Me.Fuel1SOUT)
+        Me.CellsSPanel.Controls.Add(Me.AhInSLabel)
+        Me.CellsSPanel.Controls.Add(Me.AhInSOUT)
+        Me.CellsSPanel.Controls.Add(Me.AhOutSLabel)
+        Me.CellsSPanel.Controls.Add(Me.AhOutSOUT)
+        Me.CellsSPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.CellsSPanel.Location = New System.Drawing.Point(392, 96)
+        Me.CellsSPanel.Name = "CellsSPanel"
+        Me.CellsSPanel.Size = New System.Drawing.Size(380, 348)
+        Me.CellsSPanel.TabIndex = 2
+        '
+        'CellsSlaveNumBox
+        '
+        Me.CellsSlaveNumBox.Location = New System.Drawing.Point(184, 204)
+        Me.CellsSlaveNumBox.Name = "CellsSlaveNumBox"
+        Me.CellsSlaveNumBox.Size = New System.Drawing.Size(150, 21)
+        Me.CellsSlaveNumBox.TabIndex = 0
+        '
+        'VoltsSHeader
+        '
+        Me.VoltsSHeader.Location = New System.Drawing.Point(4, 324)
+        Me.VoltsSHeader.Name = "VoltsSHeader"
+        Me.VoltsSHeader.Size = New System.Drawing.Size(150, 18)
+        Me.VoltsSHeader.TabIndex = 1
+        Me.VoltsSHeader.Text = ""
+        '
+        'BypassSHeader
+        '
+        Me.BypassSHeader.Location = New System.Drawing.Point(4, 204)
+        Me.BypassSHeader.Name = "BypassSHeader"
+        Me.BypassSHeader.Size = New System.Drawing.Size(150, 18)
+        Me.BypassSHeader.TabIndex = 2
+        Me.BypassSHeader.Text = ""
+        '
+        'Batt1SLabel
+        '
+        Me.Batt1SLabel.Location = New System.Drawing.Point(4, 44)
+        Me.Batt1SLabel.Name = "Batt1SLabel"
+        Me.Batt1SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt1SLabel.TabIndex = 3
+        Me.Batt1SLabel.Text = "Batt1 S"
+        '
+        'Battery1SOUT
+        '
+        Me.Battery1SOUT.Location = New System.Drawing.Point(184, 44)
+        Me.Battery1SOUT.Name = "Battery1SOUT"
+        Me.Battery1SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery1SOUT.TabIndex = 4
+        Me.Battery1SOUT.Text = ""
+        '
+        'Batt2SLabel
+        '
+        Me.Batt2SLabel.Location = New System.Drawing.Point(4, 64)
+        Me.Batt2SLabel.Name = "Batt2SLabel"
+        Me.Batt2SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt2SLabel.TabIndex = 5
+        Me.Batt2SLabel.Text = "Batt2 S"
+        '
+        'Battery2SOUT
+        '
+        Me.Battery2SOUT.Location = New System.Drawing.Point(184, 64)
+        Me.Battery2SOUT.Name = "Battery2SOUT"
+        Me.Battery2SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery2SOUT.TabIndex = 6
+        Me.Battery2SOUT.Text = ""
+        '
+        'Batt3SLabel
+        '
+        Me.Batt3SLabel.Location = New System.Drawing.Point(4, 84)
+        Me.Batt3SLabel.Name = "Batt3SLabel"
+        Me.Batt3SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt3SLabel.TabIndex = 7
+        Me.Batt3SLabel.Text = "Batt3 S"
+        '
+        'Battery3SOUT
+        '
+        Me.Battery3SOUT.Location = New System.Drawing.Point(184, 84)
+        Me.Battery3SOUT.Name = "Battery3SOUT"
+        Me.Battery3SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery3SOUT.TabIndex = 8
+        Me.Battery3SOUT.Text = ""
+        '
+        'Batt4SLabel
+        '
+        Me.Batt4SLabel.Location = New System.Drawing.Point(4, 104)
+        Me.Batt4SLabel.Name = "Batt4SLabel"
+        Me.Batt4SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt4SLabel.TabIndex = 9
+        Me.Batt4SLabel.Text = "Batt4 S"
+        '
+        'Battery4SOUT
+        '
+        Me.Battery4SOUT.Location = New System.Drawing.Point(184, 104)
+        Me.Battery4SOUT.Name = "Battery4SOUT"
+        Me.Battery4SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery4SOUT.TabIndex = 10
+        Me.Battery4SOUT.Text = ""
+        '
+        'Batt5SLabel
+        '
+        Me.Batt5SLabel.Location = New System.Drawing.Point(4, 124)
+        Me.Batt5SLabel.Name = "Batt5SLabel"
+        Me.Batt5SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt5SLabel.TabIndex = 11
+        Me.Batt5SLabel.Text = "Batt5 S"
+        '
+        'Battery5SOUT
+        '
+        Me.Battery5SOUT.Location = New System.Drawing.Point(184, 124)
+        Me.Battery5SOUT.Name = "Battery5SOUT"
+        Me.Battery5SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery5SOUT.TabIndex = 12
+        Me.Battery5SOUT.Text = ""
+        '
+        'Batt6SLabel
+        '
+        Me.Batt6SLabel.Location = New System.Drawing.Point(4, 144)
+        Me.Batt6SLabel.Name = "Batt6SLabel"
+        Me.Batt6SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt6SLabel.TabIndex = 13
+        Me.Batt6SLabel.Text = "Batt6 S"
+        '
+        'Battery6SOUT
+        '
+        Me.Battery6SOUT.Location = New System.Drawing.Point(184, 144)
+        Me.Battery6SOUT.Name = "Battery6SOUT"
+        Me.Battery6SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery6SOUT.TabIndex = 14
+        Me.Battery6SOUT.Text = ""
+        '
+        'Batt7SLabel
+        '
+        Me.Batt7SLabel.Location = New System.Drawing.Point(4, 164)
+        Me.Batt7SLabel.Name = "Batt7SLabel"
+        Me.Batt7SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt7SLabel.TabIndex = 15
+        Me.Batt7SLabel.Text = "Batt7 S"
+        '
+        'Battery7SOUT
+        '
+        Me.Battery7SOUT.Location = New System.Drawing.Point(184, 164)
+        Me.Battery7SOUT.Name = "Battery7SOUT"
+        Me.Battery7SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery7SOUT.TabIndex = 16
+        Me.Battery7SOUT.Text = ""
+        '
+        'Batt8SLabel
+        '
+        Me.Batt8SLabel.Location = New System.Drawing.Point(4, 184)
+        Me.Batt8SLabel.Name = "Batt8SLabel"
+        Me.Batt8SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Batt8SLabel.TabIndex = 17
+        Me.Batt8SLabel.Text = "Batt8 S"
+        '
+        'Battery8SOUT
+        '
+        Me.Battery8SOUT.Location = New System.Drawing.Point(184, 184)
+        Me.Battery8SOUT.Name = "Battery8SOUT"
+        Me.Battery8SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery8SOUT.TabIndex = 18
+        Me.Battery8SOUT.Text = ""
+        '
+        'PackSumSLabel
+        '
+        Me.PackSumSLabel.Location = New System.Drawing.Point(4, 284)
+        Me.PackSumSLabel.Name = "PackSumSLabel"
+        Me.PackSumSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.PackSumSLabel.TabIndex = 19
+        Me.PackSumSLabel.Text = "Pack Sum S"
+        '
+        'PackSumSOUT
+        '
+        Me.PackSumSOUT.Location = New System.Drawing.Point(184, 284)
+        Me.PackSumSOUT.Name = "PackSumSOUT"
+        Me.PackSumSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PackSumSOUT.TabIndex = 20
+        Me.PackSumSOUT.Text = ""
+        '
+        'CurrentSLabel
+        '
+        Me.CurrentSLabel.Location = New System.Drawing.Point(4, 224)
+        Me.CurrentSLabel.Name = "CurrentSLabel"
+        Me.CurrentSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.CurrentSLabel.TabIndex = 21
+        Me.CurrentSLabel.Text = "Current S"
+        '
+        'CurrentSOUT
+        '
+        Me.CurrentSOUT.Location = New System.Drawing.Point(184, 224)
+        Me.CurrentSOUT.Name = "CurrentSOUT"
+        Me.CurrentSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.CurrentSOUT.TabIndex = 22
+        Me.CurrentSOUT.Text = ""
+        '
+        'SetAmpsSLabel
+        '
+        Me.SetAmpsSLabel.Location = New System.Drawing.Point(4, 304)
+        Me.SetAmpsSLabel.Name = "SetAmpsSLabel"
+        Me.SetAmpsSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.SetAmpsSLabel.TabIndex = 23
+        Me.SetAmpsSLabel.Text = "Set Amps S"
+        '
+        'SetAmpsSOUT
+        '
+        Me.SetAmpsSOUT.Location = New System.Drawing.Point(184, 304)
+        Me.SetAmpsSOUT.Name = "SetAmpsSOUT"
+        Me.SetAmpsSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SetAmpsSOUT.TabIndex = 24
+        Me.SetAmpsSOUT.Text = ""
+        '
+        'CyclesSLabel
+        '
+        Me.CyclesSLabel.Location = New System.Drawing.Point(4, 244)
+        Me.CyclesSLabel.Name = "CyclesSLabel"
+        Me.CyclesSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.CyclesSLabel.TabIndex = 25
+        Me.CyclesSLabel.Text = "Cycles S"
+        '
+        'CyclesSOUT
+        '
+        Me.CyclesSOUT.Location = New System.Drawing.Point(184, 244)
+        Me.CyclesSOUT.Name = "CyclesSOUT"
+        Me.CyclesSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.CyclesSOUT.TabIndex = 26
+        Me.CyclesSOUT.Text = ""
+        '
+        'Fuel1SLabel
+        '
+        Me.Fuel1SLabel.Location = New System.Drawing.Point(4, 264)
+        Me.Fuel1SLabel.Name = "Fuel1SLabel"
+        Me.Fuel1SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.Fuel1SLabel.TabIndex = 27
+        Me.Fuel1SLabel.Text = "Fuel1 S"
+        '
+        'Fuel1SOUT
+        '
+        Me.Fuel1SOUT.Location = New System.Drawing.Point(184, 264)
+        Me.Fuel1SOUT.Name = "Fuel1SOUT"
+        Me.Fuel1SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Fuel1SOUT.TabIndex = 28
+        Me.Fuel1SOUT.Text = ""
+        '
+        'AhInSLabel
+        '
+        Me.AhInSLabel.Location = New System.Drawing.Point(4, 4)
+        Me.AhInSLabel.Name = "AhInSLabel"
+        Me.AhInSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.AhInSLabel.TabIndex = 29
+        Me.AhInSLabel.Text = "Ah In S"
+        '
+        'AhInSOUT
+        '
+        Me.AhInSOUT.Location = New System.Drawing.Point(184, 4)
+        Me.AhInSOUT.Name = "AhInSOUT"
+        Me.AhInSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.AhInSOUT.TabIndex = 30
+        Me.AhInSOUT.Text = ""
+        '
+        'AhOutSLabel
+        '
+        Me.AhOutSLabel.Location = New System.Drawing.Point(4, 24)
+        Me.AhOutSLabel.Name = "AhOutSLabel"
+        Me.AhOutSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.AhOutSLabel.TabIndex = 31
+        Me.AhOutSLabel.Text = "Ah Out S"
+        '
+        'AhOutSOUT
+        '
+        Me.AhOutSOUT.Location = New System.Drawing.Point(184, 24)
+        Me.AhOutSOUT.Name = "AhOutSOUT"
+        Me.AhOutSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.AhOutSOUT.TabIndex = 32
+        Me.AhOutSOUT.Text = ""
+        '
+        'HelpCells
+        '
+        Me.HelpCells.Location = New System.Drawing.Point(6, 68)
+        Me.HelpCells.Name = "HelpCells"
+        Me.HelpCells.Size = New System.Drawing.Size(110, 23)
+        Me.HelpCells.TabIndex = 3
+        Me.HelpCells.Text = "Help Cells"
+        Me.HelpCells.UseVisualStyleBackColor = True
+        '
+        'ShowCells
+        '
+        Me.ShowCells.Location = New System.Drawing.Point(130, 68)
+        Me.ShowCells.Name = "ShowCells"
+        Me.ShowCells.Size = New System.Drawing.Size(170, 20)
+        Me.ShowCells.TabIndex = 4
+        Me.ShowCells.Text = "Show Cells"
+        Me.ShowCells.UseVisualStyleBackColor = True
+        '
+        'TabIR
+        '
+        Me.TabIR.Controls.Add(Me.IRMPanel)
+        Me.TabIR.Controls.Add(Me.IRSPanel)
+        Me.TabIR.Controls.Add(Me.HelpIR)
+        Me.TabIR.Controls.Add(Me.mOhmBox)
+        Me.TabIR.Controls.Add(Me.TextBox3)
+        Me.TabIR.Controls.Add(Me.VROffsetLabel)
+        Me.TabIR.Controls.Add(Me.VROffsetOUT)
+        Me.TabIR.Location = New System.Drawing.Point(4, 22)
+        Me.TabIR.Name = "TabIR"
+        Me.TabIR.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabIR.Size = New System.Drawing.Size(784, 504)
+        Me.TabIR.TabIndex = 1
+        Me.TabIR.Text = "IR"
+        Me.TabIR.UseVisualStyleBackColor = True
+        '
+        'IRMPanel
+        '
+        Me.IRMPanel.Controls.Add(Me.mOhm1MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm1MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm2MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm2MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm3MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm3MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm4MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm4MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm5MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm5MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm6MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm6MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm7MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm7MOUT)
+        Me.IRMPanel.Controls.Add(Me.mOhm8MLabel)
+        Me.IRMPanel.Controls.Add(Me.mOhm8MOUT)
+        Me.IRMPanel.Controls.Add(Me.IRExpOUT)
+        Me.IRMPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.IRMPanel.Location = New System.Drawing.Point(6, 62)
+        Me.IRMPanel.Name = "IRMPanel"
+        Me.IRMPanel.Size = New System.Drawing.Size(380, 188)
+        Me.IRMPanel.TabIndex = 0
+        '
+        'mOhm1MLabel
+        '
+        Me.mOhm1MLabel.Location = New System.Drawing.Point(184, 4)
+        Me.mOhm1MLabel.Name = "mOhm1MLabel"
+        Me.mOhm1MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm1MLabel.TabIndex = 0
+        Me.mOhm1MLabel.Text = "m Ohm1 M"
+        '
+        'mOhm1MOUT
+        '
+        Me.mOhm1MOUT.Location = New System.Drawing.Point(4, 24)
+        Me.mOhm1MOUT.Name = "mOhm1MOUT"
+        Me.mOhm1MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm1MOUT.TabIndex = 1
+        Me.mOhm1MOUT.Text = ""
+        '
+        'mOhm2MLabel
+        '
+        Me.mOhm2MLabel.Location = New System.Drawing.Point(184, 24)
+        Me.mOhm2MLabel.Name = "mOhm2MLabel"
+        Me.mOhm2MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm2MLabel.TabIndex = 2
+        Me.mOhm2MLabel.Text = "m Ohm2 M"
+        '
+        'mOhm2MOUT
+        '
+        Me.mOhm2MOUT.Location = New System.Drawing.Point(4, 44)
+        Me.mOhm2MOUT.Name = "mOhm2MOUT"
+        Me.mOhm2MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm2MOUT.TabIndex = 3
+        Me.mOhm2MOUT.Text = ""
+        '
+        'mOhm3MLabel
+        '
+        Me.mOhm3MLabel.Location = New System.Drawing.Point(184, 44)
+        Me.mOhm3MLabel.Name = "mOhm3MLabel"
+        Me.mOhm3MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm3MLabel.TabIndex = 4
+        Me.mOhm3MLabel.Text = "m Ohm3 M"
+        '
+        'mOhm3MOUT
+        '
+        Me.mOhm3MOUT.Location = New System.Drawing.Point(4, 64)
+        Me.mOhm3MOUT.Name = "mOhm3MOUT"
+        Me.mOhm3MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm3MOUT.TabIndex = 5
+        Me.mOhm3MOUT.Text = ""
+        '
+        'mOhm4MLabel
+        '
+        Me.mOhm4MLabel.Location = New System.Drawing.Point(184, 64)
+        Me.mOhm4MLabel.Name = "mOhm4MLabel"
+        Me.mOhm4MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm4MLabel.TabIndex = 6
+        Me.mOhm4MLabel.Text = "m Ohm4 M"
+        '
+        'mOhm4MOUT
+        '
+        Me.mOhm4MOUT.Location = New System.Drawing.Point(4, 84)
+        Me.mOhm4MOUT.Name = "mOhm4MOUT"
+        Me.mOhm4MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm4MOUT.TabIndex = 7
+        Me.mOhm4MOUT.Text = ""
+        '
+        'mOhm5MLabel
+        '
+        Me.mOhm5MLabel.Location = New System.Drawing.Point(184, 84)
+        Me.mOhm5MLabel.Name = "mOhm5MLabel"
+        Me.mOhm5MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm5MLabel.TabIndex = 8
+        Me.mOhm5MLabel.Text = "m Ohm5 M"
+        '
+        'mOhm5MOUT
+        '
+        Me.mOhm5MOUT.Location = New System.Drawing.Point(4, 104)
+        Me.mOhm5MOUT.Name = "mOhm5MOUT"
+        Me.mOhm5MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm5MOUT.TabIndex = 9
+        Me.mOhm5MOUT.Text = ""
+        '
+        'mOhm6MLabel
+        '
+        Me.mOhm6MLabel.Location = New System.Drawing.Point(184, 104)
+        Me.mOhm6MLabel.Name = "mOhm6MLabel"
+        Me.mOhm6MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm6MLabel.TabIndex = 10
+        Me.mOhm6MLabel.Text = "m Ohm6 M"
+        '
+        'mOhm6MOUT
+        '
+        Me.mOhm6MOUT.Location = New System.Drawing.Point(4, 124)
+        Me.mOhm6MOUT.Name = "mOhm6MOUT"
+        Me.mOhm6MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm6MOUT.TabIndex = 11
+        Me.mOhm6MOUT.Text = ""
+        '
+        'mOhm7MLabel
+        '
+        Me.mOhm7MLabel.Location = New System.Drawing.Point(184, 124)
+        Me.mOhm7MLabel.Name = "mOhm7MLabel"
+        Me.mOhm7MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm7MLabel.TabIndex = 12
+        Me.mOhm7MLabel.Text = "m Ohm7 M"
+        '
+        'mOhm7MOUT
+        '
+        Me.mOhm7MOUT.Location = New System.Drawing.Point(4, 144)
+        Me.mOhm7MOUT.Name = "mOhm7MOUT"
+        Me.mOhm7MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm7MOUT.TabIndex = 13
+        Me.mOhm7MOUT.Text = ""
+        '
+        'mOhm8MLabel
+        '
+        Me.mOhm8MLabel.Location = New System.Drawing.Point(184, 144)
+        Me.mOhm8MLabel.Name = "mOhm8MLabel"
+        Me.mOhm8MLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm8MLabel.TabIndex = 14
+        Me.mOhm8MLabel.Text = "m Ohm8 M"
+        '
+        'mOhm8MOUT
+        '
+        Me.mOhm8MOUT.Location = New System.Drawing.Point(4, 164)
+        Me.mOhm8MOUT.Name = "mOhm8MOUT"
+        Me.mOhm8MOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm8MOUT.TabIndex = 15
+        Me.mOhm8MOUT.Text = ""
+        '
+        'IRExpOUT
+        '
+        Me.IRExpOUT.Location = New System.Drawing.Point(4, 4)
+        Me.IRExpOUT.Name = "IRExpOUT"
+        Me.IRExpOUT.Size = New System.Drawing.Size(150, 18)
+        Me.IRExpOUT.TabIndex = 16
+        Me.IRExpOUT.Text = ""
+        '
+        'IRSPanel
+        '
+        Me.IRSPanel.Controls.Add(Me.IRSlaveNumBox)
+        Me.IRSPanel.Controls.Add(Me.mOhm1SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm1SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm2SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm2SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm3SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm3SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm4SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm4SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm5SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm5SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm6SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm6SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm7SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm7SOUT)
+        Me.IRSPanel.Controls.Add(Me.mOhm8SLabel)
+        Me.IRSPanel.Controls.Add(Me.mOhm8SOUT)
+        Me.IRSPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.IRSPanel.Location = New System.Drawing.Point(392, 62)
+        Me.IRSPanel.Name = "IRSPanel"
+        Me.IRSPanel.Size = New System.Drawing.Size(380, 188)
+        Me.IRSPanel.TabIndex = 1
+        '
+        'IRSlaveNumBox
+        '
+        Me.IRSlaveNumBox.Location = New System.Drawing.Point(4, 4)
+        Me.IRSlaveNumBox.Name = "IRSlaveNumBox"
+        Me.IRSlaveNumBox.Size = New System.Drawing.Size(150, 21)
+        Me.IRSlaveNumBox.TabIndex = 0
+        '
+        'mOhm1SLabel
+        '
+        Me.mOhm1SLabel.Location = New System.Drawing.Point(184, 4)
+        Me.mOhm1SLabel.Name = "mOhm1SLabel"
+        Me.mOhm1SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm1SLabel.TabIndex = 1
+        Me.mOhm1SLabel.Text = "m Ohm1 S"
+        '
+        'mOhm1SOUT
+        '
+        Me.mOhm1SOUT.Location = New System.Drawing.Point(4, 24)
+        Me.mOhm1SOUT.Name = "mOhm1SOUT"
+        Me.mOhm1SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm1SOUT.TabIndex = 2
+        Me.mOhm1SOUT.Text = ""
+        '
+        'mOhm2SLabel
+        '
+        Me.mOhm2SLabel.Location = New System.Drawing.Point(184, 24)
+        Me.mOhm2SLabel.Name = "mOhm2SLabel"
+        Me.mOhm2SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm2SLabel.TabIndex = 3
+        Me.mOhm2SLabel.Text = "m Ohm2 S"
+        '
+        'mOhm2SOUT
+        '
+        Me.mOhm2SOUT.Location = New System.Drawing.Point(4, 44)
+        Me.mOhm2SOUT.Name = "mOhm2SOUT"
+        Me.mOhm2SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm2SOUT.TabIndex = 4
+        Me.mOhm2SOUT.Text = ""
+        '
+        'mOhm3SLabel
+        '
+        Me.mOhm3SLabel.Location = New System.Drawing.Point(184, 44)
+        Me.mOhm3SLabel.Name = "mOhm3SLabel"
+        Me.mOhm3SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm3SLabel.TabIndex = 5
+        Me.mOhm3SLabel.Text = "m Ohm3 S"
+        '
+        'mOhm3SOUT
+        '
+        Me.mOhm3SOUT.Location = New System.Drawing.Point(4, 64)
+        Me.mOhm3SOUT.Name = "mOhm3SOUT"
+        Me.mOhm3SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm3SOUT.TabIndex = 6
+        Me.mOhm3SOUT.Text = ""
+        '
+        'mOhm4SLabel
+        '
+        Me.mOhm4SLabel.Location = New System.Drawing.Point(184, 64)
+        Me.mOhm4SLabel.Name = "mOhm4SLabel"
+        Me.mOhm4SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm4SLabel.TabIndex = 7
+        Me.mOhm4SLabel.Text = "m Ohm4 S"
+        '
+        'mOhm4SOUT
+        '
+        Me.mOhm4SOUT.Location = New System.Drawing.Point(4, 84)
+        Me.mOhm4SOUT.Name = "mOhm4SOUT"
+        Me.mOhm4SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm4SOUT.TabIndex = 8
+        Me.mOhm4SOUT.Text = ""
+        '
+        'mOhm5SLabel
+        '
+        Me.mOhm5SLabel.Location = New System.Drawing.Point(184, 84)
+        Me.mOhm5SLabel.Name = "mOhm5SLabel"
+        Me.mOhm5SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm5SLabel.TabIndex = 9
+        Me.mOhm5SLabel.Text = "m Ohm5 S"
+        '
+        'mOhm5SOUT
+        '
+        Me.mOhm5SOUT.Location = New System.Drawing.Point(4, 104)
+        Me.mOhm5SOUT.Name = "mOhm5SOUT"
+        Me.mOhm5SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm5SOUT.TabIndex = 10
+        Me.mOhm5SOUT.Text = ""
+        '
+        'mOhm6SLabel
+        '
+        Me.mOhm6SLabel.Location = New System.Drawing.Point(184, 104)
+        Me.mOhm6SLabel.Name = "mOhm6SLabel"
+        Me.mOhm6SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm6SLabel.TabIndex = 11
+        Me.mOhm6SLabel.Text = "m Ohm6 S"
+        '
+        'mOhm6SOUT
+        '
+        Me.mOhm6SOUT.Location = New System.Drawing.Point(4, 124)
+        Me.mOhm6SOUT.Name = "mOhm6SOUT"
+        Me.mOhm6SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm6SOUT.TabIndex = 12
+        Me.mOhm6SOUT.Text = ""
+        '
+        'mOhm7SLabel
+        '
+        Me.mOhm7SLabel.Location = New System.Drawing.Point(184, 124)
+        Me.mOhm7SLabel.Name = "mOhm7SLabel"
+        Me.mOhm7SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm7SLabel.TabIndex = 13
+        Me.mOhm7SLabel.Text = "m Ohm7 S"
+        '
+        'mOhm7SOUT
+        '
+        Me.mOhm7SOUT.Location = New System.Drawing.Point(4, 144)
+        Me.mOhm7SOUT.Name = "mOhm7SOUT"
+        Me.mOhm7SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm7SOUT.TabIndex = 14
+        Me.mOhm7SOUT.Text = ""
+        '
+        'mOhm8SLabel
+        '
+        Me.mOhm8SLabel.Location = New System.Drawing.Point(184, 144)
+        Me.mOhm8SLabel.Name = "mOhm8SLabel"
+        Me.mOhm8SLabel.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm8SLabel.TabIndex = 15
+        Me.mOhm8SLabel.Text = "m Ohm8 S"
+        '
+        'mOhm8SOUT
+        '
+        Me.mOhm8SOUT.Location = New System.Drawing.Point(4, 164)
+        Me.mOhm8SOUT.Name = "mOhm8SOUT"
+        Me.mOhm8SOUT.Size = New System.Drawing.Size(150, 18)
+        Me.mOhm8SOUT.TabIndex = 16
+        Me.mOhm8SOUT.Text = ""
+        '
+        'HelpIR
+        '
+        Me.HelpIR.Location = New System.Drawing.Point(6, 6)
+        Me.HelpIR.Name = "HelpIR"
+        Me.HelpIR.Size = New System.Drawing.Size(110, 23)
+        Me.HelpIR.TabIndex = 2
+        Me.HelpIR.Text = "Help IR"
+        Me.HelpIR.UseVisualStyleBackColor = True
+        '
+        'mOhmBox
+        '
+        Me.mOhmBox.ReadOnly = True
+        Me.mOhmBox.Location = New System.Drawing.Point(6, 34)
+        Me.mOhmBox.Name = "mOhmBox"
+        Me.mOhmBox.Size = New System.Drawing.Size(770, 20)
+        Me.mOhmBox.TabIndex = 3
+        '
+        'TextBox3
+        '
+        Me.TextBox3.ReadOnly = True
+        Me.TextBox3.Location = New System.Drawing.Point(6, 440)
+        Me.TextBox3.Name = "TextBox3"
+        Me.TextBox3.Size = New System.Drawing.Size(770, 20)
+        Me.TextBox3.TabIndex = 4
+        '
+        'VROffsetLabel
+        '
+        Me.VROffsetLabel.Location = New System.Drawing.Point(130, 8)
+        Me.VROffsetLabel.Name = "VROffsetLabel"
+        Me.VROffsetLabel.Size = New System.Drawing.Size(150, 18)
+        Me.VROffsetLabel.TabIndex = 5
+        Me.VROffsetLabel.Text = "VR Offset"
+        '
+        'VROffsetOUT
+        '
+        Me.VROffsetOUT.Location = New System.Drawing.Point(286, 8)
+        Me.VROffsetOUT.Name = "VROffsetOUT"
+        Me.VROffsetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.VROffsetOUT.TabIndex = 6
+        Me.VROffsetOUT.Text = ""
         '
         'TabSupply
         '
-        Me.TabSupply.Controls.Add(Me.SupplySPanel)
         Me.TabSupply.Controls.Add(Me.SupplyMPanel)
+        Me.TabSupply.Controls.Add(Me.SupplySPanel)
         Me.TabSupply.Controls.Add(Me.HelpSupply)
         Me.TabSupply.Location = New System.Drawing.Point(4, 22)
         Me.TabSupply.Name = "TabSupply"
         Me.TabSupply.Padding = New System.Windows.Forms.Padding(3)
         Me.TabSupply.Size = New System.Drawing.Size(784, 504)
-        Me.TabSupply.TabIndex = 7
+        Me.TabSupply.TabIndex = 2
         Me.TabSupply.Text = "Supply"
         Me.TabSupply.UseVisualStyleBackColor = True
         '
-        'SupplySPanel
-        '
-        Me.SupplySPanel.Controls.Add(Me.RegenDschFailedSOUT)
-        Me.SupplySPanel.Controls.Add(Me.SupplySLabel)
-        Me.SupplySPanel.Controls.Add(Me.SupplySOUT)
-        Me.SupplySPanel.Controls.Add(Me.SupplyWattsSLabel)
-        Me.SupplySPanel.Controls.Add(Me.PowerStatusSOUT)
-        Me.SupplySPanel.Controls.Add(Me.WattsSOUT)
-        Me.SupplySPanel.Controls.Add(Me.PowerStatusSLabel)
-        Me.SupplySPanel.Controls.Add(Me.SupplySlaveNumBox)
-        Me.SupplySPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.SupplySPanel.Location = New System.Drawing.Point(392, 36)
-        Me.SupplySPanel.Name = "SupplySPanel"
-        Me.SupplySPanel.Size = New System.Drawing.Size(380, 104)
-        Me.SupplySPanel.TabIndex = 0
-        '
-        'RegenDschFailedSOUT
-        '
-        Me.RegenDschFailedSOUT.Location = New System.Drawing.Point(4, 28)
-        Me.RegenDschFailedSOUT.Name = "RegenDschFailedSOUT"
-        Me.RegenDschFailedSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.RegenDschFailedSOUT.TabIndex = 0
-        Me.RegenDschFailedSOUT.Text = ""
-        '
-        'SupplySLabel
-        '
-        Me.SupplySLabel.Location = New System.Drawing.Point(184, 28)
-        Me.SupplySLabel.Name = "SupplySLabel"
-        Me.SupplySLabel.Size = New System.Drawing.Size(150, 18)
-        Me.SupplySLabel.TabIndex = 1
-        Me.SupplySLabel.Text = "Supply S"
-        '
-        'SupplySOUT
-        '
-        Me.SupplySOUT.Location = New System.Drawing.Point(4, 52)
-        Me.SupplySOUT.Name = "SupplySOUT"
-        Me.SupplySOUT.Size = New System.Drawing.Size(150, 18)
-        Me.SupplySOUT.TabIndex = 2
-        Me.SupplySOUT.Text = ""
-        '
-        'SupplyWattsSLabel
-        '
-        Me.SupplyWattsSLabel.Location = New System.Drawing.Point(4, 76)
-        Me.SupplyWattsSLabel.Name = "SupplyWattsSLabel"
-        Me.SupplyWattsSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.SupplyWattsSLabel.TabIndex = 3
-        Me.SupplyWattsSLabel.Text = "Supply Watts S"
-        '
-        'PowerStatusSOUT
-        '
-        Me.PowerStatusSOUT.Location = New System.Drawing.Point(184, 4)
-        Me.PowerStatusSOUT.Name = "PowerStatusSOUT"
-        Me.PowerStatusSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.PowerStatusSOUT.TabIndex = 4
-        Me.PowerStatusSOUT.Text = ""
-        '
-        'WattsSOUT
-        '
-        Me.WattsSOUT.Location = New System.Drawing.Point(184, 76)
-        Me.WattsSOUT.Name = "WattsSOUT"
-        Me.WattsSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.WattsSOUT.TabIndex = 5
-        Me.WattsSOUT.Text = ""
-        '
-        'PowerStatusSLabel
-        '
-        Me.PowerStatusSLabel.Location = New System.Drawing.Point(4, 4)
-        Me.PowerStatusSLabel.Name = "PowerStatusSLabel"
-        Me.PowerStatusSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.PowerStatusSLabel.TabIndex = 6
-        Me.PowerStatusSLabel.Text = "Power Status S"
-        '
-        'SupplySlaveNumBox
-        '
-        Me.SupplySlaveNumBox.Location = New System.Drawing.Point(184, 52)
-        Me.SupplySlaveNumBox.Name = "SupplySlaveNumBox"
-        Me.SupplySlaveNumBox.Size = New System.Drawing.Size(150, 21)
-        Me.SupplySlaveNumBox.TabIndex = 7
-        '
         'SupplyMPanel
         '
-        Me.SupplyMPanel.Controls.Add(Me.RegenDschFailedMOUT)
-        Me.SupplyMPanel.Controls.Add(Me.SupplyExpOUT)
-        Me.SupplyMPanel.Controls.Add(Me.WattsMOUT)
-        Me.SupplyMPanel.Controls.Add(Me.SupplyWattsMLabel)
-        Me.SupplyMPanel.Controls.Add(Me.Label19)
-        Me.SupplyMPanel.Controls.Add(Me.SupplyMOUT)
         Me.SupplyMPanel.Controls.Add(Me.Label8)
+        Me.SupplyMPanel.Controls.Add(Me.SupplyMOUT)
+        Me.SupplyMPanel.Controls.Add(Me.SupplyWattsMLabel)
+        Me.SupplyMPanel.Controls.Add(Me.WattsMOUT)
+        Me.SupplyMPanel.Controls.Add(Me.Label19)
+        Me.SupplyMPanel.Controls.Add(Me.SupplyExpOUT)
+        Me.SupplyMPanel.Controls.Add(Me.RegenDschFailedMOUT)
         Me.SupplyMPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.SupplyMPanel.Location = New System.Drawing.Point(6, 36)
         Me.SupplyMPanel.Name = "SupplyMPanel"
-        Me.SupplyMPanel.Size = New System.Drawing.Size(380, 104)
-        Me.SupplyMPanel.TabIndex = 1
+        Me.SupplyMPanel.Size = New System.Drawing.Size(380, 88)
+        Me.SupplyMPanel.TabIndex = 0
         '
-        'RegenDschFailedMOUT
+        'Label8
         '
-        Me.RegenDschFailedMOUT.Location = New System.Drawing.Point(4, 28)
-        Me.RegenDschFailedMOUT.Name = "RegenDschFailedMOUT"
-        Me.RegenDschFailedMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.RegenDschFailedMOUT.TabIndex = 0
-        Me.RegenDschFailedMOUT.Text = ""
+        Me.Label8.Location = New System.Drawing.Point(184, 4)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(150, 18)
+        Me.Label8.TabIndex = 0
+        Me.Label8.Text = "Label8"
         '
-        'SupplyExpOUT
+        'SupplyMOUT
         '
-        Me.SupplyExpOUT.Location = New System.Drawing.Point(184, 28)
-        Me.SupplyExpOUT.Name = "SupplyExpOUT"
-        Me.SupplyExpOUT.Size = New System.Drawing.Size(150, 18)
-        Me.SupplyExpOUT.TabIndex = 1
-        Me.SupplyExpOUT.Text = ""
-        '
-        'WattsMOUT
-        '
-        Me.WattsMOUT.Location = New System.Drawing.Point(4, 76)
-        Me.WattsMOUT.Name = "WattsMOUT"
-        Me.WattsMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.WattsMOUT.TabIndex = 2
-        Me.WattsMOUT.Text = ""
+        Me.SupplyMOUT.Location = New System.Drawing.Point(4, 44)
+        Me.SupplyMOUT.Name = "SupplyMOUT"
+        Me.SupplyMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SupplyMOUT.TabIndex = 1
+        Me.SupplyMOUT.Text = ""
         '
         'SupplyWattsMLabel
         '
-        Me.SupplyWattsMLabel.Location = New System.Drawing.Point(184, 52)
+        Me.SupplyWattsMLabel.Location = New System.Drawing.Point(184, 44)
         Me.SupplyWattsMLabel.Name = "SupplyWattsMLabel"
         Me.SupplyWattsMLabel.Size = New System.Drawing.Size(150, 18)
-        Me.SupplyWattsMLabel.TabIndex = 3
+        Me.SupplyWattsMLabel.TabIndex = 2
         Me.SupplyWattsMLabel.Text = "Supply Watts M"
+        '
+        'WattsMOUT
+        '
+        Me.WattsMOUT.Location = New System.Drawing.Point(4, 64)
+        Me.WattsMOUT.Name = "WattsMOUT"
+        Me.WattsMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.WattsMOUT.TabIndex = 3
+        Me.WattsMOUT.Text = ""
         '
         'Label19
         '
@@ -2519,21 +3098,100 @@ Partial Class MainForm
         Me.Label19.TabIndex = 4
         Me.Label19.Text = "Label19"
         '
-        'SupplyMOUT
+        'SupplyExpOUT
         '
-        Me.SupplyMOUT.Location = New System.Drawing.Point(4, 52)
-        Me.SupplyMOUT.Name = "SupplyMOUT"
-        Me.SupplyMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.SupplyMOUT.TabIndex = 5
-        Me.SupplyMOUT.Text = ""
+        Me.SupplyExpOUT.Location = New System.Drawing.Point(184, 24)
+        Me.SupplyExpOUT.Name = "SupplyExpOUT"
+        Me.SupplyExpOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SupplyExpOUT.TabIndex = 5
+        Me.SupplyExpOUT.Text = ""
         '
-        'Label8
+        'RegenDschFailedMOUT
         '
-        Me.Label8.Location = New System.Drawing.Point(184, 4)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(150, 18)
-        Me.Label8.TabIndex = 6
-        Me.Label8.Text = "Label8"
+        Me.RegenDschFailedMOUT.Location = New System.Drawing.Point(4, 24)
+        Me.RegenDschFailedMOUT.Name = "RegenDschFailedMOUT"
+        Me.RegenDschFailedMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.RegenDschFailedMOUT.TabIndex = 6
+        Me.RegenDschFailedMOUT.Text = ""
+        '
+        'SupplySPanel
+        '
+        Me.SupplySPanel.Controls.Add(Me.SupplySlaveNumBox)
+        Me.SupplySPanel.Controls.Add(Me.SupplySLabel)
+        Me.SupplySPanel.Controls.Add(Me.SupplySOUT)
+        Me.SupplySPanel.Controls.Add(Me.SupplyWattsSLabel)
+        Me.SupplySPanel.Controls.Add(Me.WattsSOUT)
+        Me.SupplySPanel.Controls.Add(Me.PowerStatusSLabel)
+        Me.SupplySPanel.Controls.Add(Me.PowerStatusSOUT)
+        Me.SupplySPanel.Controls.Add(Me.RegenDschFailedSOUT)
+        Me.SupplySPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.SupplySPanel.Location = New System.Drawing.Point(392, 36)
+        Me.SupplySPanel.Name = "SupplySPanel"
+        Me.SupplySPanel.Size = New System.Drawing.Size(380, 88)
+        Me.SupplySPanel.TabIndex = 1
+        '
+        'SupplySlaveNumBox
+        '
+        Me.SupplySlaveNumBox.Location = New System.Drawing.Point(184, 44)
+        Me.SupplySlaveNumBox.Name = "SupplySlaveNumBox"
+        Me.SupplySlaveNumBox.Size = New System.Drawing.Size(150, 21)
+        Me.SupplySlaveNumBox.TabIndex = 0
+        '
+        'SupplySLabel
+        '
+        Me.SupplySLabel.Location = New System.Drawing.Point(184, 24)
+        Me.SupplySLabel.Name = "SupplySLabel"
+        Me.SupplySLabel.Size = New System.Drawing.Size(150, 18)
+        Me.SupplySLabel.TabIndex = 1
+        Me.SupplySLabel.Text = "Supply S"
+        '
+        'SupplySOUT
+        '
+        Me.SupplySOUT.Location = New System.Drawing.Point(4, 44)
+        Me.SupplySOUT.Name = "SupplySOUT"
+        Me.SupplySOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SupplySOUT.TabIndex = 2
+        Me.SupplySOUT.Text = ""
+        '
+        'SupplyWattsSLabel
+        '
+        Me.SupplyWattsSLabel.Location = New System.Drawing.Point(4, 64)
+        Me.SupplyWattsSLabel.Name = "SupplyWattsSLabel"
+        Me.SupplyWattsSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.SupplyWattsSLabel.TabIndex = 3
+        Me.SupplyWattsSLabel.Text = "Supply Watts S"
+        '
+        'WattsSOUT
+        '
+        Me.WattsSOUT.Location = New System.Drawing.Point(184, 64)
+        Me.WattsSOUT.Name = "WattsSOUT"
+        Me.WattsSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.WattsSOUT.TabIndex = 4
+        Me.WattsSOUT.Text = ""
+        '
+        'PowerStatusSLabel
+        '
+        Me.PowerStatusSLabel.Location = New System.Drawing.Point(4, 4)
+        Me.PowerStatusSLabel.Name = "PowerStatusSLabel"
+        Me.PowerStatusSLabel.Size = New System.Drawing.Size(150, 18)
+        Me.PowerStatusSLabel.TabIndex = 5
+        Me.PowerStatusSLabel.Text = "Power Status S"
+        '
+        'PowerStatusSOUT
+        '
+        Me.PowerStatusSOUT.Location = New System.Drawing.Point(184, 4)
+        Me.PowerStatusSOUT.Name = "PowerStatusSOUT"
+        Me.PowerStatusSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PowerStatusSOUT.TabIndex = 6
+        Me.PowerStatusSOUT.Text = ""
+        '
+        'RegenDschFailedSOUT
+        '
+        Me.RegenDschFailedSOUT.Location = New System.Drawing.Point(4, 24)
+        Me.RegenDschFailedSOUT.Name = "RegenDschFailedSOUT"
+        Me.RegenDschFailedSOUT.Size = New System.Drawing.Size(150, 18)
+        Me.RegenDschFailedSOUT.TabIndex = 7
+        Me.RegenDschFailedSOUT.Text = ""
         '
         'HelpSupply
         '
@@ -2546,2279 +3204,19 @@ Partial Class MainForm
         '
         'TabPresets
         '
-        Me.TabPresets.Controls.Add(Me.VerifyChecksums)
-        Me.TabPresets.Controls.Add(Me.AdvancedProperties)
-        Me.TabPresets.Controls.Add(Me.UpdateLibrary)
-        Me.TabPresets.Controls.Add(Me.PresetTabs)
-        Me.TabPresets.Controls.Add(Me.HelpPresets)
         Me.TabPresets.Controls.Add(Me.PresetsPanel)
+        Me.TabPresets.Controls.Add(Me.PresetTabs)
+        Me.TabPresets.Controls.Add(Me.AdvancedProperties)
+        Me.TabPresets.Controls.Add(Me.HelpPresets)
+        Me.TabPresets.Controls.Add(Me.UpdateLibrary)
+        Me.TabPresets.Controls.Add(Me.VerifyChecksums)
         Me.TabPresets.Location = New System.Drawing.Point(4, 22)
         Me.TabPresets.Name = "TabPresets"
         Me.TabPresets.Padding = New System.Windows.Forms.Padding(3)
         Me.TabPresets.Size = New System.Drawing.Size(784, 504)
-        Me.TabPresets.TabIndex = 8
+        Me.TabPresets.TabIndex = 3
         Me.TabPresets.Text = "Presets"
         Me.TabPresets.UseVisualStyleBackColor = True
-        '
-        'VerifyChecksums
-        '
-        Me.VerifyChecksums.Location = New System.Drawing.Point(298, 2)
-        Me.VerifyChecksums.Name = "VerifyChecksums"
-        Me.VerifyChecksums.Size = New System.Drawing.Size(110, 23)
-        Me.VerifyChecksums.TabIndex = 0
-        Me.VerifyChecksums.Text = "Verify Checksums"
-        Me.VerifyChecksums.UseVisualStyleBackColor = True
-        '
-        'AdvancedProperties
-        '
-        Me.AdvancedProperties.Location = New System.Drawing.Point(6, 2)
-        Me.AdvancedProperties.Name = "AdvancedProperties"
-        Me.AdvancedProperties.Size = New System.Drawing.Size(170, 20)
-        Me.AdvancedProperties.TabIndex = 1
-        Me.AdvancedProperties.Text = "Advanced Properties"
-        Me.AdvancedProperties.UseVisualStyleBackColor = True
-        '
-        'UpdateLibrary
-        '
-        Me.UpdateLibrary.Location = New System.Drawing.Point(182, 2)
-        Me.UpdateLibrary.Name = "UpdateLibrary"
-        Me.UpdateLibrary.Size = New System.Drawing.Size(110, 23)
-        Me.UpdateLibrary.TabIndex = 2
-        Me.UpdateLibrary.Text = "Update Library"
-        Me.UpdateLibrary.UseVisualStyleBackColor = True
-        '
-        'PresetTabs
-        '
-        Me.PresetTabs.Controls.Add(Me.CellDetection)
-        Me.PresetTabs.Controls.Add(Me.Charge)
-        Me.PresetTabs.Controls.Add(Me.Discharge)
-        Me.PresetTabs.Controls.Add(Me.Balance)
-        Me.PresetTabs.Controls.Add(Me.General)
-        Me.PresetTabs.Controls.Add(Me.Screens)
-        Me.PresetTabs.Controls.Add(Me.Fuel)
-        Me.PresetTabs.Controls.Add(Me.Safety)
-        Me.PresetTabs.Controls.Add(Me.Termination)
-        Me.PresetTabs.Controls.Add(Me.Properties)
-        Me.PresetTabs.Location = New System.Drawing.Point(332, 28)
-        Me.PresetTabs.Name = "PresetTabs"
-        Me.PresetTabs.SelectedIndex = 0
-        Me.PresetTabs.Size = New System.Drawing.Size(464, 474)
-        Me.PresetTabs.TabIndex = 3
-        '
-        'CellDetection
-        '
-        Me.CellDetection.Controls.Add(Me.VerifyCellsMinutesLabel)
-        Me.CellDetection.Controls.Add(Me.VerifyCellsMinutesList)
-        Me.CellDetection.Controls.Add(Me.StopCellsChangeList)
-        Me.CellDetection.Controls.Add(Me.StopCellsChangeLabel)
-        Me.CellDetection.Controls.Add(Me.CellDetectMinVLabel)
-        Me.CellDetection.Controls.Add(Me.CellDetectMinVList)
-        Me.CellDetection.Controls.Add(Me.AutoDetectMaxVList)
-        Me.CellDetection.Controls.Add(Me.AutoDetectMaxVLabel)
-        Me.CellDetection.Controls.Add(Me.CellDetectMaxVLabel)
-        Me.CellDetection.Controls.Add(Me.CellDetectMaxVList)
-        Me.CellDetection.Controls.Add(Me.RequireNodesList)
-        Me.CellDetection.Controls.Add(Me.RequireNodesLabel)
-        Me.CellDetection.Controls.Add(Me.PresetDetection)
-        Me.CellDetection.Controls.Add(Me.NiCdDetectionLabel)
-        Me.CellDetection.Controls.Add(Me.NiCdDetectionList)
-        Me.CellDetection.AutoScroll = True
-        Me.CellDetection.Location = New System.Drawing.Point(4, 22)
-        Me.CellDetection.Name = "CellDetection"
-        Me.CellDetection.Padding = New System.Windows.Forms.Padding(3)
-        Me.CellDetection.Size = New System.Drawing.Size(444, 448)
-        Me.CellDetection.TabIndex = 0
-        Me.CellDetection.Text = "Cell Detection"
-        Me.CellDetection.UseVisualStyleBackColor = True
-        '
-        'VerifyCellsMinutesLabel
-        '
-        Me.VerifyCellsMinutesLabel.Location = New System.Drawing.Point(6, 198)
-        Me.VerifyCellsMinutesLabel.Name = "VerifyCellsMinutesLabel"
-        Me.VerifyCellsMinutesLabel.Size = New System.Drawing.Size(190, 18)
-        Me.VerifyCellsMinutesLabel.TabIndex = 0
-        Me.VerifyCellsMinutesLabel.Text = "Verify Cells Minutes"
-        '
-        'VerifyCellsMinutesList
-        '
-        Me.VerifyCellsMinutesList.Location = New System.Drawing.Point(200, 195)
-        Me.VerifyCellsMinutesList.Name = "VerifyCellsMinutesList"
-        Me.VerifyCellsMinutesList.Size = New System.Drawing.Size(220, 21)
-        Me.VerifyCellsMinutesList.TabIndex = 1
-        '
-        'StopCellsChangeList
-        '
-        Me.StopCellsChangeList.Location = New System.Drawing.Point(200, 228)
-        Me.StopCellsChangeList.Name = "StopCellsChangeList"
-        Me.StopCellsChangeList.Size = New System.Drawing.Size(220, 21)
-        Me.StopCellsChangeList.TabIndex = 2
-        '
-        'StopCellsChangeLabel
-        '
-        Me.StopCellsChangeLabel.Location = New System.Drawing.Point(6, 231)
-        Me.StopCellsChangeLabel.Name = "StopCellsChangeLabel"
-        Me.StopCellsChangeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.StopCellsChangeLabel.TabIndex = 3
-        Me.StopCellsChangeLabel.Text = "Stop Cells Change"
-        '
-        'CellDetectMinVLabel
-        '
-        Me.CellDetectMinVLabel.Location = New System.Drawing.Point(6, 33)
-        Me.CellDetectMinVLabel.Name = "CellDetectMinVLabel"
-        Me.CellDetectMinVLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CellDetectMinVLabel.TabIndex = 4
-        Me.CellDetectMinVLabel.Text = "Cell Detect Min V"
-        '
-        'CellDetectMinVList
-        '
-        Me.CellDetectMinVList.Location = New System.Drawing.Point(200, 30)
-        Me.CellDetectMinVList.Name = "CellDetectMinVList"
-        Me.CellDetectMinVList.Size = New System.Drawing.Size(220, 21)
-        Me.CellDetectMinVList.TabIndex = 5
-        '
-        'AutoDetectMaxVList
-        '
-        Me.AutoDetectMaxVList.Location = New System.Drawing.Point(200, 96)
-        Me.AutoDetectMaxVList.Name = "AutoDetectMaxVList"
-        Me.AutoDetectMaxVList.Size = New System.Drawing.Size(220, 21)
-        Me.AutoDetectMaxVList.TabIndex = 6
-        '
-        'AutoDetectMaxVLabel
-        '
-        Me.AutoDetectMaxVLabel.Location = New System.Drawing.Point(6, 99)
-        Me.AutoDetectMaxVLabel.Name = "AutoDetectMaxVLabel"
-        Me.AutoDetectMaxVLabel.Size = New System.Drawing.Size(190, 18)
-        Me.AutoDetectMaxVLabel.TabIndex = 7
-        Me.AutoDetectMaxVLabel.Text = "Auto Detect Max V"
-        '
-        'CellDetectMaxVLabel
-        '
-        Me.CellDetectMaxVLabel.Location = New System.Drawing.Point(6, 66)
-        Me.CellDetectMaxVLabel.Name = "CellDetectMaxVLabel"
-        Me.CellDetectMaxVLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CellDetectMaxVLabel.TabIndex = 8
-        Me.CellDetectMaxVLabel.Text = "Cell Detect Max V"
-        '
-        'CellDetectMaxVList
-        '
-        Me.CellDetectMaxVList.Location = New System.Drawing.Point(200, 63)
-        Me.CellDetectMaxVList.Name = "CellDetectMaxVList"
-        Me.CellDetectMaxVList.Size = New System.Drawing.Size(220, 21)
-        Me.CellDetectMaxVList.TabIndex = 9
-        '
-        'RequireNodesList
-        '
-        Me.RequireNodesList.Location = New System.Drawing.Point(200, 162)
-        Me.RequireNodesList.Name = "RequireNodesList"
-        Me.RequireNodesList.Size = New System.Drawing.Size(220, 21)
-        Me.RequireNodesList.TabIndex = 10
-        '
-        'RequireNodesLabel
-        '
-        Me.RequireNodesLabel.Location = New System.Drawing.Point(6, 165)
-        Me.RequireNodesLabel.Name = "RequireNodesLabel"
-        Me.RequireNodesLabel.Size = New System.Drawing.Size(190, 18)
-        Me.RequireNodesLabel.TabIndex = 11
-        Me.RequireNodesLabel.Text = "Require Nodes"
-        '
-        'PresetDetection
-        '
-        Me.PresetDetection.Location = New System.Drawing.Point(6, 4)
-        Me.PresetDetection.Name = "PresetDetection"
-        Me.PresetDetection.Size = New System.Drawing.Size(400, 20)
-        Me.PresetDetection.TabIndex = 12
-        Me.PresetDetection.Text = "Preset Detection"
-        '
-        'NiCdDetectionLabel
-        '
-        Me.NiCdDetectionLabel.Location = New System.Drawing.Point(6, 132)
-        Me.NiCdDetectionLabel.Name = "NiCdDetectionLabel"
-        Me.NiCdDetectionLabel.Size = New System.Drawing.Size(190, 18)
-        Me.NiCdDetectionLabel.TabIndex = 13
-        Me.NiCdDetectionLabel.Text = "Ni Cd Detection"
-        '
-        'NiCdDetectionList
-        '
-        Me.NiCdDetectionList.Location = New System.Drawing.Point(200, 129)
-        Me.NiCdDetectionList.Name = "NiCdDetectionList"
-        Me.NiCdDetectionList.Size = New System.Drawing.Size(220, 21)
-        Me.NiCdDetectionList.TabIndex = 14
-        '
-        'Charge
-        '
-        Me.Charge.Controls.Add(Me.RenrafenTimeOutLabel)
-        Me.Charge.Controls.Add(Me.RenrafenTimeOutList)
-        Me.Charge.Controls.Add(Me.TrickleTimeoutLabel)
-        Me.Charge.Controls.Add(Me.TrickleTimeoutList)
-        Me.Charge.Controls.Add(Me.TrickleCurrentLabel)
-        Me.Charge.Controls.Add(Me.TrickleCurrentList)
-        Me.Charge.Controls.Add(Me.TrickleOnlyLabel)
-        Me.Charge.Controls.Add(Me.TrickleOnlyList)
-        Me.Charge.Controls.Add(Me.ColdWeatherTempLabel)
-        Me.Charge.Controls.Add(Me.ColdWeatherTempList)
-        Me.Charge.Controls.Add(Me.LowVoltTimeLabel)
-        Me.Charge.Controls.Add(Me.LowVoltTimeList)
-        Me.Charge.Controls.Add(Me.FastAvgRenrafenLabel)
-        Me.Charge.Controls.Add(Me.FastAvgRenrafenList)
-        Me.Charge.Controls.Add(Me.MaxAutoRenrafenRateLabel)
-        Me.Charge.Controls.Add(Me.MaxAutoRenrafenRateList)
-        Me.Charge.Controls.Add(Me.Inc5mALabel)
-        Me.Charge.Controls.Add(Me.Inc5mAList)
-        Me.Charge.Controls.Add(Me.ColdWeatherVoltsLabel)
-        Me.Charge.Controls.Add(Me.ColdWeatherVoltsList)
-        Me.Charge.Controls.Add(Me.Add8mVList)
-        Me.Charge.Controls.Add(Me.Add8mVLabel)
-        Me.Charge.Controls.Add(Me.AutoAmpsModeLabel)
-        Me.Charge.Controls.Add(Me.AutoAmpsModeList)
-        Me.Charge.Controls.Add(Me.BeepAtLabel)
-        Me.Charge.Controls.Add(Me.BeepAtList)
-        Me.Charge.Controls.Add(Me.ChargeVoltsList)
-        Me.Charge.Controls.Add(Me.ChargeVoltsLabel)
-        Me.Charge.Controls.Add(Me.ChargeAmpsLabel)
-        Me.Charge.Controls.Add(Me.ChargeAmpsList)
-        Me.Charge.Controls.Add(Me.MaxAutoAmpsLabel)
-        Me.Charge.Controls.Add(Me.MaxAutoAmpsList)
-        Me.Charge.Controls.Add(Me.StartAutoAmpsLabel)
-        Me.Charge.Controls.Add(Me.StartAutoAmpsList)
-        Me.Charge.Controls.Add(Me.ZeroChargeList)
-        Me.Charge.Controls.Add(Me.ZeroChargeLabel)
-        Me.Charge.Controls.Add(Me.PresetCharge)
-        Me.Charge.Controls.Add(Me.AutoTrickleLabel)
-        Me.Charge.Controls.Add(Me.AutoTrickleList)
-        Me.Charge.Controls.Add(Me.LowVoltRestoreALabel)
-        Me.Charge.Controls.Add(Me.LowVoltRestoreAList)
-        Me.Charge.Controls.Add(Me.LowVoltRestoreLabel)
-        Me.Charge.Controls.Add(Me.LowVoltRestoreList)
-        Me.Charge.AutoScroll = True
-        Me.Charge.Location = New System.Drawing.Point(4, 22)
-        Me.Charge.Name = "Charge"
-        Me.Charge.Padding = New System.Windows.Forms.Padding(3)
-        Me.Charge.Size = New System.Drawing.Size(444, 448)
-        Me.Charge.TabIndex = 1
-        Me.Charge.Text = "Charge"
-        Me.Charge.UseVisualStyleBackColor = True
-        '
-        'RenrafenTimeOutLabel
-        '
-        Me.RenrafenTimeOutLabel.Location = New System.Drawing.Point(6, 264)
-        Me.RenrafenTimeOutLabel.Name = "RenrafenTimeOutLabel"
-        Me.RenrafenTimeOutLabel.Size = New System.Drawing.Size(190, 18)
-        Me.RenrafenTimeOutLabel.TabIndex = 0
-        Me.RenrafenTimeOutLabel.Text = "Renrafen Time Out"
-        '
-        'RenrafenTimeOutList
-        '
-        Me.RenrafenTimeOutList.Location = New System.Drawing.Point(200, 261)
-        Me.RenrafenTimeOutList.Name = "RenrafenTimeOutList"
-        Me.RenrafenTimeOutList.Size = New System.Drawing.Size(220, 21)
-        Me.RenrafenTimeOutList.TabIndex = 1
-        '
-        'TrickleTimeoutLabel
-        '
-        Me.TrickleTimeoutLabel.Location = New System.Drawing.Point(6, 330)
-        Me.TrickleTimeoutLabel.Name = "TrickleTimeoutLabel"
-        Me.TrickleTimeoutLabel.Size = New System.Drawing.Size(190, 18)
-        Me.TrickleTimeoutLabel.TabIndex = 2
-        Me.TrickleTimeoutLabel.Text = "Trickle Timeout"
-        '
-        'TrickleTimeoutList
-        '
-        Me.TrickleTimeoutList.Location = New System.Drawing.Point(200, 327)
-        Me.TrickleTimeoutList.Name = "TrickleTimeoutList"
-        Me.TrickleTimeoutList.Size = New System.Drawing.Size(220, 21)
-        Me.TrickleTimeoutList.TabIndex = 3
-        '
-        'TrickleCurrentLabel
-        '
-        Me.TrickleCurrentLabel.Location = New System.Drawing.Point(6, 297)
-        Me.TrickleCurrentLabel.Name = "TrickleCurrentLabel"
-        Me.TrickleCurrentLabel.Size = New System.Drawing.Size(190, 18)
-        Me.TrickleCurrentLabel.TabIndex = 4
-        Me.TrickleCurrentLabel.Text = "Trickle Current"
-        '
-        'TrickleCurrentList
-        '
-        Me.TrickleCurrentList.Location = New System.Drawing.Point(200, 294)
-        Me.TrickleCurrentList.Name = "TrickleCurrentList"
-        Me.TrickleCurrentList.Size = New System.Drawing.Size(220, 21)
-        Me.TrickleCurrentList.TabIndex = 5
-        '
-        'TrickleOnlyLabel
-        '
-        Me.TrickleOnlyLabel.Location = New System.Drawing.Point(6, 363)
-        Me.TrickleOnlyLabel.Name = "TrickleOnlyLabel"
-        Me.TrickleOnlyLabel.Size = New System.Drawing.Size(190, 18)
-        Me.TrickleOnlyLabel.TabIndex = 6
-        Me.TrickleOnlyLabel.Text = "Trickle Only"
-        '
-        'TrickleOnlyList
-        '
-        Me.TrickleOnlyList.Location = New System.Drawing.Point(200, 360)
-        Me.TrickleOnlyList.Name = "TrickleOnlyList"
-        Me.TrickleOnlyList.Size = New System.Drawing.Size(220, 21)
-        Me.TrickleOnlyList.TabIndex = 7
-        '
-        'ColdWeatherTempLabel
-        '
-        Me.ColdWeatherTempLabel.Location = New System.Drawing.Point(6, 462)
-        Me.ColdWeatherTempLabel.Name = "ColdWeatherTempLabel"
-        Me.ColdWeatherTempLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ColdWeatherTempLabel.TabIndex = 8
-        Me.ColdWeatherTempLabel.Text = "Cold Weather Temp"
-        '
-        'ColdWeatherTempList
-        '
-        Me.ColdWeatherTempList.Location = New System.Drawing.Point(200, 459)
-        Me.ColdWeatherTempList.Name = "ColdWeatherTempList"
-        Me.ColdWeatherTempList.Size = New System.Drawing.Size(220, 21)
-        Me.ColdWeatherTempList.TabIndex = 9
-        '
-        'LowVoltTimeLabel
-        '
-        Me.LowVoltTimeLabel.Location = New System.Drawing.Point(6, 594)
-        Me.LowVoltTimeLabel.Name = "LowVoltTimeLabel"
-        Me.LowVoltTimeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.LowVoltTimeLabel.TabIndex = 10
-        Me.LowVoltTimeLabel.Text = "Low Volt Time"
-        '
-        'LowVoltTimeList
-        '
-        Me.LowVoltTimeList.Location = New System.Drawing.Point(200, 591)
-        Me.LowVoltTimeList.Name = "LowVoltTimeList"
-        Me.LowVoltTimeList.Size = New System.Drawing.Size(220, 21)
-        Me.LowVoltTimeList.TabIndex = 11
-        '
-        'FastAvgRenrafenLabel
-        '
-        Me.FastAvgRenrafenLabel.Location = New System.Drawing.Point(6, 231)
-        Me.FastAvgRenrafenLabel.Name = "FastAvgRenrafenLabel"
-        Me.FastAvgRenrafenLabel.Size = New System.Drawing.Size(190, 18)
-        Me.FastAvgRenrafenLabel.TabIndex = 12
-        Me.FastAvgRenrafenLabel.Text = "Fast Avg Renrafen"
-        '
-        'FastAvgRenrafenList
-        '
-        Me.FastAvgRenrafenList.Location = New System.Drawing.Point(200, 228)
-        Me.FastAvgRenrafenList.Name = "FastAvgRenrafenList"
-        Me.FastAvgRenrafenList.Size = New System.Drawing.Size(220, 21)
-        Me.FastAvgRenrafenList.TabIndex = 13
-        '
-        'MaxAutoRenrafenRateLabel
-        '
-        Me.MaxAutoRenrafenRateLabel.Location = New System.Drawing.Point(6, 198)
-        Me.MaxAutoRenrafenRateLabel.Name = "MaxAutoRenrafenRateLabel"
-        Me.MaxAutoRenrafenRateLabel.Size = New System.Drawing.Size(190, 18)
-        Me.MaxAutoRenrafenRateLabel.TabIndex = 14
-        Me.MaxAutoRenrafenRateLabel.Text = "Max Auto Renrafen Rate"
-        '
-        'MaxAutoRenrafenRateList
-        '
-        Me.MaxAutoRenrafenRateList.Location = New System.Drawing.Point(200, 195)
-        Me.MaxAutoRenrafenRateList.Name = "MaxAutoRenrafenRateList"
-        Me.MaxAutoRenrafenRateList.Size = New System.Drawing.Size(220, 21)
-        Me.MaxAutoRenrafenRateList.TabIndex = 15
-        '
-        'Inc5mALabel
-        '
-        Me.Inc5mALabel.Location = New System.Drawing.Point(6, 660)
-        Me.Inc5mALabel.Name = "Inc5mALabel"
-        Me.Inc5mALabel.Size = New System.Drawing.Size(190, 18)
-        Me.Inc5mALabel.TabIndex = 16
-        Me.Inc5mALabel.Text = "Inc5m A"
-        '
-        'Inc5mAList
-        '
-        Me.Inc5mAList.Location = New System.Drawing.Point(200, 657)
-        Me.Inc5mAList.Name = "Inc5mAList"
-        Me.Inc5mAList.Size = New System.Drawing.Size(220, 21)
-        Me.Inc5mAList.TabIndex = 17
-        '
-        'ColdWeatherVoltsLabel
-        '
-        Me.ColdWeatherVoltsLabel.Location = New System.Drawing.Point(6, 495)
-        Me.ColdWeatherVoltsLabel.Name = "ColdWeatherVoltsLabel"
-        Me.ColdWeatherVoltsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ColdWeatherVoltsLabel.TabIndex = 18
-        Me.ColdWeatherVoltsLabel.Text = "Cold Weather Volts"
-        '
-        'ColdWeatherVoltsList
-        '
-        Me.ColdWeatherVoltsList.Location = New System.Drawing.Point(200, 492)
-        Me.ColdWeatherVoltsList.Name = "ColdWeatherVoltsList"
-        Me.ColdWeatherVoltsList.Size = New System.Drawing.Size(220, 21)
-        Me.ColdWeatherVoltsList.TabIndex = 19
-        '
-        'Add8mVList
-        '
-        Me.Add8mVList.Location = New System.Drawing.Point(200, 624)
-        Me.Add8mVList.Name = "Add8mVList"
-        Me.Add8mVList.Size = New System.Drawing.Size(220, 21)
-        Me.Add8mVList.TabIndex = 20
-        '
-        'Add8mVLabel
-        '
-        Me.Add8mVLabel.Location = New System.Drawing.Point(6, 627)
-        Me.Add8mVLabel.Name = "Add8mVLabel"
-        Me.Add8mVLabel.Size = New System.Drawing.Size(190, 18)
-        Me.Add8mVLabel.TabIndex = 21
-        Me.Add8mVLabel.Text = "Add8m V"
-        '
-        'AutoAmpsModeLabel
-        '
-        Me.AutoAmpsModeLabel.Location = New System.Drawing.Point(6, 99)
-        Me.AutoAmpsModeLabel.Name = "AutoAmpsModeLabel"
-        Me.AutoAmpsModeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.AutoAmpsModeLabel.TabIndex = 22
-        Me.AutoAmpsModeLabel.Text = "Auto Amps Mode"
-        '
-        'AutoAmpsModeList
-        '
-        Me.AutoAmpsModeList.Location = New System.Drawing.Point(200, 96)
-        Me.AutoAmpsModeList.Name = "AutoAmpsModeList"
-        Me.AutoAmpsModeList.Size = New System.Drawing.Size(220, 21)
-        Me.AutoAmpsModeList.TabIndex = 23
-        '
-        'BeepAtLabel
-        '
-        Me.BeepAtLabel.Location = New System.Drawing.Point(6, 693)
-        Me.BeepAtLabel.Name = "BeepAtLabel"
-        Me.BeepAtLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BeepAtLabel.TabIndex = 24
-        Me.BeepAtLabel.Text = "Beep At"
-        '
-        'BeepAtList
-        '
-        Me.BeepAtList.Location = New System.Drawing.Point(200, 690)
-        Me.BeepAtList.Name = "BeepAtList"
-        Me.BeepAtList.Size = New System.Drawing.Size(220, 21)
-        Me.BeepAtList.TabIndex = 25
-        '
-        'ChargeVoltsList
-        '
-        Me.ChargeVoltsList.Location = New System.Drawing.Point(200, 63)
-        Me.ChargeVoltsList.Name = "ChargeVoltsList"
-        Me.ChargeVoltsList.Size = New System.Drawing.Size(220, 21)
-        Me.ChargeVoltsList.TabIndex = 26
-        '
-        'ChargeVoltsLabel
-        '
-        Me.ChargeVoltsLabel.Location = New System.Drawing.Point(6, 66)
-        Me.ChargeVoltsLabel.Name = "ChargeVoltsLabel"
-        Me.ChargeVoltsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ChargeVoltsLabel.TabIndex = 27
-        Me.ChargeVoltsLabel.Text = "Charge Volts"
-        '
-        'ChargeAmpsLabel
-        '
-        Me.ChargeAmpsLabel.Location = New System.Drawing.Point(6, 33)
-        Me.ChargeAmpsLabel.Name = "ChargeAmpsLabel"
-        Me.ChargeAmpsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ChargeAmpsLabel.TabIndex = 28
-        Me.ChargeAmpsLabel.Text = "Charge Amps"
-        '
-        'ChargeAmpsList
-        '
-        Me.ChargeAmpsList.Location = New System.Drawing.Point(200, 30)
-        Me.ChargeAmpsList.Name = "ChargeAmpsList"
-        Me.ChargeAmpsList.Size = New System.Drawing.Size(220, 21)
-        Me.ChargeAmpsList.TabIndex = 29
-        '
-        'MaxAutoAmpsLabel
-        '
-        Me.MaxAutoAmpsLabel.Location = New System.Drawing.Point(6, 165)
-        Me.MaxAutoAmpsLabel.Name = "MaxAutoAmpsLabel"
-        Me.MaxAutoAmpsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.MaxAutoAmpsLabel.TabIndex = 30
-        Me.MaxAutoAmpsLabel.Text = "Max Auto Amps"
-        '
-        'MaxAutoAmpsList
-        '
-        Me.MaxAutoAmpsList.Location = New System.Drawing.Point(200, 162)
-        Me.MaxAutoAmpsList.Name = "MaxAutoAmpsList"
-        Me.MaxAutoAmpsList.Size = New System.Drawing.Size(220, 21)
-        Me.MaxAutoAmpsList.TabIndex = 31
-        '
-        'StartAutoAmpsLabel
-        '
-        Me.StartAutoAmpsLabel.Location = New System.Drawing.Point(6, 132)
-        Me.StartAutoAmpsLabel.Name = "StartAutoAmpsLabel"
-        Me.StartAutoAmpsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.StartAutoAmpsLabel.TabIndex = 32
-        Me.StartAutoAmpsLabel.Text = "Start Auto Amps"
-        '
-        'StartAutoAmpsList
-        '
-        Me.StartAutoAmpsList.Location = New System.Drawing.Point(200, 129)
-        Me.StartAutoAmpsList.Name = "StartAutoAmpsList"
-        Me.StartAutoAmpsList.Size = New System.Drawing.Size(220, 21)
-        Me.StartAutoAmpsList.TabIndex = 33
-        '
-        'ZeroChargeList
-        '
-        Me.ZeroChargeList.Location = New System.Drawing.Point(200, 426)
-        Me.ZeroChargeList.Name = "ZeroChargeList"
-        Me.ZeroChargeList.Size = New System.Drawing.Size(220, 21)
-        Me.ZeroChargeList.TabIndex = 34
-        '
-        'ZeroChargeLabel
-        '
-        Me.ZeroChargeLabel.Location = New System.Drawing.Point(6, 429)
-        Me.ZeroChargeLabel.Name = "ZeroChargeLabel"
-        Me.ZeroChargeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ZeroChargeLabel.TabIndex = 35
-        Me.ZeroChargeLabel.Text = "Zero Charge"
-        '
-        'PresetCharge
-        '
-        Me.PresetCharge.Location = New System.Drawing.Point(6, 4)
-        Me.PresetCharge.Name = "PresetCharge"
-        Me.PresetCharge.Size = New System.Drawing.Size(400, 20)
-        Me.PresetCharge.TabIndex = 36
-        Me.PresetCharge.Text = "Preset Charge"
-        '
-        'AutoTrickleLabel
-        '
-        Me.AutoTrickleLabel.Location = New System.Drawing.Point(6, 396)
-        Me.AutoTrickleLabel.Name = "AutoTrickleLabel"
-        Me.AutoTrickleLabel.Size = New System.Drawing.Size(190, 18)
-        Me.AutoTrickleLabel.TabIndex = 37
-        Me.AutoTrickleLabel.Text = "Auto Trickle"
-        '
-        'AutoTrickleList
-        '
-        Me.AutoTrickleList.Location = New System.Drawing.Point(200, 393)
-        Me.AutoTrickleList.Name = "AutoTrickleList"
-        Me.AutoTrickleList.Size = New System.Drawing.Size(220, 21)
-        Me.AutoTrickleList.TabIndex = 38
-        '
-        'LowVoltRestoreALabel
-        '
-        Me.LowVoltRestoreALabel.Location = New System.Drawing.Point(6, 561)
-        Me.LowVoltRestoreALabel.Name = "LowVoltRestoreALabel"
-        Me.LowVoltRestoreALabel.Size = New System.Drawing.Size(190, 18)
-        Me.LowVoltRestoreALabel.TabIndex = 39
-        Me.LowVoltRestoreALabel.Text = "Low Volt Restore A"
-        '
-        'LowVoltRestoreAList
-        '
-        Me.LowVoltRestoreAList.Location = New System.Drawing.Point(200, 558)
-        Me.LowVoltRestoreAList.Name = "LowVoltRestoreAList"
-        Me.LowVoltRestoreAList.Size = New System.Drawing.Size(220, 21)
-        Me.LowVoltRestoreAList.TabIndex = 40
-        '
-        'LowVoltRestoreLabel
-        '
-        Me.LowVoltRestoreLabel.Location = New System.Drawing.Point(6, 528)
-        Me.LowVoltRestoreLabel.Name = "LowVoltRestoreLabel"
-        Me.LowVoltRestoreLabel.Size = New System.Drawing.Size(190, 18)
-        Me.LowVoltRestoreLabel.TabIndex = 41
-        Me.LowVoltRestoreLabel.Text = "Low Volt Restore"
-        '
-        'LowVoltRestoreList
-        '
-        Me.LowVoltRestoreList.Location = New System.Drawing.Point(200, 525)
-        Me.LowVoltRestoreList.Name = "LowVoltRestoreList"
-        Me.LowVoltRestoreList.Size = New System.Drawing.Size(220, 21)
-        Me.LowVoltRestoreList.TabIndex = 42
-        '
-        'Discharge
-        '
-        Me.Discharge.Controls.Add(Me.FastAvgDschLabel)
-        Me.Discharge.Controls.Add(Me.FastAvgDschList)
-        Me.Discharge.Controls.Add(Me.StoreRenrafenDschLabel)
-        Me.Discharge.Controls.Add(Me.StoreRenrafenDschList)
-        Me.Discharge.Controls.Add(Me.EndDischargeLabel)
-        Me.Discharge.Controls.Add(Me.EndDischargeList)
-        Me.Discharge.Controls.Add(Me.CoolDownLabel)
-        Me.Discharge.Controls.Add(Me.CoolDownList)
-        Me.Discharge.Controls.Add(Me.DischargeProfileLabel)
-        Me.Discharge.Controls.Add(Me.DischargeProfileList)
-        Me.Discharge.Controls.Add(Me.CCCVDschLabel)
-        Me.Discharge.Controls.Add(Me.CCCVDschList)
-        Me.Discharge.Controls.Add(Me.DischargeModeLabel)
-        Me.Discharge.Controls.Add(Me.DischargeModeList)
-        Me.Discharge.Controls.Add(Me.DischargeAmpsLabel)
-        Me.Discharge.Controls.Add(Me.DischargeAmpsList)
-        Me.Discharge.Controls.Add(Me.CyclesLabel)
-        Me.Discharge.Controls.Add(Me.CyclesList)
-        Me.Discharge.Controls.Add(Me.DischargeVoltsLabel)
-        Me.Discharge.Controls.Add(Me.DischargeVoltsList)
-        Me.Discharge.Controls.Add(Me.PresetDischarge)
-        Me.Discharge.Controls.Add(Me.DschTimeOutLabel)
-        Me.Discharge.Controls.Add(Me.DschTimeOutList)
-        Me.Discharge.AutoScroll = True
-        Me.Discharge.Location = New System.Drawing.Point(4, 22)
-        Me.Discharge.Name = "Discharge"
-        Me.Discharge.Padding = New System.Windows.Forms.Padding(3)
-        Me.Discharge.Size = New System.Drawing.Size(444, 448)
-        Me.Discharge.TabIndex = 2
-        Me.Discharge.Text = "Discharge"
-        Me.Discharge.UseVisualStyleBackColor = True
-        '
-        'FastAvgDschLabel
-        '
-        Me.FastAvgDschLabel.Location = New System.Drawing.Point(6, 297)
-        Me.FastAvgDschLabel.Name = "FastAvgDschLabel"
-        Me.FastAvgDschLabel.Size = New System.Drawing.Size(190, 18)
-        Me.FastAvgDschLabel.TabIndex = 0
-        Me.FastAvgDschLabel.Text = "Fast Avg Dsch"
-        '
-        'FastAvgDschList
-        '
-        Me.FastAvgDschList.Location = New System.Drawing.Point(200, 294)
-        Me.FastAvgDschList.Name = "FastAvgDschList"
-        Me.FastAvgDschList.Size = New System.Drawing.Size(220, 21)
-        Me.FastAvgDschList.TabIndex = 1
-        '
-        'StoreRenrafenDschLabel
-        '
-        Me.StoreRenrafenDschLabel.Location = New System.Drawing.Point(6, 363)
-        Me.StoreRenrafenDschLabel.Name = "StoreRenrafenDschLabel"
-        Me.StoreRenrafenDschLabel.Size = New System.Drawing.Size(190, 18)
-        Me.StoreRenrafenDschLabel.TabIndex = 2
-        Me.StoreRenrafenDschLabel.Text = "Store Renrafen Dsch"
-        '
-        'StoreRenrafenDschList
-        '
-        Me.StoreRenrafenDschList.Location = New System.Drawing.Point(200, 360)
-        Me.StoreRenrafenDschList.Name = "StoreRenrafenDschList"
-        Me.StoreRenrafenDschList.Size = New System.Drawing.Size(220, 21)
-        Me.StoreRenrafenDschList.TabIndex = 3
-        '
-        'EndDischargeLabel
-        '
-        Me.EndDischargeLabel.Location = New System.Drawing.Point(6, 231)
-        Me.EndDischargeLabel.Name = "EndDischargeLabel"
-        Me.EndDischargeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.EndDischargeLabel.TabIndex = 4
-        Me.EndDischargeLabel.Text = "End Discharge"
-        '
-        'EndDischargeList
-        '
-        Me.EndDischargeList.Location = New System.Drawing.Point(200, 228)
-        Me.EndDischargeList.Name = "EndDischargeList"
-        Me.EndDischargeList.Size = New System.Drawing.Size(220, 21)
-        Me.EndDischargeList.TabIndex = 5
-        '
-        'CoolDownLabel
-        '
-        Me.CoolDownLabel.Location = New System.Drawing.Point(6, 198)
-        Me.CoolDownLabel.Name = "CoolDownLabel"
-        Me.CoolDownLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CoolDownLabel.TabIndex = 6
-        Me.CoolDownLabel.Text = "Cool Down"
-        '
-        'CoolDownList
-        '
-        Me.CoolDownList.Location = New System.Drawing.Point(200, 195)
-        Me.CoolDownList.Name = "CoolDownList"
-        Me.CoolDownList.Size = New System.Drawing.Size(220, 21)
-        Me.CoolDownList.TabIndex = 7
-        '
-        'DischargeProfileLabel
-        '
-        Me.DischargeProfileLabel.Location = New System.Drawing.Point(6, 132)
-        Me.DischargeProfileLabel.Name = "DischargeProfileLabel"
-        Me.DischargeProfileLabel.Size = New System.Drawing.Size(190, 18)
-        Me.DischargeProfileLabel.TabIndex = 8
-        Me.DischargeProfileLabel.Text = "Discharge Profile"
-        '
-        'DischargeProfileList
-        '
-        Me.DischargeProfileList.Location = New System.Drawing.Point(200, 129)
-        Me.DischargeProfileList.Name = "DischargeProfileList"
-        Me.DischargeProfileList.Size = New System.Drawing.Size(220, 21)
-        Me.DischargeProfileList.TabIndex = 9
-        '
-        'CCCVDschLabel
-        '
-        Me.CCCVDschLabel.Location = New System.Drawing.Point(6, 330)
-        Me.CCCVDschLabel.Name = "CCCVDschLabel"
-        Me.CCCVDschLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CCCVDschLabel.TabIndex = 10
-        Me.CCCVDschLabel.Text = "CCCV Dsch"
-        '
-        'CCCVDschList
-        '
-        Me.CCCVDschList.Location = New System.Drawing.Point(200, 327)
-        Me.CCCVDschList.Name = "CCCVDschList"
-        Me.CCCVDschList.Size = New System.Drawing.Size(220, 21)
-        Me.CCCVDschList.TabIndex = 11
-        '
-        'DischargeModeLabel
-        '
-        Me.DischargeModeLabel.Location = New System.Drawing.Point(6, 99)
-        Me.DischargeModeLabel.Name = "DischargeModeLabel"
-        Me.DischargeModeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.DischargeModeLabel.TabIndex = 12
-        Me.DischargeModeLabel.Text = "Discharge Mode"
-        '
-        'DischargeModeList
-        '
-        Me.DischargeModeList.Location = New System.Drawing.Point(200, 96)
-        Me.DischargeModeList.Name = "DischargeModeList"
-        Me.DischargeModeList.Size = New System.Drawing.Size(220, 21)
-        Me.DischargeModeList.TabIndex = 13
-        '
-        'DischargeAmpsLabel
-        '
-        Me.DischargeAmpsLabel.Location = New System.Drawing.Point(6, 33)
-        Me.DischargeAmpsLabel.Name = "DischargeAmpsLabel"
-        Me.DischargeAmpsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.DischargeAmpsLabel.TabIndex = 14
-        Me.DischargeAmpsLabel.Text = "Discharge Amps"
-        '
-        'DischargeAmpsList
-        '
-        Me.DischargeAmpsList.Location = New System.Drawing.Point(200, 30)
-        Me.DischargeAmpsList.Name = "DischargeAmpsList"
-        Me.DischargeAmpsList.Size = New System.Drawing.Size(220, 21)
-        Me.DischargeAmpsList.TabIndex = 15
-        '
-        'CyclesLabel
-        '
-        Me.CyclesLabel.Location = New System.Drawing.Point(6, 165)
-        Me.CyclesLabel.Name = "CyclesLabel"
-        Me.CyclesLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CyclesLabel.TabIndex = 16
-        Me.CyclesLabel.Text = "Cycles"
-        '
-        'CyclesList
-        '
-        Me.CyclesList.Location = New System.Drawing.Point(200, 162)
-        Me.CyclesList.Name = "CyclesList"
-        Me.CyclesList.Size = New System.Drawing.Size(220, 21)
-        Me.CyclesList.TabIndex = 17
-        '
-        'DischargeVoltsLabel
-        '
-        Me.DischargeVoltsLabel.Location = New System.Drawing.Point(6, 66)
-        Me.DischargeVoltsLabel.Name = "DischargeVoltsLabel"
-        Me.DischargeVoltsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.DischargeVoltsLabel.TabIndex = 18
-        Me.DischargeVoltsLabel.Text = "Discharge Volts"
-        '
-        'DischargeVoltsList
-        '
-        Me.DischargeVoltsList.Location = New System.Drawing.Point(200, 63)
-        Me.DischargeVoltsList.Name = "DischargeVoltsList"
-        Me.DischargeVoltsList.Size = New System.Drawing.Size(220, 21)
-        Me.DischargeVoltsList.TabIndex = 19
-        '
-        'PresetDischarge
-        '
-        Me.PresetDischarge.Location = New System.Drawing.Point(6, 4)
-        Me.PresetDischarge.Name = "PresetDischarge"
-        Me.PresetDischarge.Size = New System.Drawing.Size(400, 20)
-        Me.PresetDischarge.TabIndex = 20
-        Me.PresetDischarge.Text = "Preset Discharge"
-        '
-        'DschTimeOutLabel
-        '
-        Me.DschTimeOutLabel.Location = New System.Drawing.Point(6, 264)
-        Me.DschTimeOutLabel.Name = "DschTimeOutLabel"
-        Me.DschTimeOutLabel.Size = New System.Drawing.Size(190, 18)
-        Me.DschTimeOutLabel.TabIndex = 21
-        Me.DschTimeOutLabel.Text = "Dsch Time Out"
-        '
-        'DschTimeOutList
-        '
-        Me.DschTimeOutList.Location = New System.Drawing.Point(200, 261)
-        Me.DschTimeOutList.Name = "DschTimeOutList"
-        Me.DschTimeOutList.Size = New System.Drawing.Size(220, 21)
-        Me.DschTimeOutList.TabIndex = 22
-        '
-        'Balance
-        '
-        Me.Balance.Controls.Add(Me.RequireBalanceDoneLabel)
-        Me.Balance.Controls.Add(Me.RequireBalanceDoneList)
-        Me.Balance.Controls.Add(Me.UnbalAutoCellLimitList)
-        Me.Balance.Controls.Add(Me.UnbalAutoCellLimitLabel)
-        Me.Balance.Controls.Add(Me.BalDischargeLabel)
-        Me.Balance.Controls.Add(Me.BalDischargeList)
-        Me.Balance.Controls.Add(Me.UnbalCellLimitLabel)
-        Me.Balance.Controls.Add(Me.UnbalCellLimitList)
-        Me.Balance.Controls.Add(Me.BalanceCSETLabel)
-        Me.Balance.Controls.Add(Me.BalanceCSETList)
-        Me.Balance.Controls.Add(Me.BalanceSpeed16xLabel)
-        Me.Balance.Controls.Add(Me.BalanceSpeed16xList)
-        Me.Balance.Controls.Add(Me.BalanceStartVoltsLabel)
-        Me.Balance.Controls.Add(Me.BalanceStartVoltsList)
-        Me.Balance.Controls.Add(Me.BalAmpsLimitLabel)
-        Me.Balance.Controls.Add(Me.BalAmpsLimitList)
-        Me.Balance.Controls.Add(Me.BalSetPointLabel)
-        Me.Balance.Controls.Add(Me.BalSetPointList)
-        Me.Balance.Controls.Add(Me.BalanceModeList)
-        Me.Balance.Controls.Add(Me.BalanceModeLabel)
-        Me.Balance.Controls.Add(Me.PresetBalance)
-        Me.Balance.Controls.Add(Me.BalChargeLabel)
-        Me.Balance.Controls.Add(Me.BalChargeList)
-        Me.Balance.Controls.Add(Me.BalDeadBandLabel)
-        Me.Balance.Controls.Add(Me.BalDeadBandList)
-        Me.Balance.AutoScroll = True
-        Me.Balance.Location = New System.Drawing.Point(4, 22)
-        Me.Balance.Name = "Balance"
-        Me.Balance.Padding = New System.Windows.Forms.Padding(3)
-        Me.Balance.Size = New System.Drawing.Size(444, 448)
-        Me.Balance.TabIndex = 3
-        Me.Balance.Text = "Balance"
-        Me.Balance.UseVisualStyleBackColor = True
-        '
-        'RequireBalanceDoneLabel
-        '
-        Me.RequireBalanceDoneLabel.Location = New System.Drawing.Point(6, 330)
-        Me.RequireBalanceDoneLabel.Name = "RequireBalanceDoneLabel"
-        Me.RequireBalanceDoneLabel.Size = New System.Drawing.Size(190, 18)
-        Me.RequireBalanceDoneLabel.TabIndex = 0
-        Me.RequireBalanceDoneLabel.Text = "Require Balance Done"
-        '
-        'RequireBalanceDoneList
-        '
-        Me.RequireBalanceDoneList.Location = New System.Drawing.Point(200, 327)
-        Me.RequireBalanceDoneList.Name = "RequireBalanceDoneList"
-        Me.RequireBalanceDoneList.Size = New System.Drawing.Size(220, 21)
-        Me.RequireBalanceDoneList.TabIndex = 1
-        '
-        'UnbalAutoCellLimitList
-        '
-        Me.UnbalAutoCellLimitList.Location = New System.Drawing.Point(200, 393)
-        Me.UnbalAutoCellLimitList.Name = "UnbalAutoCellLimitList"
-        Me.UnbalAutoCellLimitList.Size = New System.Drawing.Size(220, 21)
-        Me.UnbalAutoCellLimitList.TabIndex = 2
-        '
-        'UnbalAutoCellLimitLabel
-        '
-        Me.UnbalAutoCellLimitLabel.Location = New System.Drawing.Point(6, 396)
-        Me.UnbalAutoCellLimitLabel.Name = "UnbalAutoCellLimitLabel"
-        Me.UnbalAutoCellLimitLabel.Size = New System.Drawing.Size(190, 18)
-        Me.UnbalAutoCellLimitLabel.TabIndex = 3
-        Me.UnbalAutoCellLimitLabel.Text = "Unbal Auto Cell Limit"
-        '
-        'BalDischargeLabel
-        '
-        Me.BalDischargeLabel.Location = New System.Drawing.Point(6, 198)
-        Me.BalDischargeLabel.Name = "BalDischargeLabel"
-        Me.BalDischargeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalDischargeLabel.TabIndex = 4
-        Me.BalDischargeLabel.Text = "Bal Discharge"
-        '
-        'BalDischargeList
-        '
-        Me.BalDischargeList.Location = New System.Drawing.Point(200, 195)
-        Me.BalDischargeList.Name = "BalDischargeList"
-        Me.BalDischargeList.Size = New System.Drawing.Size(220, 21)
-        Me.BalDischargeList.TabIndex = 5
-        '
-        'UnbalCellLimitLabel
-        '
-        Me.UnbalCellLimitLabel.Location = New System.Drawing.Point(6, 363)
-        Me.UnbalCellLimitLabel.Name = "UnbalCellLimitLabel"
-        Me.UnbalCellLimitLabel.Size = New System.Drawing.Size(190, 18)
-        Me.UnbalCellLimitLabel.TabIndex = 6
-        Me.UnbalCellLimitLabel.Text = "Unbal Cell Limit"
-        '
-        'UnbalCellLimitList
-        '
-        Me.UnbalCellLimitList.Location = New System.Drawing.Point(200, 360)
-        Me.UnbalCellLimitList.Name = "UnbalCellLimitList"
-        Me.UnbalCellLimitList.Size = New System.Drawing.Size(220, 21)
-        Me.UnbalCellLimitList.TabIndex = 7
-        '
-        'BalanceCSETLabel
-        '
-        Me.BalanceCSETLabel.Location = New System.Drawing.Point(6, 297)
-        Me.BalanceCSETLabel.Name = "BalanceCSETLabel"
-        Me.BalanceCSETLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalanceCSETLabel.TabIndex = 8
-        Me.BalanceCSETLabel.Text = "Balance CSET"
-        '
-        'BalanceCSETList
-        '
-        Me.BalanceCSETList.Location = New System.Drawing.Point(200, 294)
-        Me.BalanceCSETList.Name = "BalanceCSETList"
-        Me.BalanceCSETList.Size = New System.Drawing.Size(220, 21)
-        Me.BalanceCSETList.TabIndex = 9
-        '
-        'BalanceSpeed16xLabel
-        '
-        Me.BalanceSpeed16xLabel.Location = New System.Drawing.Point(6, 66)
-        Me.BalanceSpeed16xLabel.Name = "BalanceSpeed16xLabel"
-        Me.BalanceSpeed16xLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalanceSpeed16xLabel.TabIndex = 10
-        Me.BalanceSpeed16xLabel.Text = "Balance Speed16x"
-        '
-        'BalanceSpeed16xList
-        '
-        Me.BalanceSpeed16xList.Location = New System.Drawing.Point(200, 63)
-        Me.BalanceSpeed16xList.Name = "BalanceSpeed16xList"
-        Me.BalanceSpeed16xList.Size = New System.Drawing.Size(220, 21)
-        Me.BalanceSpeed16xList.TabIndex = 11
-        '
-        'BalanceStartVoltsLabel
-        '
-        Me.BalanceStartVoltsLabel.Location = New System.Drawing.Point(6, 99)
-        Me.BalanceStartVoltsLabel.Name = "BalanceStartVoltsLabel"
-        Me.BalanceStartVoltsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalanceStartVoltsLabel.TabIndex = 12
-        Me.BalanceStartVoltsLabel.Text = "Balance Start Volts"
-        '
-        'BalanceStartVoltsList
-        '
-        Me.BalanceStartVoltsList.Location = New System.Drawing.Point(200, 96)
-        Me.BalanceStartVoltsList.Name = "BalanceStartVoltsList"
-        Me.BalanceStartVoltsList.Size = New System.Drawing.Size(220, 21)
-        Me.BalanceStartVoltsList.TabIndex = 13
-        '
-        'BalAmpsLimitLabel
-        '
-        Me.BalAmpsLimitLabel.Location = New System.Drawing.Point(6, 264)
-        Me.BalAmpsLimitLabel.Name = "BalAmpsLimitLabel"
-        Me.BalAmpsLimitLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalAmpsLimitLabel.TabIndex = 14
-        Me.BalAmpsLimitLabel.Text = "Bal Amps Limit"
-        '
-        'BalAmpsLimitList
-        '
-        Me.BalAmpsLimitList.Location = New System.Drawing.Point(200, 261)
-        Me.BalAmpsLimitList.Name = "BalAmpsLimitList"
-        Me.BalAmpsLimitList.Size = New System.Drawing.Size(220, 21)
-        Me.BalAmpsLimitList.TabIndex = 15
-        '
-        'BalSetPointLabel
-        '
-        Me.BalSetPointLabel.Location = New System.Drawing.Point(6, 132)
-        Me.BalSetPointLabel.Name = "BalSetPointLabel"
-        Me.BalSetPointLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalSetPointLabel.TabIndex = 16
-        Me.BalSetPointLabel.Text = "Bal Set Point"
-        '
-        'BalSetPointList
-        '
-        Me.BalSetPointList.Location = New System.Drawing.Point(200, 129)
-        Me.BalSetPointList.Name = "BalSetPointList"
-        Me.BalSetPointList.Size = New System.Drawing.Size(220, 21)
-        Me.BalSetPointList.TabIndex = 17
-        '
-        'BalanceModeList
-        '
-        Me.BalanceModeList.Location = New System.Drawing.Point(200, 30)
-        Me.BalanceModeList.Name = "BalanceModeList"
-        Me.BalanceModeList.Size = New System.Drawing.Size(220, 21)
-        Me.BalanceModeList.TabIndex = 18
-        '
-        'BalanceModeLabel
-        '
-        Me.BalanceModeLabel.Location = New System.Drawing.Point(6, 33)
-        Me.BalanceModeLabel.Name = "BalanceModeLabel"
-        Me.BalanceModeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalanceModeLabel.TabIndex = 19
-        Me.BalanceModeLabel.Text = "Balance Mode"
-        '
-        'PresetBalance
-        '
-        Me.PresetBalance.Location = New System.Drawing.Point(6, 4)
-        Me.PresetBalance.Name = "PresetBalance"
-        Me.PresetBalance.Size = New System.Drawing.Size(400, 20)
-        Me.PresetBalance.TabIndex = 20
-        Me.PresetBalance.Text = "Preset Balance"
-        '
-        'BalChargeLabel
-        '
-        Me.BalChargeLabel.Location = New System.Drawing.Point(6, 165)
-        Me.BalChargeLabel.Name = "BalChargeLabel"
-        Me.BalChargeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalChargeLabel.TabIndex = 21
-        Me.BalChargeLabel.Text = "Bal Charge"
-        '
-        'BalChargeList
-        '
-        Me.BalChargeList.Location = New System.Drawing.Point(200, 162)
-        Me.BalChargeList.Name = "BalChargeList"
-        Me.BalChargeList.Size = New System.Drawing.Size(220, 21)
-        Me.BalChargeList.TabIndex = 22
-        '
-        'BalDeadBandLabel
-        '
-        Me.BalDeadBandLabel.Location = New System.Drawing.Point(6, 231)
-        Me.BalDeadBandLabel.Name = "BalDeadBandLabel"
-        Me.BalDeadBandLabel.Size = New System.Drawing.Size(190, 18)
-        Me.BalDeadBandLabel.TabIndex = 23
-        Me.BalDeadBandLabel.Text = "Bal Dead Band"
-        '
-        'BalDeadBandList
-        '
-        Me.BalDeadBandList.Location = New System.Drawing.Point(200, 228)
-        Me.BalDeadBandList.Name = "BalDeadBandList"
-        Me.BalDeadBandList.Size = New System.Drawing.Size(220, 21)
-        Me.BalDeadBandList.TabIndex = 24
-        '
-        'General
-        '
-        Me.General.Controls.Add(Me.ChecksumLabel)
-        Me.General.Controls.Add(Me.ChecksumList)
-        Me.General.Controls.Add(Me.VersionLabel)
-        Me.General.Controls.Add(Me.VersionList)
-        Me.General.Controls.Add(Me.PackCapacityList)
-        Me.General.Controls.Add(Me.StartPacksLabel)
-        Me.General.Controls.Add(Me.StartPacksList)
-        Me.General.Controls.Add(Me.OptimizationList)
-        Me.General.Controls.Add(Me.OptimizationLabel)
-        Me.General.Controls.Add(Me.LockPresetList)
-        Me.General.Controls.Add(Me.LockPresetLabel)
-        Me.General.Controls.Add(Me.ShowValidatedList)
-        Me.General.Controls.Add(Me.ShowValidatedLabel)
-        Me.General.Controls.Add(Me.CreatedONLabel)
-        Me.General.Controls.Add(Me.CreatedONList)
-        Me.General.Controls.Add(Me.PowerModeLabel)
-        Me.General.Controls.Add(Me.PowerModeList)
-        Me.General.Controls.Add(Me.FrequencyList)
-        Me.General.Controls.Add(Me.FrequencyLabel)
-        Me.General.Controls.Add(Me.PackCapacityLabel)
-        Me.General.Controls.Add(Me.CellsLabel)
-        Me.General.Controls.Add(Me.CellsList)
-        Me.General.Controls.Add(Me.MaxAmpsList)
-        Me.General.Controls.Add(Me.MaxAmpsLabel)
-        Me.General.Controls.Add(Me.PresetGeneral)
-        Me.General.Controls.Add(Me.VGain2PList)
-        Me.General.Controls.Add(Me.VGain2PLabel)
-        Me.General.Controls.Add(Me.ChemistryLabel)
-        Me.General.Controls.Add(Me.ChemistryList)
-        Me.General.AutoScroll = True
-        Me.General.Location = New System.Drawing.Point(4, 22)
-        Me.General.Name = "General"
-        Me.General.Padding = New System.Windows.Forms.Padding(3)
-        Me.General.Size = New System.Drawing.Size(444, 448)
-        Me.General.TabIndex = 4
-        Me.General.Text = "General"
-        Me.General.UseVisualStyleBackColor = True
-        '
-        'ChecksumLabel
-        '
-        Me.ChecksumLabel.Location = New System.Drawing.Point(6, 297)
-        Me.ChecksumLabel.Name = "ChecksumLabel"
-        Me.ChecksumLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ChecksumLabel.TabIndex = 0
-        Me.ChecksumLabel.Text = "Checksum"
-        '
-        'ChecksumList
-        '
-        Me.ChecksumList.Location = New System.Drawing.Point(200, 294)
-        Me.ChecksumList.Name = "ChecksumList"
-        Me.ChecksumList.Size = New System.Drawing.Size(220, 21)
-        Me.ChecksumList.TabIndex = 1
-        '
-        'VersionLabel
-        '
-        Me.VersionLabel.Location = New System.Drawing.Point(6, 165)
-        Me.VersionLabel.Name = "VersionLabel"
-        Me.VersionLabel.Size = New System.Drawing.Size(190, 18)
-        Me.VersionLabel.TabIndex = 2
-        Me.VersionLabel.Text = "Version"
-        '
-        'VersionList
-        '
-        Me.VersionList.Location = New System.Drawing.Point(200, 162)
-        Me.VersionList.Name = "VersionList"
-        Me.VersionList.Size = New System.Drawing.Size(220, 21)
-        Me.VersionList.TabIndex = 3
-        '
-        'PackCapacityList
-        '
-        Me.PackCapacityList.Location = New System.Drawing.Point(200, 129)
-        Me.PackCapacityList.Name = "PackCapacityList"
-        Me.PackCapacityList.Size = New System.Drawing.Size(220, 21)
-        Me.PackCapacityList.TabIndex = 4
-        '
-        'StartPacksLabel
-        '
-        Me.StartPacksLabel.Location = New System.Drawing.Point(6, 99)
-        Me.StartPacksLabel.Name = "StartPacksLabel"
-        Me.StartPacksLabel.Size = New System.Drawing.Size(190, 18)
-        Me.StartPacksLabel.TabIndex = 5
-        Me.StartPacksLabel.Text = "Start Packs"
-        '
-        'StartPacksList
-        '
-        Me.StartPacksList.Location = New System.Drawing.Point(200, 96)
-        Me.StartPacksList.Name = "StartPacksList"
-        Me.StartPacksList.Size = New System.Drawing.Size(220, 21)
-        Me.StartPacksList.TabIndex = 6
-        '
-        'OptimizationList
-        '
-        Me.OptimizationList.Location = New System.Drawing.Point(200, 327)
-        Me.OptimizationList.Name = "OptimizationList"
-        Me.OptimizationList.Size = New System.Drawing.Size(220, 21)
-        Me.OptimizationList.TabIndex = 7
-        '
-        'OptimizationLabel
-        '
-        Me.OptimizationLabel.Location = New System.Drawing.Point(6, 330)
-        Me.OptimizationLabel.Name = "OptimizationLabel"
-        Me.OptimizationLabel.Size = New System.Drawing.Size(190, 18)
-        Me.OptimizationLabel.TabIndex = 8
-        Me.OptimizationLabel.Text = "Optimization"
-        '
-        'LockPresetList
-        '
-        Me.LockPresetList.Location = New System.Drawing.Point(200, 228)
-        Me.LockPresetList.Name = "LockPresetList"
-        Me.LockPresetList.Size = New System.Drawing.Size(220, 21)
-        Me.LockPresetList.TabIndex = 9
-        '
-        'LockPresetLabel
-        '
-        Me.LockPresetLabel.Location = New System.Drawing.Point(6, 231)
-        Me.LockPresetLabel.Name = "LockPresetLabel"
-        Me.LockPresetLabel.Size = New System.Drawing.Size(190, 18)
-        Me.LockPresetLabel.TabIndex = 10
-        Me.LockPresetLabel.Text = "Lock Preset"
-        '
-        'ShowValidatedList
-        '
-        Me.ShowValidatedList.Location = New System.Drawing.Point(200, 261)
-        Me.ShowValidatedList.Name = "ShowValidatedList"
-        Me.ShowValidatedList.Size = New System.Drawing.Size(220, 21)
-        Me.ShowValidatedList.TabIndex = 11
-        '
-        'ShowValidatedLabel
-        '
-        Me.ShowValidatedLabel.Location = New System.Drawing.Point(6, 264)
-        Me.ShowValidatedLabel.Name = "ShowValidatedLabel"
-        Me.ShowValidatedLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ShowValidatedLabel.TabIndex = 12
-        Me.ShowValidatedLabel.Text = "Show Validated"
-        '
-        'CreatedONLabel
-        '
-        Me.CreatedONLabel.Location = New System.Drawing.Point(6, 198)
-        Me.CreatedONLabel.Name = "CreatedONLabel"
-        Me.CreatedONLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CreatedONLabel.TabIndex = 13
-        Me.CreatedONLabel.Text = "Created ON"
-        '
-        'CreatedONList
-        '
-        Me.CreatedONList.Location = New System.Drawing.Point(200, 195)
-        Me.CreatedONList.Name = "CreatedONList"
-        Me.CreatedONList.Size = New System.Drawing.Size(220, 21)
-        Me.CreatedONList.TabIndex = 14
-        '
-        'PowerModeLabel
-        '
-        Me.PowerModeLabel.Location = New System.Drawing.Point(6, 363)
-        Me.PowerModeLabel.Name = "PowerModeLabel"
-        Me.PowerModeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.PowerModeLabel.TabIndex = 15
-        Me.PowerModeLabel.Text = "Power Mode"
-        '
-        'PowerModeList
-        '
-        Me.PowerModeList.Location = New System.Drawing.Point(200, 360)
-        Me.PowerModeList.Name = "PowerModeList"
-        Me.PowerModeList.Size = New System.Drawing.Size(220, 21)
-        Me.PowerModeList.TabIndex = 16
-        '
-        'FrequencyList
-        '
-        Me.FrequencyList.Location = New System.Drawing.Point(200, 426)
-        Me.FrequencyList.Name = "FrequencyList"
-        Me.FrequencyList.Size = New System.Drawing.Size(220, 21)
-        Me.FrequencyList.TabIndex = 17
-        '
-        'FrequencyLabel
-        '
-        Me.FrequencyLabel.Location = New System.Drawing.Point(6, 429)
-        Me.FrequencyLabel.Name = "FrequencyLabel"
-        Me.FrequencyLabel.Size = New System.Drawing.Size(190, 18)
-        Me.FrequencyLabel.TabIndex = 18
-        Me.FrequencyLabel.Text = "Frequency"
-        '
-        'PackCapacityLabel
-        '
-        Me.PackCapacityLabel.Location = New System.Drawing.Point(6, 132)
-        Me.PackCapacityLabel.Name = "PackCapacityLabel"
-        Me.PackCapacityLabel.Size = New System.Drawing.Size(190, 18)
-        Me.PackCapacityLabel.TabIndex = 19
-        Me.PackCapacityLabel.Text = "Pack Capacity"
-        '
-        'CellsLabel
-        '
-        Me.CellsLabel.Location = New System.Drawing.Point(6, 66)
-        Me.CellsLabel.Name = "CellsLabel"
-        Me.CellsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CellsLabel.TabIndex = 20
-        Me.CellsLabel.Text = "Cells"
-        '
-        'CellsList
-        '
-        Me.CellsList.Location = New System.Drawing.Point(200, 63)
-        Me.CellsList.Name = "CellsList"
-        Me.CellsList.Size = New System.Drawing.Size(220, 21)
-        Me.CellsList.TabIndex = 21
-        '
-        'MaxAmpsList
-        '
-        Me.MaxAmpsList.Location = New System.Drawing.Point(200, 393)
-        Me.MaxAmpsList.Name = "MaxAmpsList"
-        Me.MaxAmpsList.Size = New System.Drawing.Size(220, 21)
-        Me.MaxAmpsList.TabIndex = 22
-        '
-        'MaxAmpsLabel
-        '
-        Me.MaxAmpsLabel.Location = New System.Drawing.Point(6, 396)
-        Me.MaxAmpsLabel.Name = "MaxAmpsLabel"
-        Me.MaxAmpsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.MaxAmpsLabel.TabIndex = 23
-        Me.MaxAmpsLabel.Text = "Max Amps"
-        '
-        'PresetGeneral
-        '
-        Me.PresetGeneral.Location = New System.Drawing.Point(6, 4)
-        Me.PresetGeneral.Name = "PresetGeneral"
-        Me.PresetGeneral.Size = New System.Drawing.Size(400, 20)
-        Me.PresetGeneral.TabIndex = 24
-        Me.PresetGeneral.Text = "Preset General"
-        '
-        'VGain2PList
-        '
-        Me.VGain2PList.Location = New System.Drawing.Point(200, 459)
-        Me.VGain2PList.Name = "VGain2PList"
-        Me.VGain2PList.Size = New System.Drawing.Size(220, 21)
-        Me.VGain2PList.TabIndex = 25
-        '
-        'VGain2PLabel
-        '
-        Me.VGain2PLabel.Location = New System.Drawing.Point(6, 462)
-        Me.VGain2PLabel.Name = "VGain2PLabel"
-        Me.VGain2PLabel.Size = New System.Drawing.Size(190, 18)
-        Me.VGain2PLabel.TabIndex = 26
-        Me.VGain2PLabel.Text = "V Gain2 P"
-        '
-        'ChemistryLabel
-        '
-        Me.ChemistryLabel.Location = New System.Drawing.Point(6, 33)
-        Me.ChemistryLabel.Name = "ChemistryLabel"
-        Me.ChemistryLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ChemistryLabel.TabIndex = 27
-        Me.ChemistryLabel.Text = "Chemistry"
-        '
-        'ChemistryList
-        '
-        Me.ChemistryList.Location = New System.Drawing.Point(200, 30)
-        Me.ChemistryList.Name = "ChemistryList"
-        Me.ChemistryList.Size = New System.Drawing.Size(220, 21)
-        Me.ChemistryList.TabIndex = 28
-        '
-        'Screens
-        '
-        Me.Screens.Controls.Add(Me.Screen1HideList)
-        Me.Screens.Controls.Add(Me.Screen0HideList)
-        Me.Screens.Controls.Add(Me.Screen7HideList)
-        Me.Screens.Controls.Add(Me.Screen6HideList)
-        Me.Screens.Controls.Add(Me.Screen5HideList)
-        Me.Screens.Controls.Add(Me.Screen4HideList)
-        Me.Screens.Controls.Add(Me.Screen3HideList)
-        Me.Screens.Controls.Add(Me.Screen2HideList)
-        Me.Screens.Controls.Add(Me.Screen0Example)
-        Me.Screens.Controls.Add(Me.Screen1Example)
-        Me.Screens.Controls.Add(Me.Screen2List)
-        Me.Screens.Controls.Add(Me.Screen3List)
-        Me.Screens.Controls.Add(Me.Screen4List)
-        Me.Screens.Controls.Add(Me.Screen5List)
-        Me.Screens.Controls.Add(Me.Screen6List)
-        Me.Screens.Controls.Add(Me.Screen7List)
-        Me.Screens.Controls.Add(Me.Screen0List)
-        Me.Screens.Controls.Add(Me.Screen1List)
-        Me.Screens.Controls.Add(Me.PresetScreens)
-        Me.Screens.Controls.Add(Me.Screen9Example)
-        Me.Screens.Controls.Add(Me.Screen8Example)
-        Me.Screens.Controls.Add(Me.Screen7Example)
-        Me.Screens.Controls.Add(Me.Screen6Example)
-        Me.Screens.Controls.Add(Me.Screen5Example)
-        Me.Screens.Controls.Add(Me.Screen4Example)
-        Me.Screens.Controls.Add(Me.Screen3Example)
-        Me.Screens.Controls.Add(Me.Screen2Example)
-        Me.Screens.Controls.Add(Me.Screen9HideList)
-        Me.Screens.Controls.Add(Me.Screen9List)
-        Me.Screens.Controls.Add(Me.Screen8HideList)
-        Me.Screens.Controls.Add(Me.Screen8List)
-        Me.Screens.Controls.Add(Me.Screen10Example)
-        Me.Screens.Controls.Add(Me.Screen10HideList)
-        Me.Screens.Controls.Add(Me.Screen10List)
-        Me.Screens.Controls.Add(Me.Screen11Example)
-        Me.Screens.Controls.Add(Me.Screen11HideList)
-        Me.Screens.Controls.Add(Me.Screen11List)
-        Me.Screens.Controls.Add(Me.Screen0Number)
-        Me.Screens.Controls.Add(Me.Screen11Number)
-        Me.Screens.Controls.Add(Me.Screen10Number)
-        Me.Screens.Controls.Add(Me.Screen9Number)
-        Me.Screens.Controls.Add(Me.Screen8Number)
-        Me.Screens.Controls.Add(Me.Screen7Number)
-        Me.Screens.Controls.Add(Me.Screen6Number)
-        Me.Screens.Controls.Add(Me.Screen5Number)
-        Me.Screens.Controls.Add(Me.Screen4Number)
-        Me.Screens.Controls.Add(Me.Screen3Number)
-        Me.Screens.Controls.Add(Me.Screen2Number)
-        Me.Screens.Controls.Add(Me.Screen1Number)
-        Me.Screens.AutoScroll = True
-        Me.Screens.Location = New System.Drawing.Point(4, 22)
-        Me.Screens.Name = "Screens"
-        Me.Screens.Padding = New System.Windows.Forms.Padding(3)
-        Me.Screens.Size = New System.Drawing.Size(444, 448)
-        Me.Screens.TabIndex = 5
-        Me.Screens.Text = "Screens"
-        Me.Screens.UseVisualStyleBackColor = True
-        '
-        'Screen1HideList
-        '
-        Me.Screen1HideList.Location = New System.Drawing.Point(342, 63)
-        Me.Screen1HideList.Name = "Screen1HideList"
-        Me.Screen1HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen1HideList.TabIndex = 0
-        '
-        'Screen0HideList
-        '
-        Me.Screen0HideList.Location = New System.Drawing.Point(342, 30)
-        Me.Screen0HideList.Name = "Screen0HideList"
-        Me.Screen0HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen0HideList.TabIndex = 1
-        '
-        'Screen7HideList
-        '
-        Me.Screen7HideList.Location = New System.Drawing.Point(342, 261)
-        Me.Screen7HideList.Name = "Screen7HideList"
-        Me.Screen7HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen7HideList.TabIndex = 2
-        '
-        'Screen6HideList
-        '
-        Me.Screen6HideList.Location = New System.Drawing.Point(342, 228)
-        Me.Screen6HideList.Name = "Screen6HideList"
-        Me.Screen6HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen6HideList.TabIndex = 3
-        '
-        'Screen5HideList
-        '
-        Me.Screen5HideList.Location = New System.Drawing.Point(342, 195)
-        Me.Screen5HideList.Name = "Screen5HideList"
-        Me.Screen5HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen5HideList.TabIndex = 4
-        '
-        'Screen4HideList
-        '
-        Me.Screen4HideList.Location = New System.Drawing.Point(342, 162)
-        Me.Screen4HideList.Name = "Screen4HideList"
-        Me.Screen4HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen4HideList.TabIndex = 5
-        '
-        'Screen3HideList
-        '
-        Me.Screen3HideList.Location = New System.Drawing.Point(342, 129)
-        Me.Screen3HideList.Name = "Screen3HideList"
-        Me.Screen3HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen3HideList.TabIndex = 6
-        '
-        'Screen2HideList
-        '
-        Me.Screen2HideList.Location = New System.Drawing.Point(342, 96)
-        Me.Screen2HideList.Name = "Screen2HideList"
-        Me.Screen2HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen2HideList.TabIndex = 7
-        '
-        'Screen0Example
-        '
-        Me.Screen0Example.ReadOnly = True
-        Me.Screen0Example.Location = New System.Drawing.Point(196, 30)
-        Me.Screen0Example.Name = "Screen0Example"
-        Me.Screen0Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen0Example.TabIndex = 8
-        '
-        'Screen1Example
-        '
-        Me.Screen1Example.ReadOnly = True
-        Me.Screen1Example.Location = New System.Drawing.Point(196, 63)
-        Me.Screen1Example.Name = "Screen1Example"
-        Me.Screen1Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen1Example.TabIndex = 9
-        '
-        'Screen2List
-        '
-        Me.Screen2List.Location = New System.Drawing.Point(40, 96)
-        Me.Screen2List.Name = "Screen2List"
-        Me.Screen2List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen2List.TabIndex = 10
-        '
-        'Screen3List
-        '
-        Me.Screen3List.Location = New System.Drawing.Point(40, 129)
-        Me.Screen3List.Name = "Screen3List"
-        Me.Screen3List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen3List.TabIndex = 11
-        '
-        'Screen4List
-        '
-        Me.Screen4List.Location = New System.Drawing.Point(40, 162)
-        Me.Screen4List.Name = "Screen4List"
-        Me.Screen4List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen4List.TabIndex = 12
-        '
-        'Screen5List
-        '
-        Me.Screen5List.Location = New System.Drawing.Point(40, 195)
-        Me.Screen5List.Name = "Screen5List"
-        Me.Screen5List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen5List.TabIndex = 13
-        '
-        'Screen6List
-        '
-        Me.Screen6List.Location = New System.Drawing.Point(40, 228)
-        Me.Screen6List.Name = "Screen6List"
-        Me.Screen6List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen6List.TabIndex = 14
-        '
-        'Screen7List
-        '
-        Me.Screen7List.Location = New System.Drawing.Point(40, 261)
-        Me.Screen7List.Name = "Screen7List"
-        Me.Screen7List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen7List.TabIndex = 15
-        '
-        'Screen0List
-        '
-        Me.Screen0List.Location = New System.Drawing.Point(40, 30)
-        Me.Screen0List.Name = "Screen0List"
-        Me.Screen0List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen0List.TabIndex = 16
-        '
-        'Screen1List
-        '
-        Me.Screen1List.Location = New System.Drawing.Point(40, 63)
-        Me.Screen1List.Name = "Screen1List"
-        Me.Screen1List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen1List.TabIndex = 17
-        '
-        'PresetScreens
-        '
-        Me.PresetScreens.Location = New System.Drawing.Point(6, 4)
-        Me.PresetScreens.Name = "PresetScreens"
-        Me.PresetScreens.Size = New System.Drawing.Size(400, 20)
-        Me.PresetScreens.TabIndex = 18
-        Me.PresetScreens.Text = "Preset Screens"
-        '
-        'Screen9Example
-        '
-        Me.Screen9Example.ReadOnly = True
-        Me.Screen9Example.Location = New System.Drawing.Point(196, 327)
-        Me.Screen9Example.Name = "Screen9Example"
-        Me.Screen9Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen9Example.TabIndex = 19
-        '
-        'Screen8Example
-        '
-        Me.Screen8Example.ReadOnly = True
-        Me.Screen8Example.Location = New System.Drawing.Point(196, 294)
-        Me.Screen8Example.Name = "Screen8Example"
-        Me.Screen8Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen8Example.TabIndex = 20
-        '
-        'Screen7Example
-        '
-        Me.Screen7Example.ReadOnly = True
-        Me.Screen7Example.Location = New System.Drawing.Point(196, 261)
-        Me.Screen7Example.Name = "Screen7Example"
-        Me.Screen7Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen7Example.TabIndex = 21
-        '
-        'Screen6Example
-        '
-        Me.Screen6Example.ReadOnly = True
-        Me.Screen6Example.Location = New System.Drawing.Point(196, 228)
-        Me.Screen6Example.Name = "Screen6Example"
-        Me.Screen6Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen6Example.TabIndex = 22
-        '
-        'Screen5Example
-        '
-        Me.Screen5Example.ReadOnly = True
-        Me.Screen5Example.Location = New System.Drawing.Point(196, 195)
-        Me.Screen5Example.Name = "Screen5Example"
-        Me.Screen5Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen5Example.TabIndex = 23
-        '
-        'Screen4Example
-        '
-        Me.Screen4Example.ReadOnly = True
-        Me.Screen4Example.Location = New System.Drawing.Point(196, 162)
-        Me.Screen4Example.Name = "Screen4Example"
-        Me.Screen4Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen4Example.TabIndex = 24
-        '
-        'Screen3Example
-        '
-        Me.Screen3Example.ReadOnly = True
-        Me.Screen3Example.Location = New System.Drawing.Point(196, 129)
-        Me.Screen3Example.Name = "Screen3Example"
-        Me.Screen3Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen3Example.TabIndex = 25
-        '
-        'Screen2Example
-        '
-        Me.Screen2Example.ReadOnly = True
-        Me.Screen2Example.Location = New System.Drawing.Point(196, 96)
-        Me.Screen2Example.Name = "Screen2Example"
-        Me.Screen2Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen2Example.TabIndex = 26
-        '
-        'Screen9HideList
-        '
-        Me.Screen9HideList.Location = New System.Drawing.Point(342, 327)
-        Me.Screen9HideList.Name = "Screen9HideList"
-        Me.Screen9HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen9HideList.TabIndex = 27
-        '
-        'Screen9List
-        '
-        Me.Screen9List.Location = New System.Drawing.Point(40, 327)
-        Me.Screen9List.Name = "Screen9List"
-        Me.Screen9List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen9List.TabIndex = 28
-        '
-        'Screen8HideList
-        '
-        Me.Screen8HideList.Location = New System.Drawing.Point(342, 294)
-        Me.Screen8HideList.Name = "Screen8HideList"
-        Me.Screen8HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen8HideList.TabIndex = 29
-        '
-        'Screen8List
-        '
-        Me.Screen8List.Location = New System.Drawing.Point(40, 294)
-        Me.Screen8List.Name = "Screen8List"
-        Me.Screen8List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen8List.TabIndex = 30
-        '
-        'Screen10Example
-        '
-        Me.Screen10Example.ReadOnly = True
-        Me.Screen10Example.Location = New System.Drawing.Point(196, 360)
-        Me.Screen10Example.Name = "Screen10Example"
-        Me.Screen10Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen10Example.TabIndex = 31
-        '
-        'Screen10HideList
-        '
-        Me.Screen10HideList.Location = New System.Drawing.Point(342, 360)
-        Me.Screen10HideList.Name = "Screen10HideList"
-        Me.Screen10HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen10HideList.TabIndex = 32
-        '
-        'Screen10List
-        '
-        Me.Screen10List.Location = New System.Drawing.Point(40, 360)
-        Me.Screen10List.Name = "Screen10List"
-        Me.Screen10List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen10List.TabIndex = 33
-        '
-        'Screen11Example
-        '
-        Me.Screen11Example.ReadOnly = True
-        Me.Screen11Example.Location = New System.Drawing.Point(196, 393)
-        Me.Screen11Example.Name = "Screen11Example"
-        Me.Screen11Example.Size = New System.Drawing.Size(140, 20)
-        Me.Screen11Example.TabIndex = 34
-        '
-        'Screen11HideList
-        '
-        Me.Screen11HideList.Location = New System.Drawing.Point(342, 393)
-        Me.Screen11HideList.Name = "Screen11HideList"
-        Me.Screen11HideList.Size = New System.Drawing.Size(80, 21)
-        Me.Screen11HideList.TabIndex = 35
-        '
-        'Screen11List
-        '
-        Me.Screen11List.Location = New System.Drawing.Point(40, 393)
-        Me.Screen11List.Name = "Screen11List"
-        Me.Screen11List.Size = New System.Drawing.Size(150, 21)
-        Me.Screen11List.TabIndex = 36
-        '
-        'Screen0Number
-        '
-        Me.Screen0Number.Location = New System.Drawing.Point(6, 30)
-        Me.Screen0Number.Name = "Screen0Number"
-        Me.Screen0Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen0Number.TabIndex = 37
-        Me.Screen0Number.Text = "1"
-        '
-        'Screen11Number
-        '
-        Me.Screen11Number.Location = New System.Drawing.Point(6, 393)
-        Me.Screen11Number.Name = "Screen11Number"
-        Me.Screen11Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen11Number.TabIndex = 38
-        Me.Screen11Number.Text = "12"
-        '
-        'Screen10Number
-        '
-        Me.Screen10Number.Location = New System.Drawing.Point(6, 360)
-        Me.Screen10Number.Name = "Screen10Number"
-        Me.Screen10Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen10Number.TabIndex = 39
-        Me.Screen10Number.Text = "11"
-        '
-        'Screen9Number
-        '
-        Me.Screen9Number.Location = New System.Drawing.Point(6, 327)
-        Me.Screen9Number.Name = "Screen9Number"
-        Me.Screen9Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen9Number.TabIndex = 40
-        Me.Screen9Number.Text = "10"
-        '
-        'Screen8Number
-        '
-        Me.Screen8Number.Location = New System.Drawing.Point(6, 294)
-        Me.Screen8Number.Name = "Screen8Number"
-        Me.Screen8Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen8Number.TabIndex = 41
-        Me.Screen8Number.Text = "9"
-        '
-        'Screen7Number
-        '
-        Me.Screen7Number.Location = New System.Drawing.Point(6, 261)
-        Me.Screen7Number.Name = "Screen7Number"
-        Me.Screen7Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen7Number.TabIndex = 42
-        Me.Screen7Number.Text = "8"
-        '
-        'Screen6Number
-        '
-        Me.Screen6Number.Location = New System.Drawing.Point(6, 228)
-        Me.Screen6Number.Name = "Screen6Number"
-        Me.Screen6Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen6Number.TabIndex = 43
-        Me.Screen6Number.Text = "7"
-        '
-        'Screen5Number
-        '
-        Me.Screen5Number.Location = New System.Drawing.Point(6, 195)
-        Me.Screen5Number.Name = "Screen5Number"
-        Me.Screen5Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen5Number.TabIndex = 44
-        Me.Screen5Number.Text = "6"
-        '
-        'Screen4Number
-        '
-        Me.Screen4Number.Location = New System.Drawing.Point(6, 162)
-        Me.Screen4Number.Name = "Screen4Number"
-        Me.Screen4Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen4Number.TabIndex = 45
-        Me.Screen4Number.Text = "5"
-        '
-        'Screen3Number
-        '
-        Me.Screen3Number.Location = New System.Drawing.Point(6, 129)
-        Me.Screen3Number.Name = "Screen3Number"
-        Me.Screen3Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen3Number.TabIndex = 46
-        Me.Screen3Number.Text = "4"
-        '
-        'Screen2Number
-        '
-        Me.Screen2Number.Location = New System.Drawing.Point(6, 96)
-        Me.Screen2Number.Name = "Screen2Number"
-        Me.Screen2Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen2Number.TabIndex = 47
-        Me.Screen2Number.Text = "3"
-        '
-        'Screen1Number
-        '
-        Me.Screen1Number.Location = New System.Drawing.Point(6, 63)
-        Me.Screen1Number.Name = "Screen1Number"
-        Me.Screen1Number.Size = New System.Drawing.Size(30, 21)
-        Me.Screen1Number.TabIndex = 48
-        Me.Screen1Number.Text = "2"
-        '
-        'Fuel
-        '
-        Me.Fuel.Controls.Add(Me.UseFuelLabel)
-        Me.Fuel.Controls.Add(Me.UseFuelList)
-        Me.Fuel.Controls.Add(Me.CustomFuelLabel)
-        Me.Fuel.Controls.Add(Me.CustomFuelList)
-        Me.Fuel.Controls.Add(Me.PresetFuel)
-        Me.Fuel.Controls.Add(Me.FuelTable0Label)
-        Me.Fuel.Controls.Add(Me.FuelTable0List)
-        Me.Fuel.Controls.Add(Me.FuelTable40Label)
-        Me.Fuel.Controls.Add(Me.FuelTable40List)
-        Me.Fuel.Controls.Add(Me.FuelTable30Label)
-        Me.Fuel.Controls.Add(Me.FuelTable30List)
-        Me.Fuel.Controls.Add(Me.FuelTable20Label)
-        Me.Fuel.Controls.Add(Me.FuelTable20List)
-        Me.Fuel.Controls.Add(Me.FuelTable10Label)
-        Me.Fuel.Controls.Add(Me.FuelTable10List)
-        Me.Fuel.Controls.Add(Me.RenrafenOffsetLabel)
-        Me.Fuel.Controls.Add(Me.RenrafenOffsetList)
-        Me.Fuel.Controls.Add(Me.FuelTable100Label)
-        Me.Fuel.Controls.Add(Me.FuelTable100List)
-        Me.Fuel.Controls.Add(Me.FuelTable90Label)
-        Me.Fuel.Controls.Add(Me.FuelTable90List)
-        Me.Fuel.Controls.Add(Me.FuelTable80Label)
-        Me.Fuel.Controls.Add(Me.FuelTable80List)
-        Me.Fuel.Controls.Add(Me.FuelTable70Label)
-        Me.Fuel.Controls.Add(Me.FuelTable70List)
-        Me.Fuel.Controls.Add(Me.FuelTable60Label)
-        Me.Fuel.Controls.Add(Me.FuelTable60List)
-        Me.Fuel.Controls.Add(Me.FuelTable50Label)
-        Me.Fuel.Controls.Add(Me.FuelTable50List)
-        Me.Fuel.AutoScroll = True
-        Me.Fuel.Location = New System.Drawing.Point(4, 22)
-        Me.Fuel.Name = "Fuel"
-        Me.Fuel.Padding = New System.Windows.Forms.Padding(3)
-        Me.Fuel.Size = New System.Drawing.Size(444, 448)
-        Me.Fuel.TabIndex = 6
-        Me.Fuel.Text = "Fuel"
-        Me.Fuel.UseVisualStyleBackColor = True
-        '
-        'UseFuelLabel
-        '
-        Me.UseFuelLabel.Location = New System.Drawing.Point(6, 33)
-        Me.UseFuelLabel.Name = "UseFuelLabel"
-        Me.UseFuelLabel.Size = New System.Drawing.Size(190, 18)
-        Me.UseFuelLabel.TabIndex = 0
-        Me.UseFuelLabel.Text = "Use Fuel"
-        '
-        'UseFuelList
-        '
-        Me.UseFuelList.Location = New System.Drawing.Point(200, 30)
-        Me.UseFuelList.Name = "UseFuelList"
-        Me.UseFuelList.Size = New System.Drawing.Size(220, 21)
-        Me.UseFuelList.TabIndex = 1
-        '
-        'CustomFuelLabel
-        '
-        Me.CustomFuelLabel.Location = New System.Drawing.Point(6, 66)
-        Me.CustomFuelLabel.Name = "CustomFuelLabel"
-        Me.CustomFuelLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CustomFuelLabel.TabIndex = 2
-        Me.CustomFuelLabel.Text = "Custom Fuel"
-        '
-        'CustomFuelList
-        '
-        Me.CustomFuelList.Location = New System.Drawing.Point(200, 63)
-        Me.CustomFuelList.Name = "CustomFuelList"
-        Me.CustomFuelList.Size = New System.Drawing.Size(220, 21)
-        Me.CustomFuelList.TabIndex = 3
-        '
-        'PresetFuel
-        '
-        Me.PresetFuel.Location = New System.Drawing.Point(6, 4)
-        Me.PresetFuel.Name = "PresetFuel"
-        Me.PresetFuel.Size = New System.Drawing.Size(400, 20)
-        Me.PresetFuel.TabIndex = 4
-        Me.PresetFuel.Text = "Preset Fuel"
-        '
-        'FuelTable0Label
-        '
-        Me.FuelTable0Label.Location = New System.Drawing.Point(6, 132)
-        Me.FuelTable0Label.Name = "FuelTable0Label"
-        Me.FuelTable0Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable0Label.TabIndex = 5
-        Me.FuelTable0Label.Text = "Fuel Table0"
-        '
-        'FuelTable0List
-        '
-        Me.FuelTable0List.Location = New System.Drawing.Point(200, 129)
-        Me.FuelTable0List.Name = "FuelTable0List"
-        Me.FuelTable0List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable0List.TabIndex = 6
-        '
-        'FuelTable40Label
-        '
-        Me.FuelTable40Label.Location = New System.Drawing.Point(6, 264)
-        Me.FuelTable40Label.Name = "FuelTable40Label"
-        Me.FuelTable40Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable40Label.TabIndex = 7
-        Me.FuelTable40Label.Text = "Fuel Table40"
-        '
-        'FuelTable40List
-        '
-        Me.FuelTable40List.Location = New System.Drawing.Point(200, 261)
-        Me.FuelTable40List.Name = "FuelTable40List"
-        Me.FuelTable40List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable40List.TabIndex = 8
-        '
-        'FuelTable30Label
-        '
-        Me.FuelTable30Label.Location = New System.Drawing.Point(6, 231)
-        Me.FuelTable30Label.Name = "FuelTable30Label"
-        Me.FuelTable30Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable30Label.TabIndex = 9
-        Me.FuelTable30Label.Text = "Fuel Table30"
-        '
-        'FuelTable30List
-        '
-        Me.FuelTable30List.Location = New System.Drawing.Point(200, 228)
-        Me.FuelTable30List.Name = "FuelTable30List"
-        Me.FuelTable30List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable30List.TabIndex = 10
-        '
-        'FuelTable20Label
-        '
-        Me.FuelTable20Label.Location = New System.Drawing.Point(6, 198)
-        Me.FuelTable20Label.Name = "FuelTable20Label"
-        Me.FuelTable20Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable20Label.TabIndex = 11
-        Me.FuelTable20Label.Text = "Fuel Table20"
-        '
-        'FuelTable20List
-        '
-        Me.FuelTable20List.Location = New System.Drawing.Point(200, 195)
-        Me.FuelTable20List.Name = "FuelTable20List"
-        Me.FuelTable20List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable20List.TabIndex = 12
-        '
-        'FuelTable10Label
-        '
-        Me.FuelTable10Label.Location = New System.Drawing.Point(6, 165)
-        Me.FuelTable10Label.Name = "FuelTable10Label"
-        Me.FuelTable10Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable10Label.TabIndex = 13
-        Me.FuelTable10Label.Text = "Fuel Table10"
-        '
-        'FuelTable10List
-        '
-        Me.FuelTable10List.Location = New System.Drawing.Point(200, 162)
-        Me.FuelTable10List.Name = "FuelTable10List"
-        Me.FuelTable10List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable10List.TabIndex = 14
-        '
-        'RenrafenOffsetLabel
-        '
-        Me.RenrafenOffsetLabel.Location = New System.Drawing.Point(6, 99)
-        Me.RenrafenOffsetLabel.Name = "RenrafenOffsetLabel"
-        Me.RenrafenOffsetLabel.Size = New System.Drawing.Size(190, 18)
-        Me.RenrafenOffsetLabel.TabIndex = 15
-        Me.RenrafenOffsetLabel.Text = "Renrafen Offset"
-        '
-        'RenrafenOffsetList
-        '
-        Me.RenrafenOffsetList.Location = New System.Drawing.Point(200, 96)
-        Me.RenrafenOffsetList.Name = "RenrafenOffsetList"
-        Me.RenrafenOffsetList.Size = New System.Drawing.Size(220, 21)
-        Me.RenrafenOffsetList.TabIndex = 16
-        '
-        'FuelTable100Label
-        '
-        Me.FuelTable100Label.Location = New System.Drawing.Point(6, 462)
-        Me.FuelTable100Label.Name = "FuelTable100Label"
-        Me.FuelTable100Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable100Label.TabIndex = 17
-        Me.FuelTable100Label.Text = "Fuel Table100"
-        '
-        'FuelTable100List
-        '
-        Me.FuelTable100List.Location = New System.Drawing.Point(200, 459)
-        Me.FuelTable100List.Name = "FuelTable100List"
-        Me.FuelTable100List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable100List.TabIndex = 18
-        '
-        'FuelTable90Label
-        '
-        Me.FuelTable90Label.Location = New System.Drawing.Point(6, 429)
-        Me.FuelTable90Label.Name = "FuelTable90Label"
-        Me.FuelTable90Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable90Label.TabIndex = 19
-        Me.FuelTable90Label.Text = "Fuel Table90"
-        '
-        'FuelTable90List
-        '
-        Me.FuelTable90List.Location = New System.Drawing.Point(200, 426)
-        Me.FuelTable90List.Name = "FuelTable90List"
-        Me.FuelTable90List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable90List.TabIndex = 20
-        '
-        'FuelTable80Label
-        '
-        Me.FuelTable80Label.Location = New System.Drawing.Point(6, 396)
-        Me.FuelTable80Label.Name = "FuelTable80Label"
-        Me.FuelTable80Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable80Label.TabIndex = 21
-        Me.FuelTable80Label.Text = "Fuel Table80"
-        '
-        'FuelTable80List
-        '
-        Me.FuelTable80List.Location = New System.Drawing.Point(200, 393)
-        Me.FuelTable80List.Name = "FuelTable80List"
-        Me.FuelTable80List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable80List.TabIndex = 22
-        '
-        'FuelTable70Label
-        '
-        Me.FuelTable70Label.Location = New System.Drawing.Point(6, 363)
-        Me.FuelTable70Label.Name = "FuelTable70Label"
-        Me.FuelTable70Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable70Label.TabIndex = 23
-        Me.FuelTable70Label.Text = "Fuel Table70"
-        '
-        'FuelTable70List
-        '
-        Me.FuelTable70List.Location = New System.Drawing.Point(200, 360)
-        Me.FuelTable70List.Name = "FuelTable70List"
-        Me.FuelTable70List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable70List.TabIndex = 24
-        '
-        'FuelTable60Label
-        '
-        Me.FuelTable60Label.Location = New System.Drawing.Point(6, 330)
-        Me.FuelTable60Label.Name = "FuelTable60Label"
-        Me.FuelTable60Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable60Label.TabIndex = 25
-        Me.FuelTable60Label.Text = "Fuel Table60"
-        '
-        'FuelTable60List
-        '
-        Me.FuelTable60List.Location = New System.Drawing.Point(200, 327)
-        Me.FuelTable60List.Name = "FuelTable60List"
-        Me.FuelTable60List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable60List.TabIndex = 26
-        '
-        'FuelTable50Label
-        '
-        Me.FuelTable50Label.Location = New System.Drawing.Point(6, 297)
-        Me.FuelTable50Label.Name = "FuelTable50Label"
-        Me.FuelTable50Label.Size = New System.Drawing.Size(190, 18)
-        Me.FuelTable50Label.TabIndex = 27
-        Me.FuelTable50Label.Text = "Fuel Table50"
-        '
-        'FuelTable50List
-        '
-        Me.FuelTable50List.Location = New System.Drawing.Point(200, 294)
-        Me.FuelTable50List.Name = "FuelTable50List"
-        Me.FuelTable50List.Size = New System.Drawing.Size(220, 21)
-        Me.FuelTable50List.TabIndex = 28
-        '
-        'Safety
-        '
-        Me.Safety.Controls.Add(Me.SafetyRenrafenMaxLabel)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenMaxList)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenStopList)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenStopLabel)
-        Me.Safety.Controls.Add(Me.CellOverVoltageLabel)
-        Me.Safety.Controls.Add(Me.CellOverVoltageList)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenDiffLabel)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenDiffList)
-        Me.Safety.Controls.Add(Me.PresetSafety)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenAmpsList)
-        Me.Safety.Controls.Add(Me.SafetyRenrafenAmpsLabel)
-        Me.Safety.AutoScroll = True
-        Me.Safety.Location = New System.Drawing.Point(4, 22)
-        Me.Safety.Name = "Safety"
-        Me.Safety.Padding = New System.Windows.Forms.Padding(3)
-        Me.Safety.Size = New System.Drawing.Size(444, 448)
-        Me.Safety.TabIndex = 7
-        Me.Safety.Text = "Safety"
-        Me.Safety.UseVisualStyleBackColor = True
-        '
-        'SafetyRenrafenMaxLabel
-        '
-        Me.SafetyRenrafenMaxLabel.Location = New System.Drawing.Point(6, 99)
-        Me.SafetyRenrafenMaxLabel.Name = "SafetyRenrafenMaxLabel"
-        Me.SafetyRenrafenMaxLabel.Size = New System.Drawing.Size(190, 18)
-        Me.SafetyRenrafenMaxLabel.TabIndex = 0
-        Me.SafetyRenrafenMaxLabel.Text = "Safety Renrafen Max"
-        '
-        'SafetyRenrafenMaxList
-        '
-        Me.SafetyRenrafenMaxList.Location = New System.Drawing.Point(200, 96)
-        Me.SafetyRenrafenMaxList.Name = "SafetyRenrafenMaxList"
-        Me.SafetyRenrafenMaxList.Size = New System.Drawing.Size(220, 21)
-        Me.SafetyRenrafenMaxList.TabIndex = 1
-        '
-        'SafetyRenrafenStopList
-        '
-        Me.SafetyRenrafenStopList.Location = New System.Drawing.Point(200, 63)
-        Me.SafetyRenrafenStopList.Name = "SafetyRenrafenStopList"
-        Me.SafetyRenrafenStopList.Size = New System.Drawing.Size(220, 21)
-        Me.SafetyRenrafenStopList.TabIndex = 2
-        '
-        'SafetyRenrafenStopLabel
-        '
-        Me.SafetyRenrafenStopLabel.Location = New System.Drawing.Point(6, 66)
-        Me.SafetyRenrafenStopLabel.Name = "SafetyRenrafenStopLabel"
-        Me.SafetyRenrafenStopLabel.Size = New System.Drawing.Size(190, 18)
-        Me.SafetyRenrafenStopLabel.TabIndex = 3
-        Me.SafetyRenrafenStopLabel.Text = "Safety Renrafen Stop"
-        '
-        'CellOverVoltageLabel
-        '
-        Me.CellOverVoltageLabel.Location = New System.Drawing.Point(6, 165)
-        Me.CellOverVoltageLabel.Name = "CellOverVoltageLabel"
-        Me.CellOverVoltageLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CellOverVoltageLabel.TabIndex = 4
-        Me.CellOverVoltageLabel.Text = "Cell Over Voltage"
-        '
-        'CellOverVoltageList
-        '
-        Me.CellOverVoltageList.Location = New System.Drawing.Point(200, 162)
-        Me.CellOverVoltageList.Name = "CellOverVoltageList"
-        Me.CellOverVoltageList.Size = New System.Drawing.Size(220, 21)
-        Me.CellOverVoltageList.TabIndex = 5
-        '
-        'SafetyRenrafenDiffLabel
-        '
-        Me.SafetyRenrafenDiffLabel.Location = New System.Drawing.Point(6, 132)
-        Me.SafetyRenrafenDiffLabel.Name = "SafetyRenrafenDiffLabel"
-        Me.SafetyRenrafenDiffLabel.Size = New System.Drawing.Size(190, 18)
-        Me.SafetyRenrafenDiffLabel.TabIndex = 6
-        Me.SafetyRenrafenDiffLabel.Text = "Safety Renrafen Diff"
-        '
-        'SafetyRenrafenDiffList
-        '
-        Me.SafetyRenrafenDiffList.Location = New System.Drawing.Point(200, 129)
-        Me.SafetyRenrafenDiffList.Name = "SafetyRenrafenDiffList"
-        Me.SafetyRenrafenDiffList.Size = New System.Drawing.Size(220, 21)
-        Me.SafetyRenrafenDiffList.TabIndex = 7
-        '
-        'PresetSafety
-        '
-        Me.PresetSafety.Location = New System.Drawing.Point(6, 4)
-        Me.PresetSafety.Name = "PresetSafety"
-        Me.PresetSafety.Size = New System.Drawing.Size(400, 20)
-        Me.PresetSafety.TabIndex = 8
-        Me.PresetSafety.Text = "Preset Safety"
-        '
-        'SafetyRenrafenAmpsList
-        '
-        Me.SafetyRenrafenAmpsList.Location = New System.Drawing.Point(200, 30)
-        Me.SafetyRenrafenAmpsList.Name = "SafetyRenrafenAmpsList"
-        Me.SafetyRenrafenAmpsList.Size = New System.Drawing.Size(220, 21)
-        Me.SafetyRenrafenAmpsList.TabIndex = 9
-        '
-        'SafetyRenrafenAmpsLabel
-        '
-        Me.SafetyRenrafenAmpsLabel.Location = New System.Drawing.Point(6, 33)
-        Me.SafetyRenrafenAmpsLabel.Name = "SafetyRenrafenAmpsLabel"
-        Me.SafetyRenrafenAmpsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.SafetyRenrafenAmpsLabel.TabIndex = 10
-        Me.SafetyRenrafenAmpsLabel.Text = "Safety Renrafen Amps"
-        '
-        'Termination
-        '
-        Me.Termination.Controls.Add(Me.RequireRenrafenVoltsLabel)
-        Me.Termination.Controls.Add(Me.RequireRenrafenVoltsList)
-        Me.Termination.Controls.Add(Me.ErrorAmpsChangeLabel)
-        Me.Termination.Controls.Add(Me.ErrorAmpsChangeList)
-        Me.Termination.Controls.Add(Me.ReduceFallbackLabel)
-        Me.Termination.Controls.Add(Me.ReduceFallbackList)
-        Me.Termination.Controls.Add(Me.ManualTermLabel)
-        Me.Termination.Controls.Add(Me.ManualTermList)
-        Me.Termination.Controls.Add(Me.CVBadPackLabel)
-        Me.Termination.Controls.Add(Me.CVBadPackList)
-        Me.Termination.Controls.Add(Me.TermModeLabel)
-        Me.Termination.Controls.Add(Me.TermModeList)
-        Me.Termination.Controls.Add(Me.CVTerminationLabel)
-        Me.Termination.Controls.Add(Me.CVTerminationList)
-        Me.Termination.Controls.Add(Me.PeakDetSkipMinLabel)
-        Me.Termination.Controls.Add(Me.PeakDetSkipMinList)
-        Me.Termination.Controls.Add(Me.FallbackVoltsLabel)
-        Me.Termination.Controls.Add(Me.FallbackVoltsList)
-        Me.Termination.Controls.Add(Me.PresetTermination)
-        Me.Termination.Controls.Add(Me.CVTimeoutLabel)
-        Me.Termination.Controls.Add(Me.CVTimeoutList)
-        Me.Termination.AutoScroll = True
-        Me.Termination.Location = New System.Drawing.Point(4, 22)
-        Me.Termination.Name = "Termination"
-        Me.Termination.Padding = New System.Windows.Forms.Padding(3)
-        Me.Termination.Size = New System.Drawing.Size(444, 448)
-        Me.Termination.TabIndex = 8
-        Me.Termination.Text = "Termination"
-        Me.Termination.UseVisualStyleBackColor = True
-        '
-        'RequireRenrafenVoltsLabel
-        '
-        Me.RequireRenrafenVoltsLabel.Location = New System.Drawing.Point(6, 297)
-        Me.RequireRenrafenVoltsLabel.Name = "RequireRenrafenVoltsLabel"
-        Me.RequireRenrafenVoltsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.RequireRenrafenVoltsLabel.TabIndex = 0
-        Me.RequireRenrafenVoltsLabel.Text = "Require Renrafen Volts"
-        '
-        'RequireRenrafenVoltsList
-        '
-        Me.RequireRenrafenVoltsList.Location = New System.Drawing.Point(200, 294)
-        Me.RequireRenrafenVoltsList.Name = "RequireRenrafenVoltsList"
-        Me.RequireRenrafenVoltsList.Size = New System.Drawing.Size(220, 21)
-        Me.RequireRenrafenVoltsList.TabIndex = 1
-        '
-        'ErrorAmpsChangeLabel
-        '
-        Me.ErrorAmpsChangeLabel.Location = New System.Drawing.Point(6, 330)
-        Me.ErrorAmpsChangeLabel.Name = "ErrorAmpsChangeLabel"
-        Me.ErrorAmpsChangeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ErrorAmpsChangeLabel.TabIndex = 2
-        Me.ErrorAmpsChangeLabel.Text = "Error Amps Change"
-        '
-        'ErrorAmpsChangeList
-        '
-        Me.ErrorAmpsChangeList.Location = New System.Drawing.Point(200, 327)
-        Me.ErrorAmpsChangeList.Name = "ErrorAmpsChangeList"
-        Me.ErrorAmpsChangeList.Size = New System.Drawing.Size(220, 21)
-        Me.ErrorAmpsChangeList.TabIndex = 3
-        '
-        'ReduceFallbackLabel
-        '
-        Me.ReduceFallbackLabel.Location = New System.Drawing.Point(6, 231)
-        Me.ReduceFallbackLabel.Name = "ReduceFallbackLabel"
-        Me.ReduceFallbackLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ReduceFallbackLabel.TabIndex = 4
-        Me.ReduceFallbackLabel.Text = "Reduce Fallback"
-        '
-        'ReduceFallbackList
-        '
-        Me.ReduceFallbackList.Location = New System.Drawing.Point(200, 228)
-        Me.ReduceFallbackList.Name = "ReduceFallbackList"
-        Me.ReduceFallbackList.Size = New System.Drawing.Size(220, 21)
-        Me.ReduceFallbackList.TabIndex = 5
-        '
-        'ManualTermLabel
-        '
-        Me.ManualTermLabel.Location = New System.Drawing.Point(6, 264)
-        Me.ManualTermLabel.Name = "ManualTermLabel"
-        Me.ManualTermLabel.Size = New System.Drawing.Size(190, 18)
-        Me.ManualTermLabel.TabIndex = 6
-        Me.ManualTermLabel.Text = "Manual Term"
-        '
-        'ManualTermList
-        '
-        Me.ManualTermList.Location = New System.Drawing.Point(200, 261)
-        Me.ManualTermList.Name = "ManualTermList"
-        Me.ManualTermList.Size = New System.Drawing.Size(220, 21)
-        Me.ManualTermList.TabIndex = 7
-        '
-        'CVBadPackLabel
-        '
-        Me.CVBadPackLabel.Location = New System.Drawing.Point(6, 132)
-        Me.CVBadPackLabel.Name = "CVBadPackLabel"
-        Me.CVBadPackLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CVBadPackLabel.TabIndex = 8
-        Me.CVBadPackLabel.Text = "CV Bad Pack"
-        '
-        'CVBadPackList
-        '
-        Me.CVBadPackList.Location = New System.Drawing.Point(200, 129)
-        Me.CVBadPackList.Name = "CVBadPackList"
-        Me.CVBadPackList.Size = New System.Drawing.Size(220, 21)
-        Me.CVBadPackList.TabIndex = 9
-        '
-        'TermModeLabel
-        '
-        Me.TermModeLabel.Location = New System.Drawing.Point(6, 33)
-        Me.TermModeLabel.Name = "TermModeLabel"
-        Me.TermModeLabel.Size = New System.Drawing.Size(190, 18)
-        Me.TermModeLabel.TabIndex = 10
-        Me.TermModeLabel.Text = "Term Mode"
-        '
-        'TermModeList
-        '
-        Me.TermModeList.Location = New System.Drawing.Point(200, 30)
-        Me.TermModeList.Name = "TermModeList"
-        Me.TermModeList.Size = New System.Drawing.Size(220, 21)
-        Me.TermModeList.TabIndex = 11
-        '
-        'CVTerminationLabel
-        '
-        Me.CVTerminationLabel.Location = New System.Drawing.Point(6, 66)
-        Me.CVTerminationLabel.Name = "CVTerminationLabel"
-        Me.CVTerminationLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CVTerminationLabel.TabIndex = 12
-        Me.CVTerminationLabel.Text = "CV Termination"
-        '
-        'CVTerminationList
-        '
-        Me.CVTerminationList.Location = New System.Drawing.Point(200, 63)
-        Me.CVTerminationList.Name = "CVTerminationList"
-        Me.CVTerminationList.Size = New System.Drawing.Size(220, 21)
-        Me.CVTerminationList.TabIndex = 13
-        '
-        'PeakDetSkipMinLabel
-        '
-        Me.PeakDetSkipMinLabel.Location = New System.Drawing.Point(6, 165)
-        Me.PeakDetSkipMinLabel.Name = "PeakDetSkipMinLabel"
-        Me.PeakDetSkipMinLabel.Size = New System.Drawing.Size(190, 18)
-        Me.PeakDetSkipMinLabel.TabIndex = 14
-        Me.PeakDetSkipMinLabel.Text = "Peak Det Skip Min"
-        '
-        'PeakDetSkipMinList
-        '
-        Me.PeakDetSkipMinList.Location = New System.Drawing.Point(200, 162)
-        Me.PeakDetSkipMinList.Name = "PeakDetSkipMinList"
-        Me.PeakDetSkipMinList.Size = New System.Drawing.Size(220, 21)
-        Me.PeakDetSkipMinList.TabIndex = 15
-        '
-        'FallbackVoltsLabel
-        '
-        Me.FallbackVoltsLabel.Location = New System.Drawing.Point(6, 198)
-        Me.FallbackVoltsLabel.Name = "FallbackVoltsLabel"
-        Me.FallbackVoltsLabel.Size = New System.Drawing.Size(190, 18)
-        Me.FallbackVoltsLabel.TabIndex = 16
-        Me.FallbackVoltsLabel.Text = "Fallback Volts"
-        '
-        'FallbackVoltsList
-        '
-        Me.FallbackVoltsList.Location = New System.Drawing.Point(200, 195)
-        Me.FallbackVoltsList.Name = "FallbackVoltsList"
-        Me.FallbackVoltsList.Size = New System.Drawing.Size(220, 21)
-        Me.FallbackVoltsList.TabIndex = 17
-        '
-        'PresetTermination
-        '
-        Me.PresetTermination.Location = New System.Drawing.Point(6, 4)
-        Me.PresetTermination.Name = "PresetTermination"
-        Me.PresetTermination.Size = New System.Drawing.Size(400, 20)
-        Me.PresetTermination.TabIndex = 18
-        Me.PresetTermination.Text = "Preset Termination"
-        '
-        'CVTimeoutLabel
-        '
-        Me.CVTimeoutLabel.Location = New System.Drawing.Point(6, 99)
-        Me.CVTimeoutLabel.Name = "CVTimeoutLabel"
-        Me.CVTimeoutLabel.Size = New System.Drawing.Size(190, 18)
-        Me.CVTimeoutLabel.TabIndex = 19
-        Me.CVTimeoutLabel.Text = "CV Timeout"
-        '
-        'CVTimeoutList
-        '
-        Me.CVTimeoutList.Location = New System.Drawing.Point(200, 96)
-        Me.CVTimeoutList.Name = "CVTimeoutList"
-        Me.CVTimeoutList.Size = New System.Drawing.Size(220, 21)
-        Me.CVTimeoutList.TabIndex = 20
-        '
-        'Properties
-        '
-        Me.Properties.Controls.Add(Me.PresetProperties)
-        Me.Properties.AutoScroll = True
-        Me.Properties.Location = New System.Drawing.Point(4, 22)
-        Me.Properties.Name = "Properties"
-        Me.Properties.Padding = New System.Windows.Forms.Padding(3)
-        Me.Properties.Size = New System.Drawing.Size(444, 448)
-        Me.Properties.TabIndex = 9
-        Me.Properties.Text = "Properties"
-        Me.Properties.UseVisualStyleBackColor = True
-        '
-        'PresetProperties
-        '
-        Me.PresetProperties.Location = New System.Drawing.Point(6, 4)
-        Me.PresetProperties.Name = "PresetProperties"
-        Me.PresetProperties.Size = New System.Drawing.Size(400, 20)
-        Me.PresetProperties.TabIndex = 0
-        Me.PresetProperties.Text = "Preset Properties"
-        '
-        'HelpPresets
-        '
-        Me.HelpPresets.Location = New System.Drawing.Point(414, 2)
-        Me.HelpPresets.Name = "HelpPresets"
-        Me.HelpPresets.Size = New System.Drawing.Size(110, 23)
-        Me.HelpPresets.TabIndex = 4
-        Me.HelpPresets.Text = "Help Presets"
-        Me.HelpPresets.UseVisualStyleBackColor = True
         '
         'PresetsPanel
         '
@@ -5277,7 +3675,7 @@ Partial Class MainForm
         Me.PresetsPanel.Location = New System.Drawing.Point(0, 28)
         Me.PresetsPanel.Name = "PresetsPanel"
         Me.PresetsPanel.Size = New System.Drawing.Size(330, 474)
-        Me.PresetsPanel.TabIndex = 5
+        Me.PresetsPanel.TabIndex = 0
         '
         'Preset14NameL2
         '
@@ -8879,1619 +7277,2322 @@ Partial Class MainForm
         Me.PresetNum1.TabIndex = 449
         Me.PresetNum1.Text = "1"
         '
-        'TabIR
-        '
-        Me.TabIR.Controls.Add(Me.VROffsetOUT)
-        Me.TabIR.Controls.Add(Me.VROffsetLabel)
-        Me.TabIR.Controls.Add(Me.IRMPanel)
-        Me.TabIR.Controls.Add(Me.IRSPanel)
-        Me.TabIR.Controls.Add(Me.HelpIR)
-        Me.TabIR.Controls.Add(Me.mOhmBox)
-        Me.TabIR.Controls.Add(Me.TextBox3)
-        Me.TabIR.Location = New System.Drawing.Point(4, 22)
-        Me.TabIR.Name = "TabIR"
-        Me.TabIR.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabIR.Size = New System.Drawing.Size(784, 504)
-        Me.TabIR.TabIndex = 9
-        Me.TabIR.Text = "IR"
-        Me.TabIR.UseVisualStyleBackColor = True
-        '
-        'VROffsetOUT
-        '
-        Me.VROffsetOUT.Location = New System.Drawing.Point(286, 8)
-        Me.VROffsetOUT.Name = "VROffsetOUT"
-        Me.VROffsetOUT.Size = New System.Drawing.Size(150, 18)
-        Me.VROffsetOUT.TabIndex = 0
-        Me.VROffsetOUT.Text = ""
-        '
-        'VROffsetLabel
-        '
-        Me.VROffsetLabel.Location = New System.Drawing.Point(130, 8)
-        Me.VROffsetLabel.Name = "VROffsetLabel"
-        Me.VROffsetLabel.Size = New System.Drawing.Size(150, 18)
-        Me.VROffsetLabel.TabIndex = 1
-        Me.VROffsetLabel.Text = "VR Offset"
-        '
-        'IRMPanel
-        '
-        Me.IRMPanel.Controls.Add(Me.IRExpOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm8MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm8MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm7MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm7MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm6MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm6MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm5MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm5MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm4MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm4MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm3MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm3MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm2MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm2MLabel)
-        Me.IRMPanel.Controls.Add(Me.mOhm1MOUT)
-        Me.IRMPanel.Controls.Add(Me.mOhm1MLabel)
-        Me.IRMPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.IRMPanel.Location = New System.Drawing.Point(6, 62)
-        Me.IRMPanel.Name = "IRMPanel"
-        Me.IRMPanel.Size = New System.Drawing.Size(380, 224)
-        Me.IRMPanel.TabIndex = 2
-        '
-        'IRExpOUT
-        '
-        Me.IRExpOUT.Location = New System.Drawing.Point(4, 4)
-        Me.IRExpOUT.Name = "IRExpOUT"
-        Me.IRExpOUT.Size = New System.Drawing.Size(150, 18)
-        Me.IRExpOUT.TabIndex = 0
-        Me.IRExpOUT.Text = ""
-        '
-        'mOhm8MOUT
-        '
-        Me.mOhm8MOUT.Location = New System.Drawing.Point(4, 196)
-        Me.mOhm8MOUT.Name = "mOhm8MOUT"
-        Me.mOhm8MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm8MOUT.TabIndex = 1
-        Me.mOhm8MOUT.Text = ""
-        '
-        'mOhm8MLabel
-        '
-        Me.mOhm8MLabel.Location = New System.Drawing.Point(184, 172)
-        Me.mOhm8MLabel.Name = "mOhm8MLabel"
-        Me.mOhm8MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm8MLabel.TabIndex = 2
-        Me.mOhm8MLabel.Text = "m Ohm8 M"
-        '
-        'mOhm7MOUT
-        '
-        Me.mOhm7MOUT.Location = New System.Drawing.Point(4, 172)
-        Me.mOhm7MOUT.Name = "mOhm7MOUT"
-        Me.mOhm7MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm7MOUT.TabIndex = 3
-        Me.mOhm7MOUT.Text = ""
-        '
-        'mOhm7MLabel
-        '
-        Me.mOhm7MLabel.Location = New System.Drawing.Point(184, 148)
-        Me.mOhm7MLabel.Name = "mOhm7MLabel"
-        Me.mOhm7MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm7MLabel.TabIndex = 4
-        Me.mOhm7MLabel.Text = "m Ohm7 M"
-        '
-        'mOhm6MOUT
-        '
-        Me.mOhm6MOUT.Location = New System.Drawing.Point(4, 148)
-        Me.mOhm6MOUT.Name = "mOhm6MOUT"
-        Me.mOhm6MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm6MOUT.TabIndex = 5
-        Me.mOhm6MOUT.Text = ""
-        '
-        'mOhm6MLabel
-        '
-        Me.mOhm6MLabel.Location = New System.Drawing.Point(184, 124)
-        Me.mOhm6MLabel.Name = "mOhm6MLabel"
-        Me.mOhm6MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm6MLabel.TabIndex = 6
-        Me.mOhm6MLabel.Text = "m Ohm6 M"
-        '
-        'mOhm5MOUT
-        '
-        Me.mOhm5MOUT.Location = New System.Drawing.Point(4, 124)
-        Me.mOhm5MOUT.Name = "mOhm5MOUT"
-        Me.mOhm5MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm5MOUT.TabIndex = 7
-        Me.mOhm5MOUT.Text = ""
-        '
-        'mOhm5MLabel
-        '
-        Me.mOhm5MLabel.Location = New System.Drawing.Point(184, 100)
-        Me.mOhm5MLabel.Name = "mOhm5MLabel"
-        Me.mOhm5MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm5MLabel.TabIndex = 8
-        Me.mOhm5MLabel.Text = "m Ohm5 M"
-        '
-        'mOhm4MOUT
-        '
-        Me.mOhm4MOUT.Location = New System.Drawing.Point(4, 100)
-        Me.mOhm4MOUT.Name = "mOhm4MOUT"
-        Me.mOhm4MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm4MOUT.TabIndex = 9
-        Me.mOhm4MOUT.Text = ""
-        '
-        'mOhm4MLabel
-        '
-        Me.mOhm4MLabel.Location = New System.Drawing.Point(184, 76)
-        Me.mOhm4MLabel.Name = "mOhm4MLabel"
-        Me.mOhm4MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm4MLabel.TabIndex = 10
-        Me.mOhm4MLabel.Text = "m Ohm4 M"
-        '
-        'mOhm3MOUT
-        '
-        Me.mOhm3MOUT.Location = New System.Drawing.Point(4, 76)
-        Me.mOhm3MOUT.Name = "mOhm3MOUT"
-        Me.mOhm3MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm3MOUT.TabIndex = 11
-        Me.mOhm3MOUT.Text = ""
-        '
-        'mOhm3MLabel
-        '
-        Me.mOhm3MLabel.Location = New System.Drawing.Point(184, 52)
-        Me.mOhm3MLabel.Name = "mOhm3MLabel"
-        Me.mOhm3MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm3MLabel.TabIndex = 12
-        Me.mOhm3MLabel.Text = "m Ohm3 M"
-        '
-        'mOhm2MOUT
-        '
-        Me.mOhm2MOUT.Location = New System.Drawing.Point(4, 52)
-        Me.mOhm2MOUT.Name = "mOhm2MOUT"
-        Me.mOhm2MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm2MOUT.TabIndex = 13
-        Me.mOhm2MOUT.Text = ""
-        '
-        'mOhm2MLabel
-        '
-        Me.mOhm2MLabel.Location = New System.Drawing.Point(184, 28)
-        Me.mOhm2MLabel.Name = "mOhm2MLabel"
-        Me.mOhm2MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm2MLabel.TabIndex = 14
-        Me.mOhm2MLabel.Text = "m Ohm2 M"
-        '
-        'mOhm1MOUT
-        '
-        Me.mOhm1MOUT.Location = New System.Drawing.Point(4, 28)
-        Me.mOhm1MOUT.Name = "mOhm1MOUT"
-        Me.mOhm1MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm1MOUT.TabIndex = 15
-        Me.mOhm1MOUT.Text = ""
-        '
-        'mOhm1MLabel
-        '
-        Me.mOhm1MLabel.Location = New System.Drawing.Point(184, 4)
-        Me.mOhm1MLabel.Name = "mOhm1MLabel"
-        Me.mOhm1MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm1MLabel.TabIndex = 16
-        Me.mOhm1MLabel.Text = "m Ohm1 M"
-        '
-        'IRSPanel
-        '
-        Me.IRSPanel.Controls.Add(Me.IRSlaveNumBox)
-        Me.IRSPanel.Controls.Add(Me.mOhm8SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm1SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm1SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm8SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm2SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm2SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm7SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm3SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm7SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm3SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm6SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm4SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm6SLabel)
-        Me.IRSPanel.Controls.Add(Me.mOhm4SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm5SOUT)
-        Me.IRSPanel.Controls.Add(Me.mOhm5SLabel)
-        Me.IRSPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.IRSPanel.Location = New System.Drawing.Point(392, 62)
-        Me.IRSPanel.Name = "IRSPanel"
-        Me.IRSPanel.Size = New System.Drawing.Size(380, 224)
-        Me.IRSPanel.TabIndex = 3
-        '
-        'IRSlaveNumBox
-        '
-        Me.IRSlaveNumBox.Location = New System.Drawing.Point(4, 4)
-        Me.IRSlaveNumBox.Name = "IRSlaveNumBox"
-        Me.IRSlaveNumBox.Size = New System.Drawing.Size(150, 21)
-        Me.IRSlaveNumBox.TabIndex = 0
-        '
-        'mOhm8SLabel
-        '
-        Me.mOhm8SLabel.Location = New System.Drawing.Point(184, 172)
-        Me.mOhm8SLabel.Name = "mOhm8SLabel"
-        Me.mOhm8SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm8SLabel.TabIndex = 1
-        Me.mOhm8SLabel.Text = "m Ohm8 S"
-        '
-        'mOhm1SLabel
-        '
-        Me.mOhm1SLabel.Location = New System.Drawing.Point(184, 4)
-        Me.mOhm1SLabel.Name = "mOhm1SLabel"
-        Me.mOhm1SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm1SLabel.TabIndex = 2
-        Me.mOhm1SLabel.Text = "m Ohm1 S"
-        '
-        'mOhm1SOUT
-        '
-        Me.mOhm1SOUT.Location = New System.Drawing.Point(4, 28)
-        Me.mOhm1SOUT.Name = "mOhm1SOUT"
-        Me.mOhm1SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm1SOUT.TabIndex = 3
-        Me.mOhm1SOUT.Text = ""
-        '
-        'mOhm8SOUT
-        '
-        Me.mOhm8SOUT.Location = New System.Drawing.Point(4, 196)
-        Me.mOhm8SOUT.Name = "mOhm8SOUT"
-        Me.mOhm8SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm8SOUT.TabIndex = 4
-        Me.mOhm8SOUT.Text = ""
-        '
-        'mOhm2SLabel
-        '
-        Me.mOhm2SLabel.Location = New System.Drawing.Point(184, 28)
-        Me.mOhm2SLabel.Name = "mOhm2SLabel"
-        Me.mOhm2SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm2SLabel.TabIndex = 5
-        Me.mOhm2SLabel.Text = "m Ohm2 S"
-        '
-        'mOhm2SOUT
-        '
-        Me.mOhm2SOUT.Location = New System.Drawing.Point(4, 52)
-        Me.mOhm2SOUT.Name = "mOhm2SOUT"
-        Me.mOhm2SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm2SOUT.TabIndex = 6
-        Me.mOhm2SOUT.Text = ""
-        '
-        'mOhm7SOUT
-        '
-        Me.mOhm7SOUT.Location = New System.Drawing.Point(4, 172)
-        Me.mOhm7SOUT.Name = "mOhm7SOUT"
-        Me.mOhm7SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm7SOUT.TabIndex = 7
-        Me.mOhm7SOUT.Text = ""
-        '
-        'mOhm3SLabel
-        '
-        Me.mOhm3SLabel.Location = New System.Drawing.Point(184, 52)
-        Me.mOhm3SLabel.Name = "mOhm3SLabel"
-        Me.mOhm3SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm3SLabel.TabIndex = 8
-        Me.mOhm3SLabel.Text = "m Ohm3 S"
-        '
-        'mOhm7SLabel
-        '
-        Me.mOhm7SLabel.Location = New System.Drawing.Point(184, 148)
-        Me.mOhm7SLabel.Name = "mOhm7SLabel"
-        Me.mOhm7SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm7SLabel.TabIndex = 9
-        Me.mOhm7SLabel.Text = "m Ohm7 S"
-        '
-        'mOhm3SOUT
-        '
-        Me.mOhm3SOUT.Location = New System.Drawing.Point(4, 76)
-        Me.mOhm3SOUT.Name = "mOhm3SOUT"
-        Me.mOhm3SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm3SOUT.TabIndex = 10
-        Me.mOhm3SOUT.Text = ""
-        '
-        'mOhm6SOUT
-        '
-        Me.mOhm6SOUT.Location = New System.Drawing.Point(4, 148)
-        Me.mOhm6SOUT.Name = "mOhm6SOUT"
-        Me.mOhm6SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm6SOUT.TabIndex = 11
-        Me.mOhm6SOUT.Text = ""
-        '
-        'mOhm4SLabel
-        '
-        Me.mOhm4SLabel.Location = New System.Drawing.Point(184, 76)
-        Me.mOhm4SLabel.Name = "mOhm4SLabel"
-        Me.mOhm4SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm4SLabel.TabIndex = 12
-        Me.mOhm4SLabel.Text = "m Ohm4 S"
-        '
-        'mOhm6SLabel
-        '
-        Me.mOhm6SLabel.Location = New System.Drawing.Point(184, 124)
-        Me.mOhm6SLabel.Name = "mOhm6SLabel"
-        Me.mOhm6SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm6SLabel.TabIndex = 13
-        Me.mOhm6SLabel.Text = "m Ohm6 S"
-        '
-        'mOhm4SOUT
-        '
-        Me.mOhm4SOUT.Location = New System.Drawing.Point(4, 100)
-        Me.mOhm4SOUT.Name = "mOhm4SOUT"
-        Me.mOhm4SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm4SOUT.TabIndex = 14
-        Me.mOhm4SOUT.Text = ""
-        '
-        'mOhm5SOUT
-        '
-        Me.mOhm5SOUT.Location = New System.Drawing.Point(4, 124)
-        Me.mOhm5SOUT.Name = "mOhm5SOUT"
-        Me.mOhm5SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm5SOUT.TabIndex = 15
-        Me.mOhm5SOUT.Text = ""
-        '
-        'mOhm5SLabel
-        '
-        Me.mOhm5SLabel.Location = New System.Drawing.Point(184, 100)
-        Me.mOhm5SLabel.Name = "mOhm5SLabel"
-        Me.mOhm5SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.mOhm5SLabel.TabIndex = 16
-        Me.mOhm5SLabel.Text = "m Ohm5 S"
-        '
-        'HelpIR
-        '
-        Me.HelpIR.Location = New System.Drawing.Point(6, 6)
-        Me.HelpIR.Name = "HelpIR"
-        Me.HelpIR.Size = New System.Drawing.Size(110, 23)
-        Me.HelpIR.TabIndex = 4
-        Me.HelpIR.Text = "Help IR"
-        Me.HelpIR.UseVisualStyleBackColor = True
-        '
-        'mOhmBox
-        '
-        Me.mOhmBox.ReadOnly = True
-        Me.mOhmBox.Location = New System.Drawing.Point(6, 34)
-        Me.mOhmBox.Name = "mOhmBox"
-        Me.mOhmBox.Size = New System.Drawing.Size(770, 20)
-        Me.mOhmBox.TabIndex = 5
-        '
-        'TextBox3
-        '
-        Me.TextBox3.ReadOnly = True
-        Me.TextBox3.Location = New System.Drawing.Point(6, 440)
-        Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(770, 20)
-        Me.TextBox3.TabIndex = 6
-        '
-        'TabCell
-        '
-        Me.TabCell.Controls.Add(Me.LoadedPresetPanel)
-        Me.TabCell.Controls.Add(Me.CellsMPanel)
-        Me.TabCell.Controls.Add(Me.CellsSPanel)
-        Me.TabCell.Controls.Add(Me.HelpCells)
-        Me.TabCell.Controls.Add(Me.ShowCells)
-        Me.TabCell.Location = New System.Drawing.Point(4, 22)
-        Me.TabCell.Name = "TabCell"
-        Me.TabCell.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabCell.Size = New System.Drawing.Size(784, 504)
-        Me.TabCell.TabIndex = 10
-        Me.TabCell.Text = "Cells"
-        Me.TabCell.UseVisualStyleBackColor = True
-        '
-        'LoadedPresetPanel
-        '
-        Me.LoadedPresetPanel.Controls.Add(Me.EditPresetBut)
-        Me.LoadedPresetPanel.Controls.Add(Me.CurrentPresetOUTL1)
-        Me.LoadedPresetPanel.Controls.Add(Me.StartStopBut)
-        Me.LoadedPresetPanel.Controls.Add(Me.CurrentPresetOUTL2)
-        Me.LoadedPresetPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.LoadedPresetPanel.Location = New System.Drawing.Point(6, 6)
-        Me.LoadedPresetPanel.Name = "LoadedPresetPanel"
-        Me.LoadedPresetPanel.Size = New System.Drawing.Size(770, 56)
-        Me.LoadedPresetPanel.TabIndex = 0
-        '
-        'EditPresetBut
-        '
-        Me.EditPresetBut.Location = New System.Drawing.Point(272, 4)
-        Me.EditPresetBut.Name = "EditPresetBut"
-        Me.EditPresetBut.Size = New System.Drawing.Size(110, 23)
-        Me.EditPresetBut.TabIndex = 0
-        Me.EditPresetBut.Text = "Edit Preset"
-        Me.EditPresetBut.UseVisualStyleBackColor = True
-        '
-        'CurrentPresetOUTL1
-        '
-        Me.CurrentPresetOUTL1.Location = New System.Drawing.Point(4, 4)
-        Me.CurrentPresetOUTL1.Name = "CurrentPresetOUTL1"
-        Me.CurrentPresetOUTL1.Size = New System.Drawing.Size(260, 21)
-        Me.CurrentPresetOUTL1.TabIndex = 1
-        '
-        'StartStopBut
-        '
-        Me.StartStopBut.Location = New System.Drawing.Point(390, 4)
-        Me.StartStopBut.Name = "StartStopBut"
-        Me.StartStopBut.Size = New System.Drawing.Size(110, 46)
-        Me.StartStopBut.TabIndex = 2
-        Me.StartStopBut.Text = "START"
-        Me.StartStopBut.UseVisualStyleBackColor = True
-        '
-        'CurrentPresetOUTL2
-        '
-        Me.CurrentPresetOUTL2.Location = New System.Drawing.Point(4, 30)
-        Me.CurrentPresetOUTL2.Name = "CurrentPresetOUTL2"
-        Me.CurrentPresetOUTL2.Size = New System.Drawing.Size(260, 20)
-        Me.CurrentPresetOUTL2.TabIndex = 3
-        '
-        'CellsMPanel
-        '
-        Me.CellsMPanel.Controls.Add(Me.BypassMHeader)
-        Me.CellsMPanel.Controls.Add(Me.VoltsMHeader)
-        Me.CellsMPanel.Controls.Add(Me.Batt8MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Batt7MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery6MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Batt6MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery5MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Batt5MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery8MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Battery7MOUT)
-        Me.CellsMPanel.Controls.Add(Me.CyclesMOUT)
-        Me.CellsMPanel.Controls.Add(Me.NodeChargingOUT)
-        Me.CellsMPanel.Controls.Add(Me.PowerStatusMOUT)
-        Me.CellsMPanel.Controls.Add(Me.StartModeOUT)
-        Me.CellsMPanel.Controls.Add(Me.CellsExpOUT)
-        Me.CellsMPanel.Controls.Add(Me.AhOutMLabel)
-        Me.CellsMPanel.Controls.Add(Me.AhOutMOUT)
-        Me.CellsMPanel.Controls.Add(Me.AhInMLabel)
-        Me.CellsMPanel.Controls.Add(Me.AhInMOUT)
-        Me.CellsMPanel.Controls.Add(Me.ReducedAmps)
-        Me.CellsMPanel.Controls.Add(Me.CurrentMOUT)
-        Me.CellsMPanel.Controls.Add(Me.TimerOUT)
-        Me.CellsMPanel.Controls.Add(Me.PackSumMOUT)
-        Me.CellsMPanel.Controls.Add(Me.Label28)
-        Me.CellsMPanel.Controls.Add(Me.SetAmpsMOUT)
-        Me.CellsMPanel.Controls.Add(Me.ColdWeatherOUT)
-        Me.CellsMPanel.Controls.Add(Me.Label21)
-        Me.CellsMPanel.Controls.Add(Me.Fuel1MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Fuel1MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery4MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Batt4MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery3MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Batt3MLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery2MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Batt2MLabel)
-        Me.CellsMPanel.Controls.Add(Me.CurrentMLabel)
-        Me.CellsMPanel.Controls.Add(Me.Battery1MOUT)
-        Me.CellsMPanel.Controls.Add(Me.Batt1MLabel)
-        Me.CellsMPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CellsMPanel.Location = New System.Drawing.Point(6, 96)
-        Me.CellsMPanel.Name = "CellsMPanel"
-        Me.CellsMPanel.Size = New System.Drawing.Size(380, 464)
-        Me.CellsMPanel.TabIndex = 1
-        '
-        'BypassMHeader
-        '
-        Me.BypassMHeader.Location = New System.Drawing.Point(4, 244)
-        Me.BypassMHeader.Name = "BypassMHeader"
-        Me.BypassMHeader.Size = New System.Drawing.Size(150, 18)
-        Me.BypassMHeader.TabIndex = 0
-        Me.BypassMHeader.Text = ""
-        '
-        'VoltsMHeader
-        '
-        Me.VoltsMHeader.Location = New System.Drawing.Point(184, 436)
-        Me.VoltsMHeader.Name = "VoltsMHeader"
-        Me.VoltsMHeader.Size = New System.Drawing.Size(150, 18)
-        Me.VoltsMHeader.TabIndex = 1
-        Me.VoltsMHeader.Text = ""
-        '
-        'Batt8MLabel
-        '
-        Me.Batt8MLabel.Location = New System.Drawing.Point(4, 220)
-        Me.Batt8MLabel.Name = "Batt8MLabel"
-        Me.Batt8MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt8MLabel.TabIndex = 2
-        Me.Batt8MLabel.Text = "Batt8 M"
-        '
-        'Batt7MLabel
-        '
-        Me.Batt7MLabel.Location = New System.Drawing.Point(4, 196)
-        Me.Batt7MLabel.Name = "Batt7MLabel"
-        Me.Batt7MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt7MLabel.TabIndex = 3
-        Me.Batt7MLabel.Text = "Batt7 M"
-        '
-        'Battery6MOUT
-        '
-        Me.Battery6MOUT.Location = New System.Drawing.Point(184, 172)
-        Me.Battery6MOUT.Name = "Battery6MOUT"
-        Me.Battery6MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery6MOUT.TabIndex = 4
-        Me.Battery6MOUT.Text = ""
-        '
-        'Batt6MLabel
-        '
-        Me.Batt6MLabel.Location = New System.Drawing.Point(4, 172)
-        Me.Batt6MLabel.Name = "Batt6MLabel"
-        Me.Batt6MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt6MLabel.TabIndex = 5
-        Me.Batt6MLabel.Text = "Batt6 M"
-        '
-        'Battery5MOUT
-        '
-        Me.Battery5MOUT.Location = New System.Drawing.Point(184, 148)
-        Me.Battery5MOUT.Name = "Battery5MOUT"
-        Me.Battery5MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery5MOUT.TabIndex = 6
-        Me.Battery5MOUT.Text = ""
-        '
-        'Batt5MLabel
-        '
-        Me.Batt5MLabel.Location = New System.Drawing.Point(4, 148)
-        Me.Batt5MLabel.Name = "Batt5MLabel"
-        Me.Batt5MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt5MLabel.TabIndex = 7
-        Me.Batt5MLabel.Text = "Batt5 M"
-        '
-        'Battery8MOUT
-        '
-        Me.Battery8MOUT.Location = New System.Drawing.Point(184, 220)
-        Me.Battery8MOUT.Name = "Battery8MOUT"
-        Me.Battery8MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery8MOUT.TabIndex = 8
-        Me.Battery8MOUT.Text = ""
-        '
-        'Battery7MOUT
-        '
-        Me.Battery7MOUT.Location = New System.Drawing.Point(184, 196)
-        Me.Battery7MOUT.Name = "Battery7MOUT"
-        Me.Battery7MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery7MOUT.TabIndex = 9
-        Me.Battery7MOUT.Text = ""
-        '
-        'CyclesMOUT
-        '
-        Me.CyclesMOUT.Location = New System.Drawing.Point(184, 292)
-        Me.CyclesMOUT.Name = "CyclesMOUT"
-        Me.CyclesMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.CyclesMOUT.TabIndex = 10
-        Me.CyclesMOUT.Text = ""
-        '
-        'NodeChargingOUT
-        '
-        Me.NodeChargingOUT.Location = New System.Drawing.Point(4, 364)
-        Me.NodeChargingOUT.Name = "NodeChargingOUT"
-        Me.NodeChargingOUT.Size = New System.Drawing.Size(150, 18)
-        Me.NodeChargingOUT.TabIndex = 11
-        Me.NodeChargingOUT.Text = ""
-        '
-        'PowerStatusMOUT
-        '
-        Me.PowerStatusMOUT.Location = New System.Drawing.Point(4, 388)
-        Me.PowerStatusMOUT.Name = "PowerStatusMOUT"
-        Me.PowerStatusMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.PowerStatusMOUT.TabIndex = 12
-        Me.PowerStatusMOUT.Text = ""
-        '
-        'StartModeOUT
-        '
-        Me.StartModeOUT.Location = New System.Drawing.Point(184, 412)
-        Me.StartModeOUT.Name = "StartModeOUT"
-        Me.StartModeOUT.Size = New System.Drawing.Size(150, 18)
-        Me.StartModeOUT.TabIndex = 13
-        Me.StartModeOUT.Text = ""
-        '
-        'CellsExpOUT
-        '
-        Me.CellsExpOUT.Location = New System.Drawing.Point(184, 244)
-        Me.CellsExpOUT.Name = "CellsExpOUT"
-        Me.CellsExpOUT.Size = New System.Drawing.Size(150, 18)
-        Me.CellsExpOUT.TabIndex = 14
-        Me.CellsExpOUT.Text = ""
-        '
-        'AhOutMLabel
-        '
-        Me.AhOutMLabel.Location = New System.Drawing.Point(4, 28)
-        Me.AhOutMLabel.Name = "AhOutMLabel"
-        Me.AhOutMLabel.Size = New System.Drawing.Size(150, 18)
-        Me.AhOutMLabel.TabIndex = 15
-        Me.AhOutMLabel.Text = "Ah Out M"
-        '
-        'AhOutMOUT
-        '
-        Me.AhOutMOUT.Location = New System.Drawing.Point(184, 28)
-        Me.AhOutMOUT.Name = "AhOutMOUT"
-        Me.AhOutMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.AhOutMOUT.TabIndex = 16
-        Me.AhOutMOUT.Text = ""
-        '
-        'AhInMLabel
-        '
-        Me.AhInMLabel.Location = New System.Drawing.Point(4, 4)
-        Me.AhInMLabel.Name = "AhInMLabel"
-        Me.AhInMLabel.Size = New System.Drawing.Size(150, 18)
-        Me.AhInMLabel.TabIndex = 17
-        Me.AhInMLabel.Text = "Ah In M"
-        '
-        'AhInMOUT
-        '
-        Me.AhInMOUT.Location = New System.Drawing.Point(184, 4)
-        Me.AhInMOUT.Name = "AhInMOUT"
-        Me.AhInMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.AhInMOUT.TabIndex = 18
-        Me.AhInMOUT.Text = ""
-        '
-        'ReducedAmps
-        '
-        Me.ReducedAmps.Location = New System.Drawing.Point(184, 388)
-        Me.ReducedAmps.Name = "ReducedAmps"
-        Me.ReducedAmps.Size = New System.Drawing.Size(150, 18)
-        Me.ReducedAmps.TabIndex = 19
-        Me.ReducedAmps.Text = "Reduced Amps"
-        '
-        'CurrentMOUT
-        '
-        Me.CurrentMOUT.Location = New System.Drawing.Point(4, 292)
-        Me.CurrentMOUT.Name = "CurrentMOUT"
-        Me.CurrentMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.CurrentMOUT.TabIndex = 20
-        Me.CurrentMOUT.Text = ""
-        '
-        'TimerOUT
-        '
-        Me.TimerOUT.Location = New System.Drawing.Point(4, 436)
-        Me.TimerOUT.Name = "TimerOUT"
-        Me.TimerOUT.Size = New System.Drawing.Size(150, 18)
-        Me.TimerOUT.TabIndex = 21
-        Me.TimerOUT.Text = ""
-        '
-        'PackSumMOUT
-        '
-        Me.PackSumMOUT.Location = New System.Drawing.Point(184, 364)
-        Me.PackSumMOUT.Name = "PackSumMOUT"
-        Me.PackSumMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.PackSumMOUT.TabIndex = 22
-        Me.PackSumMOUT.Text = ""
-        '
-        'Label28
-        '
-        Me.Label28.Location = New System.Drawing.Point(184, 340)
-        Me.Label28.Name = "Label28"
-        Me.Label28.Size = New System.Drawing.Size(150, 18)
-        Me.Label28.TabIndex = 23
-        Me.Label28.Text = "Label28"
-        '
-        'SetAmpsMOUT
-        '
-        Me.SetAmpsMOUT.Location = New System.Drawing.Point(4, 412)
-        Me.SetAmpsMOUT.Name = "SetAmpsMOUT"
-        Me.SetAmpsMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.SetAmpsMOUT.TabIndex = 24
-        Me.SetAmpsMOUT.Text = ""
-        '
-        'ColdWeatherOUT
-        '
-        Me.ColdWeatherOUT.Location = New System.Drawing.Point(4, 268)
-        Me.ColdWeatherOUT.Name = "ColdWeatherOUT"
-        Me.ColdWeatherOUT.Size = New System.Drawing.Size(150, 18)
-        Me.ColdWeatherOUT.TabIndex = 25
-        Me.ColdWeatherOUT.Text = ""
-        '
-        'Label21
-        '
-        Me.Label21.Location = New System.Drawing.Point(4, 340)
-        Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(150, 18)
-        Me.Label21.TabIndex = 26
-        Me.Label21.Text = "Label21"
-        '
-        'Fuel1MOUT
-        '
-        Me.Fuel1MOUT.Location = New System.Drawing.Point(184, 316)
-        Me.Fuel1MOUT.Name = "Fuel1MOUT"
-        Me.Fuel1MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Fuel1MOUT.TabIndex = 27
-        Me.Fuel1MOUT.Text = ""
-        '
-        'Fuel1MLabel
-        '
-        Me.Fuel1MLabel.Location = New System.Drawing.Point(4, 316)
-        Me.Fuel1MLabel.Name = "Fuel1MLabel"
-        Me.Fuel1MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Fuel1MLabel.TabIndex = 28
-        Me.Fuel1MLabel.Text = "Fuel1 M"
-        '
-        'Battery4MOUT
-        '
-        Me.Battery4MOUT.Location = New System.Drawing.Point(184, 124)
-        Me.Battery4MOUT.Name = "Battery4MOUT"
-        Me.Battery4MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery4MOUT.TabIndex = 29
-        Me.Battery4MOUT.Text = ""
-        '
-        'Batt4MLabel
-        '
-        Me.Batt4MLabel.Location = New System.Drawing.Point(4, 124)
-        Me.Batt4MLabel.Name = "Batt4MLabel"
-        Me.Batt4MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt4MLabel.TabIndex = 30
-        Me.Batt4MLabel.Text = "Batt4 M"
-        '
-        'Battery3MOUT
-        '
-        Me.Battery3MOUT.Location = New System.Drawing.Point(184, 100)
-        Me.Battery3MOUT.Name = "Battery3MOUT"
-        Me.Battery3MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery3MOUT.TabIndex = 31
-        Me.Battery3MOUT.Text = ""
-        '
-        'Batt3MLabel
-        '
-        Me.Batt3MLabel.Location = New System.Drawing.Point(4, 100)
-        Me.Batt3MLabel.Name = "Batt3MLabel"
-        Me.Batt3MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt3MLabel.TabIndex = 32
-        Me.Batt3MLabel.Text = "Batt3 M"
-        '
-        'Battery2MOUT
-        '
-        Me.Battery2MOUT.Location = New System.Drawing.Point(184, 76)
-        Me.Battery2MOUT.Name = "Battery2MOUT"
-        Me.Battery2MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery2MOUT.TabIndex = 33
-        Me.Battery2MOUT.Text = ""
-        '
-        'Batt2MLabel
-        '
-        Me.Batt2MLabel.Location = New System.Drawing.Point(4, 76)
-        Me.Batt2MLabel.Name = "Batt2MLabel"
-        Me.Batt2MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt2MLabel.TabIndex = 34
-        Me.Batt2MLabel.Text = "Batt2 M"
-        '
-        'CurrentMLabel
-        '
-        Me.CurrentMLabel.Location = New System.Drawing.Point(184, 268)
-        Me.CurrentMLabel.Name = "CurrentMLabel"
-        Me.CurrentMLabel.Size = New System.Drawing.Size(150, 18)
-        Me.CurrentMLabel.TabIndex = 35
-        Me.CurrentMLabel.Text = "Current M"
-        '
-        'Battery1MOUT
-        '
-        Me.Battery1MOUT.Location = New System.Drawing.Point(184, 52)
-        Me.Battery1MOUT.Name = "Battery1MOUT"
-        Me.Battery1MOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery1MOUT.TabIndex = 36
-        Me.Battery1MOUT.Text = ""
-        '
-        'Batt1MLabel
-        '
-        Me.Batt1MLabel.Location = New System.Drawing.Point(4, 52)
-        Me.Batt1MLabel.Name = "Batt1MLabel"
-        Me.Batt1MLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt1MLabel.TabIndex = 37
-        Me.Batt1MLabel.Text = "Batt1 M"
-        '
-        'CellsSPanel
-        '
-        Me.CellsSPanel.Controls.Add(Me.Batt5SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Battery3SOUT)
-        Me.CellsSPanel.Controls.Add(Me.CyclesSLabel)
-        Me.CellsSPanel.Controls.Add(Me.Battery4SOUT)
-        Me.CellsSPanel.Controls.Add(Me.CyclesSOUT)
-        Me.CellsSPanel.Controls.Add(Me.Batt1SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Batt8SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Battery1SOUT)
-        Me.CellsSPanel.Controls.Add(Me.Batt7SLabel)
-        Me.CellsSPanel.Controls.Add(Me.CurrentSLabel)
-        Me.CellsSPanel.Controls.Add(Me.Battery6SOUT)
-        Me.CellsSPanel.Controls.Add(Me.Batt2SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Batt6SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Battery2SOUT)
-        Me.CellsSPanel.Controls.Add(Me.Battery5SOUT)
-        Me.CellsSPanel.Controls.Add(Me.Batt3SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Batt4SLabel)
-        Me.CellsSPanel.Controls.Add(Me.Battery8SOUT)
-        Me.CellsSPanel.Controls.Add(Me.Battery7SOUT)
-        Me.CellsSPanel.Controls.Add(Me.Fuel1SLabel)
-        Me.CellsSPanel.Controls.Add(Me.BypassSHeader)
-        Me.CellsSPanel.Controls.Add(Me.Fuel1SOUT)
-        Me.CellsSPanel.Controls.Add(Me.VoltsSHeader)
-        Me.CellsSPanel.Controls.Add(Me.SetAmpsSLabel)
-        Me.CellsSPanel.Controls.Add(Me.SetAmpsSOUT)
-        Me.CellsSPanel.Controls.Add(Me.PackSumSLabel)
-        Me.CellsSPanel.Controls.Add(Me.PackSumSOUT)
-        Me.CellsSPanel.Controls.Add(Me.CurrentSOUT)
-        Me.CellsSPanel.Controls.Add(Me.CellsSlaveNumBox)
-        Me.CellsSPanel.Controls.Add(Me.AhOutSLabel)
-        Me.CellsSPanel.Controls.Add(Me.AhOutSOUT)
-        Me.CellsSPanel.Controls.Add(Me.AhInSLabel)
-        Me.CellsSPanel.Controls.Add(Me.AhInSOUT)
-        Me.CellsSPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.CellsSPanel.Location = New System.Drawing.Point(392, 96)
-        Me.CellsSPanel.Name = "CellsSPanel"
-        Me.CellsSPanel.Size = New System.Drawing.Size(380, 416)
-        Me.CellsSPanel.TabIndex = 2
-        '
-        'Batt5SLabel
-        '
-        Me.Batt5SLabel.Location = New System.Drawing.Point(4, 148)
-        Me.Batt5SLabel.Name = "Batt5SLabel"
-        Me.Batt5SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt5SLabel.TabIndex = 0
-        Me.Batt5SLabel.Text = "Batt5 S"
-        '
-        'Battery3SOUT
-        '
-        Me.Battery3SOUT.Location = New System.Drawing.Point(184, 100)
-        Me.Battery3SOUT.Name = "Battery3SOUT"
-        Me.Battery3SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery3SOUT.TabIndex = 1
-        Me.Battery3SOUT.Text = ""
-        '
-        'CyclesSLabel
-        '
-        Me.CyclesSLabel.Location = New System.Drawing.Point(4, 292)
-        Me.CyclesSLabel.Name = "CyclesSLabel"
-        Me.CyclesSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.CyclesSLabel.TabIndex = 2
-        Me.CyclesSLabel.Text = "Cycles S"
-        '
-        'Battery4SOUT
-        '
-        Me.Battery4SOUT.Location = New System.Drawing.Point(184, 124)
-        Me.Battery4SOUT.Name = "Battery4SOUT"
-        Me.Battery4SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery4SOUT.TabIndex = 3
-        Me.Battery4SOUT.Text = ""
-        '
-        'CyclesSOUT
-        '
-        Me.CyclesSOUT.Location = New System.Drawing.Point(184, 292)
-        Me.CyclesSOUT.Name = "CyclesSOUT"
-        Me.CyclesSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.CyclesSOUT.TabIndex = 4
-        Me.CyclesSOUT.Text = ""
-        '
-        'Batt1SLabel
-        '
-        Me.Batt1SLabel.Location = New System.Drawing.Point(4, 52)
-        Me.Batt1SLabel.Name = "Batt1SLabel"
-        Me.Batt1SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt1SLabel.TabIndex = 5
-        Me.Batt1SLabel.Text = "Batt1 S"
-        '
-        'Batt8SLabel
-        '
-        Me.Batt8SLabel.Location = New System.Drawing.Point(4, 220)
-        Me.Batt8SLabel.Name = "Batt8SLabel"
-        Me.Batt8SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt8SLabel.TabIndex = 6
-        Me.Batt8SLabel.Text = "Batt8 S"
-        '
-        'Battery1SOUT
-        '
-        Me.Battery1SOUT.Location = New System.Drawing.Point(184, 52)
-        Me.Battery1SOUT.Name = "Battery1SOUT"
-        Me.Battery1SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery1SOUT.TabIndex = 7
-        Me.Battery1SOUT.Text = ""
-        '
-        'Batt7SLabel
-        '
-        Me.Batt7SLabel.Location = New System.Drawing.Point(4, 196)
-        Me.Batt7SLabel.Name = "Batt7SLabel"
-        Me.Batt7SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt7SLabel.TabIndex = 8
-        Me.Batt7SLabel.Text = "Batt7 S"
-        '
-        'CurrentSLabel
-        '
-        Me.CurrentSLabel.Location = New System.Drawing.Point(4, 268)
-        Me.CurrentSLabel.Name = "CurrentSLabel"
-        Me.CurrentSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.CurrentSLabel.TabIndex = 9
-        Me.CurrentSLabel.Text = "Current S"
-        '
-        'Battery6SOUT
-        '
-        Me.Battery6SOUT.Location = New System.Drawing.Point(184, 172)
-        Me.Battery6SOUT.Name = "Battery6SOUT"
-        Me.Battery6SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery6SOUT.TabIndex = 10
-        Me.Battery6SOUT.Text = ""
-        '
-        'Batt2SLabel
-        '
-        Me.Batt2SLabel.Location = New System.Drawing.Point(4, 76)
-        Me.Batt2SLabel.Name = "Batt2SLabel"
-        Me.Batt2SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt2SLabel.TabIndex = 11
-        Me.Batt2SLabel.Text = "Batt2 S"
-        '
-        'Batt6SLabel
-        '
-        Me.Batt6SLabel.Location = New System.Drawing.Point(4, 172)
-        Me.Batt6SLabel.Name = "Batt6SLabel"
-        Me.Batt6SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt6SLabel.TabIndex = 12
-        Me.Batt6SLabel.Text = "Batt6 S"
-        '
-        'Battery2SOUT
-        '
-        Me.Battery2SOUT.Location = New System.Drawing.Point(184, 76)
-        Me.Battery2SOUT.Name = "Battery2SOUT"
-        Me.Battery2SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery2SOUT.TabIndex = 13
-        Me.Battery2SOUT.Text = ""
-        '
-        'Battery5SOUT
-        '
-        Me.Battery5SOUT.Location = New System.Drawing.Point(184, 148)
-        Me.Battery5SOUT.Name = "Battery5SOUT"
-        Me.Battery5SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery5SOUT.TabIndex = 14
-        Me.Battery5SOUT.Text = ""
-        '
-        'Batt3SLabel
-        '
-        Me.Batt3SLabel.Location = New System.Drawing.Point(4, 100)
-        Me.Batt3SLabel.Name = "Batt3SLabel"
-        Me.Batt3SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt3SLabel.TabIndex = 15
-        Me.Batt3SLabel.Text = "Batt3 S"
-        '
-        'Batt4SLabel
-        '
-        Me.Batt4SLabel.Location = New System.Drawing.Point(4, 124)
-        Me.Batt4SLabel.Name = "Batt4SLabel"
-        Me.Batt4SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Batt4SLabel.TabIndex = 16
-        Me.Batt4SLabel.Text = "Batt4 S"
-        '
-        'Battery8SOUT
-        '
-        Me.Battery8SOUT.Location = New System.Drawing.Point(184, 220)
-        Me.Battery8SOUT.Name = "Battery8SOUT"
-        Me.Battery8SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery8SOUT.TabIndex = 17
-        Me.Battery8SOUT.Text = ""
-        '
-        'Battery7SOUT
-        '
-        Me.Battery7SOUT.Location = New System.Drawing.Point(184, 196)
-        Me.Battery7SOUT.Name = "Battery7SOUT"
-        Me.Battery7SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery7SOUT.TabIndex = 18
-        Me.Battery7SOUT.Text = ""
-        '
-        'Fuel1SLabel
-        '
-        Me.Fuel1SLabel.Location = New System.Drawing.Point(4, 316)
-        Me.Fuel1SLabel.Name = "Fuel1SLabel"
-        Me.Fuel1SLabel.Size = New System.Drawing.Size(150, 18)
-        Me.Fuel1SLabel.TabIndex = 19
-        Me.Fuel1SLabel.Text = "Fuel1 S"
-        '
-        'BypassSHeader
-        '
-        Me.BypassSHeader.Location = New System.Drawing.Point(4, 244)
-        Me.BypassSHeader.Name = "BypassSHeader"
-        Me.BypassSHeader.Size = New System.Drawing.Size(150, 18)
-        Me.BypassSHeader.TabIndex = 20
-        Me.BypassSHeader.Text = ""
-        '
-        'Fuel1SOUT
-        '
-        Me.Fuel1SOUT.Location = New System.Drawing.Point(184, 316)
-        Me.Fuel1SOUT.Name = "Fuel1SOUT"
-        Me.Fuel1SOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Fuel1SOUT.TabIndex = 21
-        Me.Fuel1SOUT.Text = ""
-        '
-        'VoltsSHeader
-        '
-        Me.VoltsSHeader.Location = New System.Drawing.Point(4, 388)
-        Me.VoltsSHeader.Name = "VoltsSHeader"
-        Me.VoltsSHeader.Size = New System.Drawing.Size(150, 18)
-        Me.VoltsSHeader.TabIndex = 22
-        Me.VoltsSHeader.Text = ""
-        '
-        'SetAmpsSLabel
-        '
-        Me.SetAmpsSLabel.Location = New System.Drawing.Point(4, 364)
-        Me.SetAmpsSLabel.Name = "SetAmpsSLabel"
-        Me.SetAmpsSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.SetAmpsSLabel.TabIndex = 23
-        Me.SetAmpsSLabel.Text = "Set Amps S"
-        '
-        'SetAmpsSOUT
-        '
-        Me.SetAmpsSOUT.Location = New System.Drawing.Point(184, 364)
-        Me.SetAmpsSOUT.Name = "SetAmpsSOUT"
-        Me.SetAmpsSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.SetAmpsSOUT.TabIndex = 24
-        Me.SetAmpsSOUT.Text = ""
-        '
-        'PackSumSLabel
-        '
-        Me.PackSumSLabel.Location = New System.Drawing.Point(4, 340)
-        Me.PackSumSLabel.Name = "PackSumSLabel"
-        Me.PackSumSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.PackSumSLabel.TabIndex = 25
-        Me.PackSumSLabel.Text = "Pack Sum S"
-        '
-        'PackSumSOUT
-        '
-        Me.PackSumSOUT.Location = New System.Drawing.Point(184, 340)
-        Me.PackSumSOUT.Name = "PackSumSOUT"
-        Me.PackSumSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.PackSumSOUT.TabIndex = 26
-        Me.PackSumSOUT.Text = ""
-        '
-        'CurrentSOUT
-        '
-        Me.CurrentSOUT.Location = New System.Drawing.Point(184, 268)
-        Me.CurrentSOUT.Name = "CurrentSOUT"
-        Me.CurrentSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.CurrentSOUT.TabIndex = 27
-        Me.CurrentSOUT.Text = ""
-        '
-        'CellsSlaveNumBox
-        '
-        Me.CellsSlaveNumBox.Location = New System.Drawing.Point(184, 244)
-        Me.CellsSlaveNumBox.Name = "CellsSlaveNumBox"
-        Me.CellsSlaveNumBox.Size = New System.Drawing.Size(150, 21)
-        Me.CellsSlaveNumBox.TabIndex = 28
-        '
-        'AhOutSLabel
-        '
-        Me.AhOutSLabel.Location = New System.Drawing.Point(4, 28)
-        Me.AhOutSLabel.Name = "AhOutSLabel"
-        Me.AhOutSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.AhOutSLabel.TabIndex = 29
-        Me.AhOutSLabel.Text = "Ah Out S"
-        '
-        'AhOutSOUT
-        '
-        Me.AhOutSOUT.Location = New System.Drawing.Point(184, 28)
-        Me.AhOutSOUT.Name = "AhOutSOUT"
-        Me.AhOutSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.AhOutSOUT.TabIndex = 30
-        Me.AhOutSOUT.Text = ""
-        '
-        'AhInSLabel
-        '
-        Me.AhInSLabel.Location = New System.Drawing.Point(4, 4)
-        Me.AhInSLabel.Name = "AhInSLabel"
-        Me.AhInSLabel.Size = New System.Drawing.Size(150, 18)
-        Me.AhInSLabel.TabIndex = 31
-        Me.AhInSLabel.Text = "Ah In S"
-        '
-        'AhInSOUT
-        '
-        Me.AhInSOUT.Location = New System.Drawing.Point(184, 4)
-        Me.AhInSOUT.Name = "AhInSOUT"
-        Me.AhInSOUT.Size = New System.Drawing.Size(150, 18)
-        Me.AhInSOUT.TabIndex = 32
-        Me.AhInSOUT.Text = ""
-        '
-        'HelpCells
-        '
-        Me.HelpCells.Location = New System.Drawing.Point(6, 68)
-        Me.HelpCells.Name = "HelpCells"
-        Me.HelpCells.Size = New System.Drawing.Size(110, 23)
-        Me.HelpCells.TabIndex = 3
-        Me.HelpCells.Text = "Help Cells"
-        Me.HelpCells.UseVisualStyleBackColor = True
-        '
-        'ShowCells
-        '
-        Me.ShowCells.Location = New System.Drawing.Point(130, 68)
-        Me.ShowCells.Name = "ShowCells"
-        Me.ShowCells.Size = New System.Drawing.Size(170, 20)
-        Me.ShowCells.TabIndex = 4
-        Me.ShowCells.Text = "Show Cells"
-        Me.ShowCells.UseVisualStyleBackColor = True
+        'PresetTabs
+        '
+        Me.PresetTabs.Controls.Add(Me.General)
+        Me.PresetTabs.Controls.Add(Me.CellDetection)
+        Me.PresetTabs.Controls.Add(Me.Charge)
+        Me.PresetTabs.Controls.Add(Me.Discharge)
+        Me.PresetTabs.Controls.Add(Me.Screens)
+        Me.PresetTabs.Controls.Add(Me.Balance)
+        Me.PresetTabs.Controls.Add(Me.Termination)
+        Me.PresetTabs.Controls.Add(Me.Fuel)
+        Me.PresetTabs.Controls.Add(Me.Safety)
+        Me.PresetTabs.Controls.Add(Me.Properties)
+        Me.PresetTabs.Location = New System.Drawing.Point(332, 28)
+        Me.PresetTabs.Name = "PresetTabs"
+        Me.PresetTabs.SelectedIndex = 0
+        Me.PresetTabs.Size = New System.Drawing.Size(464, 474)
+        Me.PresetTabs.TabIndex = 1
+        '
+        'General
+        '
+        Me.General.Controls.Add(Me.ChecksumLabel)
+        Me.General.Controls.Add(Me.ChecksumList)
+        Me.General.Controls.Add(Me.VersionLabel)
+        Me.General.Controls.Add(Me.VersionList)
+        Me.General.Controls.Add(Me.PackCapacityList)
+        Me.General.Controls.Add(Me.StartPacksLabel)
+        Me.General.Controls.Add(Me.StartPacksList)
+        Me.General.Controls.Add(Me.OptimizationList)
+        Me.General.Controls.Add(Me.OptimizationLabel)
+        Me.General.Controls.Add(Me.LockPresetList)
+        Me.General.Controls.Add(Me.LockPresetLabel)
+        Me.General.Controls.Add(Me.ShowValidatedList)
+        Me.General.Controls.Add(Me.ShowValidatedLabel)
+        Me.General.Controls.Add(Me.CreatedONLabel)
+        Me.General.Controls.Add(Me.CreatedONList)
+        Me.General.Controls.Add(Me.PowerModeLabel)
+        Me.General.Controls.Add(Me.PowerModeList)
+        Me.General.Controls.Add(Me.FrequencyList)
+        Me.General.Controls.Add(Me.FrequencyLabel)
+        Me.General.Controls.Add(Me.PackCapacityLabel)
+        Me.General.Controls.Add(Me.CellsLabel)
+        Me.General.Controls.Add(Me.CellsList)
+        Me.General.Controls.Add(Me.MaxAmpsList)
+        Me.General.Controls.Add(Me.MaxAmpsLabel)
+        Me.General.Controls.Add(Me.PresetGeneral)
+        Me.General.Controls.Add(Me.VGain2PList)
+        Me.General.Controls.Add(Me.VGain2PLabel)
+        Me.General.Controls.Add(Me.ChemistryLabel)
+        Me.General.Controls.Add(Me.ChemistryList)
+        Me.General.AutoScroll = True
+        Me.General.Location = New System.Drawing.Point(4, 22)
+        Me.General.Name = "General"
+        Me.General.Padding = New System.Windows.Forms.Padding(3)
+        Me.General.Size = New System.Drawing.Size(444, 448)
+        Me.General.TabIndex = 0
+        Me.General.Text = "General"
+        Me.General.UseVisualStyleBackColor = True
+        '
+        'ChecksumLabel
+        '
+        Me.ChecksumLabel.Location = New System.Drawing.Point(6, 297)
+        Me.ChecksumLabel.Name = "ChecksumLabel"
+        Me.ChecksumLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ChecksumLabel.TabIndex = 0
+        Me.ChecksumLabel.Text = "Checksum"
+        '
+        'ChecksumList
+        '
+        Me.ChecksumList.Location = New System.Drawing.Point(200, 294)
+        Me.ChecksumList.Name = "ChecksumList"
+        Me.ChecksumList.Size = New System.Drawing.Size(220, 21)
+        Me.ChecksumList.TabIndex = 1
+        '
+        'VersionLabel
+        '
+        Me.VersionLabel.Location = New System.Drawing.Point(6, 165)
+        Me.VersionLabel.Name = "VersionLabel"
+        Me.VersionLabel.Size = New System.Drawing.Size(190, 18)
+        Me.VersionLabel.TabIndex = 2
+        Me.VersionLabel.Text = "Version"
+        '
+        'VersionList
+        '
+        Me.VersionList.Location = New System.Drawing.Point(200, 162)
+        Me.VersionList.Name = "VersionList"
+        Me.VersionList.Size = New System.Drawing.Size(220, 21)
+        Me.VersionList.TabIndex = 3
+        '
+        'PackCapacityList
+        '
+        Me.PackCapacityList.Location = New System.Drawing.Point(200, 129)
+        Me.PackCapacityList.Name = "PackCapacityList"
+        Me.PackCapacityList.Size = New System.Drawing.Size(220, 21)
+        Me.PackCapacityList.TabIndex = 4
+        '
+        'StartPacksLabel
+        '
+        Me.StartPacksLabel.Location = New System.Drawing.Point(6, 99)
+        Me.StartPacksLabel.Name = "StartPacksLabel"
+        Me.StartPacksLabel.Size = New System.Drawing.Size(190, 18)
+        Me.StartPacksLabel.TabIndex = 5
+        Me.StartPacksLabel.Text = "Start Packs"
+        '
+        'StartPacksList
+        '
+        Me.StartPacksList.Location = New System.Drawing.Point(200, 96)
+        Me.StartPacksList.Name = "StartPacksList"
+        Me.StartPacksList.Size = New System.Drawing.Size(220, 21)
+        Me.StartPacksList.TabIndex = 6
+        '
+        'OptimizationList
+        '
+        Me.OptimizationList.Location = New System.Drawing.Point(200, 327)
+        Me.OptimizationList.Name = "OptimizationList"
+        Me.OptimizationList.Size = New System.Drawing.Size(220, 21)
+        Me.OptimizationList.TabIndex = 7
+        '
+        'OptimizationLabel
+        '
+        Me.OptimizationLabel.Location = New System.Drawing.Point(6, 330)
+        Me.OptimizationLabel.Name = "OptimizationLabel"
+        Me.OptimizationLabel.Size = New System.Drawing.Size(190, 18)
+        Me.OptimizationLabel.TabIndex = 8
+        Me.OptimizationLabel.Text = "Optimization"
+        '
+        'LockPresetList
+        '
+        Me.LockPresetList.Location = New System.Drawing.Point(200, 228)
+        Me.LockPresetList.Name = "LockPresetList"
+        Me.LockPresetList.Size = New System.Drawing.Size(220, 21)
+        Me.LockPresetList.TabIndex = 9
+        '
+        'LockPresetLabel
+        '
+        Me.LockPresetLabel.Location = New System.Drawing.Point(6, 231)
+        Me.LockPresetLabel.Name = "LockPresetLabel"
+        Me.LockPresetLabel.Size = New System.Drawing.Size(190, 18)
+        Me.LockPresetLabel.TabIndex = 10
+        Me.LockPresetLabel.Text = "Lock Preset"
+        '
+        'ShowValidatedList
+        '
+        Me.ShowValidatedList.Location = New System.Drawing.Point(200, 261)
+        Me.ShowValidatedList.Name = "ShowValidatedList"
+        Me.ShowValidatedList.Size = New System.Drawing.Size(220, 21)
+        Me.ShowValidatedList.TabIndex = 11
+        '
+        'ShowValidatedLabel
+        '
+        Me.ShowValidatedLabel.Location = New System.Drawing.Point(6, 264)
+        Me.ShowValidatedLabel.Name = "ShowValidatedLabel"
+        Me.ShowValidatedLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ShowValidatedLabel.TabIndex = 12
+        Me.ShowValidatedLabel.Text = "Show Validated"
+        '
+        'CreatedONLabel
+        '
+        Me.CreatedONLabel.Location = New System.Drawing.Point(6, 198)
+        Me.CreatedONLabel.Name = "CreatedONLabel"
+        Me.CreatedONLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CreatedONLabel.TabIndex = 13
+        Me.CreatedONLabel.Text = "Created ON"
+        '
+        'CreatedONList
+        '
+        Me.CreatedONList.Location = New System.Drawing.Point(200, 195)
+        Me.CreatedONList.Name = "CreatedONList"
+        Me.CreatedONList.Size = New System.Drawing.Size(220, 21)
+        Me.CreatedONList.TabIndex = 14
+        '
+        'PowerModeLabel
+        '
+        Me.PowerModeLabel.Location = New System.Drawing.Point(6, 363)
+        Me.PowerModeLabel.Name = "PowerModeLabel"
+        Me.PowerModeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.PowerModeLabel.TabIndex = 15
+        Me.PowerModeLabel.Text = "Power Mode"
+        '
+        'PowerModeList
+        '
+        Me.PowerModeList.Location = New System.Drawing.Point(200, 360)
+        Me.PowerModeList.Name = "PowerModeList"
+        Me.PowerModeList.Size = New System.Drawing.Size(220, 21)
+        Me.PowerModeList.TabIndex = 16
+        '
+        'FrequencyList
+        '
+        Me.FrequencyList.Location = New System.Drawing.Point(200, 426)
+        Me.FrequencyList.Name = "FrequencyList"
+        Me.FrequencyList.Size = New System.Drawing.Size(220, 21)
+        Me.FrequencyList.TabIndex = 17
+        '
+        'FrequencyLabel
+        '
+        Me.FrequencyLabel.Location = New System.Drawing.Point(6, 429)
+        Me.FrequencyLabel.Name = "FrequencyLabel"
+        Me.FrequencyLabel.Size = New System.Drawing.Size(190, 18)
+        Me.FrequencyLabel.TabIndex = 18
+        Me.FrequencyLabel.Text = "Frequency"
+        '
+        'PackCapacityLabel
+        '
+        Me.PackCapacityLabel.Location = New System.Drawing.Point(6, 132)
+        Me.PackCapacityLabel.Name = "PackCapacityLabel"
+        Me.PackCapacityLabel.Size = New System.Drawing.Size(190, 18)
+        Me.PackCapacityLabel.TabIndex = 19
+        Me.PackCapacityLabel.Text = "Pack Capacity"
+        '
+        'CellsLabel
+        '
+        Me.CellsLabel.Location = New System.Drawing.Point(6, 66)
+        Me.CellsLabel.Name = "CellsLabel"
+        Me.CellsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CellsLabel.TabIndex = 20
+        Me.CellsLabel.Text = "Cells"
+        '
+        'CellsList
+        '
+        Me.CellsList.Location = New System.Drawing.Point(200, 63)
+        Me.CellsList.Name = "CellsList"
+        Me.CellsList.Size = New System.Drawing.Size(220, 21)
+        Me.CellsList.TabIndex = 21
+        '
+        'MaxAmpsList
+        '
+        Me.MaxAmpsList.Location = New System.Drawing.Point(200, 393)
+        Me.MaxAmpsList.Name = "MaxAmpsList"
+        Me.MaxAmpsList.Size = New System.Drawing.Size(220, 21)
+        Me.MaxAmpsList.TabIndex = 22
+        '
+        'MaxAmpsLabel
+        '
+        Me.MaxAmpsLabel.Location = New System.Drawing.Point(6, 396)
+        Me.MaxAmpsLabel.Name = "MaxAmpsLabel"
+        Me.MaxAmpsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.MaxAmpsLabel.TabIndex = 23
+        Me.MaxAmpsLabel.Text = "Max Amps"
+        '
+        'PresetGeneral
+        '
+        Me.PresetGeneral.Location = New System.Drawing.Point(6, 4)
+        Me.PresetGeneral.Name = "PresetGeneral"
+        Me.PresetGeneral.Size = New System.Drawing.Size(400, 20)
+        Me.PresetGeneral.TabIndex = 24
+        Me.PresetGeneral.Text = "Preset General"
+        '
+        'VGain2PList
+        '
+        Me.VGain2PList.Location = New System.Drawing.Point(200, 459)
+        Me.VGain2PList.Name = "VGain2PList"
+        Me.VGain2PList.Size = New System.Drawing.Size(220, 21)
+        Me.VGain2PList.TabIndex = 25
+        '
+        'VGain2PLabel
+        '
+        Me.VGain2PLabel.Location = New System.Drawing.Point(6, 462)
+        Me.VGain2PLabel.Name = "VGain2PLabel"
+        Me.VGain2PLabel.Size = New System.Drawing.Size(190, 18)
+        Me.VGain2PLabel.TabIndex = 26
+        Me.VGain2PLabel.Text = "V Gain2 P"
+        '
+        'ChemistryLabel
+        '
+        Me.ChemistryLabel.Location = New System.Drawing.Point(6, 33)
+        Me.ChemistryLabel.Name = "ChemistryLabel"
+        Me.ChemistryLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ChemistryLabel.TabIndex = 27
+        Me.ChemistryLabel.Text = "Chemistry"
+        '
+        'ChemistryList
+        '
+        Me.ChemistryList.Location = New System.Drawing.Point(200, 30)
+        Me.ChemistryList.Name = "ChemistryList"
+        Me.ChemistryList.Size = New System.Drawing.Size(220, 21)
+        Me.ChemistryList.TabIndex = 28
+        '
+        'CellDetection
+        '
+        Me.CellDetection.Controls.Add(Me.VerifyCellsMinutesLabel)
+        Me.CellDetection.Controls.Add(Me.VerifyCellsMinutesList)
+        Me.CellDetection.Controls.Add(Me.StopCellsChangeList)
+        Me.CellDetection.Controls.Add(Me.StopCellsChangeLabel)
+        Me.CellDetection.Controls.Add(Me.CellDetectMinVLabel)
+        Me.CellDetection.Controls.Add(Me.CellDetectMinVList)
+        Me.CellDetection.Controls.Add(Me.AutoDetectMaxVList)
+        Me.CellDetection.Controls.Add(Me.AutoDetectMaxVLabel)
+        Me.CellDetection.Controls.Add(Me.CellDetectMaxVLabel)
+        Me.CellDetection.Controls.Add(Me.CellDetectMaxVList)
+        Me.CellDetection.Controls.Add(Me.RequireNodesList)
+        Me.CellDetection.Controls.Add(Me.RequireNodesLabel)
+        Me.CellDetection.Controls.Add(Me.PresetDetection)
+        Me.CellDetection.Controls.Add(Me.NiCdDetectionLabel)
+        Me.CellDetection.Controls.Add(Me.NiCdDetectionList)
+        Me.CellDetection.AutoScroll = True
+        Me.CellDetection.Location = New System.Drawing.Point(4, 22)
+        Me.CellDetection.Name = "CellDetection"
+        Me.CellDetection.Padding = New System.Windows.Forms.Padding(3)
+        Me.CellDetection.Size = New System.Drawing.Size(444, 448)
+        Me.CellDetection.TabIndex = 1
+        Me.CellDetection.Text = "Cell Detection"
+        Me.CellDetection.UseVisualStyleBackColor = True
+        '
+        'VerifyCellsMinutesLabel
+        '
+        Me.VerifyCellsMinutesLabel.Location = New System.Drawing.Point(6, 198)
+        Me.VerifyCellsMinutesLabel.Name = "VerifyCellsMinutesLabel"
+        Me.VerifyCellsMinutesLabel.Size = New System.Drawing.Size(190, 18)
+        Me.VerifyCellsMinutesLabel.TabIndex = 0
+        Me.VerifyCellsMinutesLabel.Text = "Verify Cells Minutes"
+        '
+        'VerifyCellsMinutesList
+        '
+        Me.VerifyCellsMinutesList.Location = New System.Drawing.Point(200, 195)
+        Me.VerifyCellsMinutesList.Name = "VerifyCellsMinutesList"
+        Me.VerifyCellsMinutesList.Size = New System.Drawing.Size(220, 21)
+        Me.VerifyCellsMinutesList.TabIndex = 1
+        '
+        'StopCellsChangeList
+        '
+        Me.StopCellsChangeList.Location = New System.Drawing.Point(200, 228)
+        Me.StopCellsChangeList.Name = "StopCellsChangeList"
+        Me.StopCellsChangeList.Size = New System.Drawing.Size(220, 21)
+        Me.StopCellsChangeList.TabIndex = 2
+        '
+        'StopCellsChangeLabel
+        '
+        Me.StopCellsChangeLabel.Location = New System.Drawing.Point(6, 231)
+        Me.StopCellsChangeLabel.Name = "StopCellsChangeLabel"
+        Me.StopCellsChangeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.StopCellsChangeLabel.TabIndex = 3
+        Me.StopCellsChangeLabel.Text = "Stop Cells Change"
+        '
+        'CellDetectMinVLabel
+        '
+        Me.CellDetectMinVLabel.Location = New System.Drawing.Point(6, 33)
+        Me.CellDetectMinVLabel.Name = "CellDetectMinVLabel"
+        Me.CellDetectMinVLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CellDetectMinVLabel.TabIndex = 4
+        Me.CellDetectMinVLabel.Text = "Cell Detect Min V"
+        '
+        'CellDetectMinVList
+        '
+        Me.CellDetectMinVList.Location = New System.Drawing.Point(200, 30)
+        Me.CellDetectMinVList.Name = "CellDetectMinVList"
+        Me.CellDetectMinVList.Size = New System.Drawing.Size(220, 21)
+        Me.CellDetectMinVList.TabIndex = 5
+        '
+        'AutoDetectMaxVList
+        '
+        Me.AutoDetectMaxVList.Location = New System.Drawing.Point(200, 96)
+        Me.AutoDetectMaxVList.Name = "AutoDetectMaxVList"
+        Me.AutoDetectMaxVList.Size = New System.Drawing.Size(220, 21)
+        Me.AutoDetectMaxVList.TabIndex = 6
+        '
+        'AutoDetectMaxVLabel
+        '
+        Me.AutoDetectMaxVLabel.Location = New System.Drawing.Point(6, 99)
+        Me.AutoDetectMaxVLabel.Name = "AutoDetectMaxVLabel"
+        Me.AutoDetectMaxVLabel.Size = New System.Drawing.Size(190, 18)
+        Me.AutoDetectMaxVLabel.TabIndex = 7
+        Me.AutoDetectMaxVLabel.Text = "Auto Detect Max V"
+        '
+        'CellDetectMaxVLabel
+        '
+        Me.CellDetectMaxVLabel.Location = New System.Drawing.Point(6, 66)
+        Me.CellDetectMaxVLabel.Name = "CellDetectMaxVLabel"
+        Me.CellDetectMaxVLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CellDetectMaxVLabel.TabIndex = 8
+        Me.CellDetectMaxVLabel.Text = "Cell Detect Max V"
+        '
+        'CellDetectMaxVList
+        '
+        Me.CellDetectMaxVList.Location = New System.Drawing.Point(200, 63)
+        Me.CellDetectMaxVList.Name = "CellDetectMaxVList"
+        Me.CellDetectMaxVList.Size = New System.Drawing.Size(220, 21)
+        Me.CellDetectMaxVList.TabIndex = 9
+        '
+        'RequireNodesList
+        '
+        Me.RequireNodesList.Location = New System.Drawing.Point(200, 162)
+        Me.RequireNodesList.Name = "RequireNodesList"
+        Me.RequireNodesList.Size = New System.Drawing.Size(220, 21)
+        Me.RequireNodesList.TabIndex = 10
+        '
+        'RequireNodesLabel
+        '
+        Me.RequireNodesLabel.Location = New System.Drawing.Point(6, 165)
+        Me.RequireNodesLabel.Name = "RequireNodesLabel"
+        Me.RequireNodesLabel.Size = New System.Drawing.Size(190, 18)
+        Me.RequireNodesLabel.TabIndex = 11
+        Me.RequireNodesLabel.Text = "Require Nodes"
+        '
+        'PresetDetection
+        '
+        Me.PresetDetection.Location = New System.Drawing.Point(6, 4)
+        Me.PresetDetection.Name = "PresetDetection"
+        Me.PresetDetection.Size = New System.Drawing.Size(400, 20)
+        Me.PresetDetection.TabIndex = 12
+        Me.PresetDetection.Text = "Preset Detection"
+        '
+        'NiCdDetectionLabel
+        '
+        Me.NiCdDetectionLabel.Location = New System.Drawing.Point(6, 132)
+        Me.NiCdDetectionLabel.Name = "NiCdDetectionLabel"
+        Me.NiCdDetectionLabel.Size = New System.Drawing.Size(190, 18)
+        Me.NiCdDetectionLabel.TabIndex = 13
+        Me.NiCdDetectionLabel.Text = "Ni Cd Detection"
+        '
+        'NiCdDetectionList
+        '
+        Me.NiCdDetectionList.Location = New System.Drawing.Point(200, 129)
+        Me.NiCdDetectionList.Name = "NiCdDetectionList"
+        Me.NiCdDetectionList.Size = New System.Drawing.Size(220, 21)
+        Me.NiCdDetectionList.TabIndex = 14
+        '
+        'Charge
+        '
+        Me.Charge.Controls.Add(Me.RenrafenTimeOutLabel)
+        Me.Charge.Controls.Add(Me.RenrafenTimeOutList)
+        Me.Charge.Controls.Add(Me.TrickleTimeoutLabel)
+        Me.Charge.Controls.Add(Me.TrickleTimeoutList)
+        Me.Charge.Controls.Add(Me.TrickleCurrentLabel)
+        Me.Charge.Controls.Add(Me.TrickleCurrentList)
+        Me.Charge.Controls.Add(Me.TrickleOnlyLabel)
+        Me.Charge.Controls.Add(Me.TrickleOnlyList)
+        Me.Charge.Controls.Add(Me.ColdWeatherTempLabel)
+        Me.Charge.Controls.Add(Me.ColdWeatherTempList)
+        Me.Charge.Controls.Add(Me.LowVoltTimeLabel)
+        Me.Charge.Controls.Add(Me.LowVoltTimeList)
+        Me.Charge.Controls.Add(Me.FastAvgRenrafenLabel)
+        Me.Charge.Controls.Add(Me.FastAvgRenrafenList)
+        Me.Charge.Controls.Add(Me.MaxAutoRenrafenRateLabel)
+        Me.Charge.Controls.Add(Me.MaxAutoRenrafenRateList)
+        Me.Charge.Controls.Add(Me.Inc5mALabel)
+        Me.Charge.Controls.Add(Me.Inc5mAList)
+        Me.Charge.Controls.Add(Me.ColdWeatherVoltsLabel)
+        Me.Charge.Controls.Add(Me.ColdWeatherVoltsList)
+        Me.Charge.Controls.Add(Me.Add8mVList)
+        Me.Charge.Controls.Add(Me.Add8mVLabel)
+        Me.Charge.Controls.Add(Me.AutoAmpsModeLabel)
+        Me.Charge.Controls.Add(Me.AutoAmpsModeList)
+        Me.Charge.Controls.Add(Me.BeepAtLabel)
+        Me.Charge.Controls.Add(Me.BeepAtList)
+        Me.Charge.Controls.Add(Me.ChargeVoltsList)
+        Me.Charge.Controls.Add(Me.ChargeVoltsLabel)
+        Me.Charge.Controls.Add(Me.ChargeAmpsLabel)
+        Me.Charge.Controls.Add(Me.ChargeAmpsList)
+        Me.Charge.Controls.Add(Me.MaxAutoAmpsLabel)
+        Me.Charge.Controls.Add(Me.MaxAutoAmpsList)
+        Me.Charge.Controls.Add(Me.StartAutoAmpsLabel)
+        Me.Charge.Controls.Add(Me.StartAutoAmpsList)
+        Me.Charge.Controls.Add(Me.ZeroChargeList)
+        Me.Charge.Controls.Add(Me.ZeroChargeLabel)
+        Me.Charge.Controls.Add(Me.PresetCharge)
+        Me.Charge.Controls.Add(Me.AutoTrickleLabel)
+        Me.Charge.Controls.Add(Me.AutoTrickleList)
+        Me.Charge.Controls.Add(Me.LowVoltRestoreALabel)
+        Me.Charge.Controls.Add(Me.LowVoltRestoreAList)
+        Me.Charge.Controls.Add(Me.LowVoltRestoreLabel)
+        Me.Charge.Controls.Add(Me.LowVoltRestoreList)
+        Me.Charge.AutoScroll = True
+        Me.Charge.Location = New System.Drawing.Point(4, 22)
+        Me.Charge.Name = "Charge"
+        Me.Charge.Padding = New System.Windows.Forms.Padding(3)
+        Me.Charge.Size = New System.Drawing.Size(444, 448)
+        Me.Charge.TabIndex = 2
+        Me.Charge.Text = "Charge"
+        Me.Charge.UseVisualStyleBackColor = True
+        '
+        'RenrafenTimeOutLabel
+        '
+        Me.RenrafenTimeOutLabel.Location = New System.Drawing.Point(6, 264)
+        Me.RenrafenTimeOutLabel.Name = "RenrafenTimeOutLabel"
+        Me.RenrafenTimeOutLabel.Size = New System.Drawing.Size(190, 18)
+        Me.RenrafenTimeOutLabel.TabIndex = 0
+        Me.RenrafenTimeOutLabel.Text = "Renrafen Time Out"
+        '
+        'RenrafenTimeOutList
+        '
+        Me.RenrafenTimeOutList.Location = New System.Drawing.Point(200, 261)
+        Me.RenrafenTimeOutList.Name = "RenrafenTimeOutList"
+        Me.RenrafenTimeOutList.Size = New System.Drawing.Size(220, 21)
+        Me.RenrafenTimeOutList.TabIndex = 1
+        '
+        'TrickleTimeoutLabel
+        '
+        Me.TrickleTimeoutLabel.Location = New System.Drawing.Point(6, 330)
+        Me.TrickleTimeoutLabel.Name = "TrickleTimeoutLabel"
+        Me.TrickleTimeoutLabel.Size = New System.Drawing.Size(190, 18)
+        Me.TrickleTimeoutLabel.TabIndex = 2
+        Me.TrickleTimeoutLabel.Text = "Trickle Timeout"
+        '
+        'TrickleTimeoutList
+        '
+        Me.TrickleTimeoutList.Location = New System.Drawing.Point(200, 327)
+        Me.TrickleTimeoutList.Name = "TrickleTimeoutList"
+        Me.TrickleTimeoutList.Size = New System.Drawing.Size(220, 21)
+        Me.TrickleTimeoutList.TabIndex = 3
+        '
+        'TrickleCurrentLabel
+        '
+        Me.TrickleCurrentLabel.Location = New System.Drawing.Point(6, 297)
+        Me.TrickleCurrentLabel.Name = "TrickleCurrentLabel"
+        Me.TrickleCurrentLabel.Size = New System.Drawing.Size(190, 18)
+        Me.TrickleCurrentLabel.TabIndex = 4
+        Me.TrickleCurrentLabel.Text = "Trickle Current"
+        '
+        'TrickleCurrentList
+        '
+        Me.TrickleCurrentList.Location = New System.Drawing.Point(200, 294)
+        Me.TrickleCurrentList.Name = "TrickleCurrentList"
+        Me.TrickleCurrentList.Size = New System.Drawing.Size(220, 21)
+        Me.TrickleCurrentList.TabIndex = 5
+        '
+        'TrickleOnlyLabel
+        '
+        Me.TrickleOnlyLabel.Location = New System.Drawing.Point(6, 363)
+        Me.TrickleOnlyLabel.Name = "TrickleOnlyLabel"
+        Me.TrickleOnlyLabel.Size = New System.Drawing.Size(190, 18)
+        Me.TrickleOnlyLabel.TabIndex = 6
+        Me.TrickleOnlyLabel.Text = "Trickle Only"
+        '
+        'TrickleOnlyList
+        '
+        Me.TrickleOnlyList.Location = New System.Drawing.Point(200, 360)
+        Me.TrickleOnlyList.Name = "TrickleOnlyList"
+        Me.TrickleOnlyList.Size = New System.Drawing.Size(220, 21)
+        Me.TrickleOnlyList.TabIndex = 7
+        '
+        'ColdWeatherTempLabel
+        '
+        Me.ColdWeatherTempLabel.Location = New System.Drawing.Point(6, 462)
+        Me.ColdWeatherTempLabel.Name = "ColdWeatherTempLabel"
+        Me.ColdWeatherTempLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ColdWeatherTempLabel.TabIndex = 8
+        Me.ColdWeatherTempLabel.Text = "Cold Weather Temp"
+        '
+        'ColdWeatherTempList
+        '
+        Me.ColdWeatherTempList.Location = New System.Drawing.Point(200, 459)
+        Me.ColdWeatherTempList.Name = "ColdWeatherTempList"
+        Me.ColdWeatherTempList.Size = New System.Drawing.Size(220, 21)
+        Me.ColdWeatherTempList.TabIndex = 9
+        '
+        'LowVoltTimeLabel
+        '
+        Me.LowVoltTimeLabel.Location = New System.Drawing.Point(6, 594)
+        Me.LowVoltTimeLabel.Name = "LowVoltTimeLabel"
+        Me.LowVoltTimeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.LowVoltTimeLabel.TabIndex = 10
+        Me.LowVoltTimeLabel.Text = "Low Volt Time"
+        '
+        'LowVoltTimeList
+        '
+        Me.LowVoltTimeList.Location = New System.Drawing.Point(200, 591)
+        Me.LowVoltTimeList.Name = "LowVoltTimeList"
+        Me.LowVoltTimeList.Size = New System.Drawing.Size(220, 21)
+        Me.LowVoltTimeList.TabIndex = 11
+        '
+        'FastAvgRenrafenLabel
+        '
+        Me.FastAvgRenrafenLabel.Location = New System.Drawing.Point(6, 231)
+        Me.FastAvgRenrafenLabel.Name = "FastAvgRenrafenLabel"
+        Me.FastAvgRenrafenLabel.Size = New System.Drawing.Size(190, 18)
+        Me.FastAvgRenrafenLabel.TabIndex = 12
+        Me.FastAvgRenrafenLabel.Text = "Fast Avg Renrafen"
+        '
+        'FastAvgRenrafenList
+        '
+        Me.FastAvgRenrafenList.Location = New System.Drawing.Point(200, 228)
+        Me.FastAvgRenrafenList.Name = "FastAvgRenrafenList"
+        Me.FastAvgRenrafenList.Size = New System.Drawing.Size(220, 21)
+        Me.FastAvgRenrafenList.TabIndex = 13
+        '
+        'MaxAutoRenrafenRateLabel
+        '
+        Me.MaxAutoRenrafenRateLabel.Location = New System.Drawing.Point(6, 198)
+        Me.MaxAutoRenrafenRateLabel.Name = "MaxAutoRenrafenRateLabel"
+        Me.MaxAutoRenrafenRateLabel.Size = New System.Drawing.Size(190, 18)
+        Me.MaxAutoRenrafenRateLabel.TabIndex = 14
+        Me.MaxAutoRenrafenRateLabel.Text = "Max Auto Renrafen Rate"
+        '
+        'MaxAutoRenrafenRateList
+        '
+        Me.MaxAutoRenrafenRateList.Location = New System.Drawing.Point(200, 195)
+        Me.MaxAutoRenrafenRateList.Name = "MaxAutoRenrafenRateList"
+        Me.MaxAutoRenrafenRateList.Size = New System.Drawing.Size(220, 21)
+        Me.MaxAutoRenrafenRateList.TabIndex = 15
+        '
+        'Inc5mALabel
+        '
+        Me.Inc5mALabel.Location = New System.Drawing.Point(6, 660)
+        Me.Inc5mALabel.Name = "Inc5mALabel"
+        Me.Inc5mALabel.Size = New System.Drawing.Size(190, 18)
+        Me.Inc5mALabel.TabIndex = 16
+        Me.Inc5mALabel.Text = "Inc5m A"
+        '
+        'Inc5mAList
+        '
+        Me.Inc5mAList.Location = New System.Drawing.Point(200, 657)
+        Me.Inc5mAList.Name = "Inc5mAList"
+        Me.Inc5mAList.Size = New System.Drawing.Size(220, 21)
+        Me.Inc5mAList.TabIndex = 17
+        '
+        'ColdWeatherVoltsLabel
+        '
+        Me.ColdWeatherVoltsLabel.Location = New System.Drawing.Point(6, 495)
+        Me.ColdWeatherVoltsLabel.Name = "ColdWeatherVoltsLabel"
+        Me.ColdWeatherVoltsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ColdWeatherVoltsLabel.TabIndex = 18
+        Me.ColdWeatherVoltsLabel.Text = "Cold Weather Volts"
+        '
+        'ColdWeatherVoltsList
+        '
+        Me.ColdWeatherVoltsList.Location = New System.Drawing.Point(200, 492)
+        Me.ColdWeatherVoltsList.Name = "ColdWeatherVoltsList"
+        Me.ColdWeatherVoltsList.Size = New System.Drawing.Size(220, 21)
+        Me.ColdWeatherVoltsList.TabIndex = 19
+        '
+        'Add8mVList
+        '
+        Me.Add8mVList.Location = New System.Drawing.Point(200, 624)
+        Me.Add8mVList.Name = "Add8mVList"
+        Me.Add8mVList.Size = New System.Drawing.Size(220, 21)
+        Me.Add8mVList.TabIndex = 20
+        '
+        'Add8mVLabel
+        '
+        Me.Add8mVLabel.Location = New System.Drawing.Point(6, 627)
+        Me.Add8mVLabel.Name = "Add8mVLabel"
+        Me.Add8mVLabel.Size = New System.Drawing.Size(190, 18)
+        Me.Add8mVLabel.TabIndex = 21
+        Me.Add8mVLabel.Text = "Add8m V"
+        '
+        'AutoAmpsModeLabel
+        '
+        Me.AutoAmpsModeLabel.Location = New System.Drawing.Point(6, 99)
+        Me.AutoAmpsModeLabel.Name = "AutoAmpsModeLabel"
+        Me.AutoAmpsModeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.AutoAmpsModeLabel.TabIndex = 22
+        Me.AutoAmpsModeLabel.Text = "Auto Amps Mode"
+        '
+        'AutoAmpsModeList
+        '
+        Me.AutoAmpsModeList.Location = New System.Drawing.Point(200, 96)
+        Me.AutoAmpsModeList.Name = "AutoAmpsModeList"
+        Me.AutoAmpsModeList.Size = New System.Drawing.Size(220, 21)
+        Me.AutoAmpsModeList.TabIndex = 23
+        '
+        'BeepAtLabel
+        '
+        Me.BeepAtLabel.Location = New System.Drawing.Point(6, 693)
+        Me.BeepAtLabel.Name = "BeepAtLabel"
+        Me.BeepAtLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BeepAtLabel.TabIndex = 24
+        Me.BeepAtLabel.Text = "Beep At"
+        '
+        'BeepAtList
+        '
+        Me.BeepAtList.Location = New System.Drawing.Point(200, 690)
+        Me.BeepAtList.Name = "BeepAtList"
+        Me.BeepAtList.Size = New System.Drawing.Size(220, 21)
+        Me.BeepAtList.TabIndex = 25
+        '
+        'ChargeVoltsList
+        '
+        Me.ChargeVoltsList.Location = New System.Drawing.Point(200, 63)
+        Me.ChargeVoltsList.Name = "ChargeVoltsList"
+        Me.ChargeVoltsList.Size = New System.Drawing.Size(220, 21)
+        Me.ChargeVoltsList.TabIndex = 26
+        '
+        'ChargeVoltsLabel
+        '
+        Me.ChargeVoltsLabel.Location = New System.Drawing.Point(6, 66)
+        Me.ChargeVoltsLabel.Name = "ChargeVoltsLabel"
+        Me.ChargeVoltsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ChargeVoltsLabel.TabIndex = 27
+        Me.ChargeVoltsLabel.Text = "Charge Volts"
+        '
+        'ChargeAmpsLabel
+        '
+        Me.ChargeAmpsLabel.Location = New System.Drawing.Point(6, 33)
+        Me.ChargeAmpsLabel.Name = "ChargeAmpsLabel"
+        Me.ChargeAmpsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ChargeAmpsLabel.TabIndex = 28
+        Me.ChargeAmpsLabel.Text = "Charge Amps"
+        '
+        'ChargeAmpsList
+        '
+        Me.ChargeAmpsList.Location = New System.Drawing.Point(200, 30)
+        Me.ChargeAmpsList.Name = "ChargeAmpsList"
+        Me.ChargeAmpsList.Size = New System.Drawing.Size(220, 21)
+        Me.ChargeAmpsList.TabIndex = 29
+        '
+        'MaxAutoAmpsLabel
+        '
+        Me.MaxAutoAmpsLabel.Location = New System.Drawing.Point(6, 165)
+        Me.MaxAutoAmpsLabel.Name = "MaxAutoAmpsLabel"
+        Me.MaxAutoAmpsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.MaxAutoAmpsLabel.TabIndex = 30
+        Me.MaxAutoAmpsLabel.Text = "Max Auto Amps"
+        '
+        'MaxAutoAmpsList
+        '
+        Me.MaxAutoAmpsList.Location = New System.Drawing.Point(200, 162)
+        Me.MaxAutoAmpsList.Name = "MaxAutoAmpsList"
+        Me.MaxAutoAmpsList.Size = New System.Drawing.Size(220, 21)
+        Me.MaxAutoAmpsList.TabIndex = 31
+        '
+        'StartAutoAmpsLabel
+        '
+        Me.StartAutoAmpsLabel.Location = New System.Drawing.Point(6, 132)
+        Me.StartAutoAmpsLabel.Name = "StartAutoAmpsLabel"
+        Me.StartAutoAmpsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.StartAutoAmpsLabel.TabIndex = 32
+        Me.StartAutoAmpsLabel.Text = "Start Auto Amps"
+        '
+        'StartAutoAmpsList
+        '
+        Me.StartAutoAmpsList.Location = New System.Drawing.Point(200, 129)
+        Me.StartAutoAmpsList.Name = "StartAutoAmpsList"
+        Me.StartAutoAmpsList.Size = New System.Drawing.Size(220, 21)
+        Me.StartAutoAmpsList.TabIndex = 33
+        '
+        'ZeroChargeList
+        '
+        Me.ZeroChargeList.Location = New System.Drawing.Point(200, 426)
+        Me.ZeroChargeList.Name = "ZeroChargeList"
+        Me.ZeroChargeList.Size = New System.Drawing.Size(220, 21)
+        Me.ZeroChargeList.TabIndex = 34
+        '
+        'ZeroChargeLabel
+        '
+        Me.ZeroChargeLabel.Location = New System.Drawing.Point(6, 429)
+        Me.ZeroChargeLabel.Name = "ZeroChargeLabel"
+        Me.ZeroChargeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ZeroChargeLabel.TabIndex = 35
+        Me.ZeroChargeLabel.Text = "Zero Charge"
+        '
+        'PresetCharge
+        '
+        Me.PresetCharge.Location = New System.Drawing.Point(6, 4)
+        Me.PresetCharge.Name = "PresetCharge"
+        Me.PresetCharge.Size = New System.Drawing.Size(400, 20)
+        Me.PresetCharge.TabIndex = 36
+        Me.PresetCharge.Text = "Preset Charge"
+        '
+        'AutoTrickleLabel
+        '
+        Me.AutoTrickleLabel.Location = New System.Drawing.Point(6, 396)
+        Me.AutoTrickleLabel.Name = "AutoTrickleLabel"
+        Me.AutoTrickleLabel.Size = New System.Drawing.Size(190, 18)
+        Me.AutoTrickleLabel.TabIndex = 37
+        Me.AutoTrickleLabel.Text = "Auto Trickle"
+        '
+        'AutoTrickleList
+        '
+        Me.AutoTrickleList.Location = New System.Drawing.Point(200, 393)
+        Me.AutoTrickleList.Name = "AutoTrickleList"
+        Me.AutoTrickleList.Size = New System.Drawing.Size(220, 21)
+        Me.AutoTrickleList.TabIndex = 38
+        '
+        'LowVoltRestoreALabel
+        '
+        Me.LowVoltRestoreALabel.Location = New System.Drawing.Point(6, 561)
+        Me.LowVoltRestoreALabel.Name = "LowVoltRestoreALabel"
+        Me.LowVoltRestoreALabel.Size = New System.Drawing.Size(190, 18)
+        Me.LowVoltRestoreALabel.TabIndex = 39
+        Me.LowVoltRestoreALabel.Text = "Low Volt Restore A"
+        '
+        'LowVoltRestoreAList
+        '
+        Me.LowVoltRestoreAList.Location = New System.Drawing.Point(200, 558)
+        Me.LowVoltRestoreAList.Name = "LowVoltRestoreAList"
+        Me.LowVoltRestoreAList.Size = New System.Drawing.Size(220, 21)
+        Me.LowVoltRestoreAList.TabIndex = 40
+        '
+        'LowVoltRestoreLabel
+        '
+        Me.LowVoltRestoreLabel.Location = New System.Drawing.Point(6, 528)
+        Me.LowVoltRestoreLabel.Name = "LowVoltRestoreLabel"
+        Me.LowVoltRestoreLabel.Size = New System.Drawing.Size(190, 18)
+        Me.LowVoltRestoreLabel.TabIndex = 41
+        Me.LowVoltRestoreLabel.Text = "Low Volt Restore"
+        '
+        'LowVoltRestoreList
+        '
+        Me.LowVoltRestoreList.Location = New System.Drawing.Point(200, 525)
+        Me.LowVoltRestoreList.Name = "LowVoltRestoreList"
+        Me.LowVoltRestoreList.Size = New System.Drawing.Size(220, 21)
+        Me.LowVoltRestoreList.TabIndex = 42
+        '
+        'Discharge
+        '
+        Me.Discharge.Controls.Add(Me.FastAvgDschLabel)
+        Me.Discharge.Controls.Add(Me.FastAvgDschList)
+        Me.Discharge.Controls.Add(Me.StoreRenrafenDschLabel)
+        Me.Discharge.Controls.Add(Me.StoreRenrafenDschList)
+        Me.Discharge.Controls.Add(Me.EndDischargeLabel)
+        Me.Discharge.Controls.Add(Me.EndDischargeList)
+        Me.Discharge.Controls.Add(Me.CoolDownLabel)
+        Me.Discharge.Controls.Add(Me.CoolDownList)
+        Me.Discharge.Controls.Add(Me.DischargeProfileLabel)
+        Me.Discharge.Controls.Add(Me.DischargeProfileList)
+        Me.Discharge.Controls.Add(Me.CCCVDschLabel)
+        Me.Discharge.Controls.Add(Me.CCCVDschList)
+        Me.Discharge.Controls.Add(Me.DischargeModeLabel)
+        Me.Discharge.Controls.Add(Me.DischargeModeList)
+        Me.Discharge.Controls.Add(Me.DischargeAmpsLabel)
+        Me.Discharge.Controls.Add(Me.DischargeAmpsList)
+        Me.Discharge.Controls.Add(Me.CyclesLabel)
+        Me.Discharge.Controls.Add(Me.CyclesList)
+        Me.Discharge.Controls.Add(Me.DischargeVoltsLabel)
+        Me.Discharge.Controls.Add(Me.DischargeVoltsList)
+        Me.Discharge.Controls.Add(Me.PresetDischarge)
+        Me.Discharge.Controls.Add(Me.DschTimeOutLabel)
+        Me.Discharge.Controls.Add(Me.DschTimeOutList)
+        Me.Discharge.AutoScroll = True
+        Me.Discharge.Location = New System.Drawing.Point(4, 22)
+        Me.Discharge.Name = "Discharge"
+        Me.Discharge.Padding = New System.Windows.Forms.Padding(3)
+        Me.Discharge.Size = New System.Drawing.Size(444, 448)
+        Me.Discharge.TabIndex = 3
+        Me.Discharge.Text = "Discharge"
+        Me.Discharge.UseVisualStyleBackColor = True
+        '
+        'FastAvgDschLabel
+        '
+        Me.FastAvgDschLabel.Location = New System.Drawing.Point(6, 297)
+        Me.FastAvgDschLabel.Name = "FastAvgDschLabel"
+        Me.FastAvgDschLabel.Size = New System.Drawing.Size(190, 18)
+        Me.FastAvgDschLabel.TabIndex = 0
+        Me.FastAvgDschLabel.Text = "Fast Avg Dsch"
+        '
+        'FastAvgDschList
+        '
+        Me.FastAvgDschList.Location = New System.Drawing.Point(200, 294)
+        Me.FastAvgDschList.Name = "FastAvgDschList"
+        Me.FastAvgDschList.Size = New System.Drawing.Size(220, 21)
+        Me.FastAvgDschList.TabIndex = 1
+        '
+        'StoreRenrafenDschLabel
+        '
+        Me.StoreRenrafenDschLabel.Location = New System.Drawing.Point(6, 363)
+        Me.StoreRenrafenDschLabel.Name = "StoreRenrafenDschLabel"
+        Me.StoreRenrafenDschLabel.Size = New System.Drawing.Size(190, 18)
+        Me.StoreRenrafenDschLabel.TabIndex = 2
+        Me.StoreRenrafenDschLabel.Text = "Store Renrafen Dsch"
+        '
+        'StoreRenrafenDschList
+        '
+        Me.StoreRenrafenDschList.Location = New System.Drawing.Point(200, 360)
+        Me.StoreRenrafenDschList.Name = "StoreRenrafenDschList"
+        Me.StoreRenrafenDschList.Size = New System.Drawing.Size(220, 21)
+        Me.StoreRenrafenDschList.TabIndex = 3
+        '
+        'EndDischargeLabel
+        '
+        Me.EndDischargeLabel.Location = New System.Drawing.Point(6, 231)
+        Me.EndDischargeLabel.Name = "EndDischargeLabel"
+        Me.EndDischargeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.EndDischargeLabel.TabIndex = 4
+        Me.EndDischargeLabel.Text = "End Discharge"
+        '
+        'EndDischargeList
+        '
+        Me.EndDischargeList.Location = New System.Drawing.Point(200, 228)
+        Me.EndDischargeList.Name = "EndDischargeList"
+        Me.EndDischargeList.Size = New System.Drawing.Size(220, 21)
+        Me.EndDischargeList.TabIndex = 5
+        '
+        'CoolDownLabel
+        '
+        Me.CoolDownLabel.Location = New System.Drawing.Point(6, 198)
+        Me.CoolDownLabel.Name = "CoolDownLabel"
+        Me.CoolDownLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CoolDownLabel.TabIndex = 6
+        Me.CoolDownLabel.Text = "Cool Down"
+        '
+        'CoolDownList
+        '
+        Me.CoolDownList.Location = New System.Drawing.Point(200, 195)
+        Me.CoolDownList.Name = "CoolDownList"
+        Me.CoolDownList.Size = New System.Drawing.Size(220, 21)
+        Me.CoolDownList.TabIndex = 7
+        '
+        'DischargeProfileLabel
+        '
+        Me.DischargeProfileLabel.Location = New System.Drawing.Point(6, 132)
+        Me.DischargeProfileLabel.Name = "DischargeProfileLabel"
+        Me.DischargeProfileLabel.Size = New System.Drawing.Size(190, 18)
+        Me.DischargeProfileLabel.TabIndex = 8
+        Me.DischargeProfileLabel.Text = "Discharge Profile"
+        '
+        'DischargeProfileList
+        '
+        Me.DischargeProfileList.Location = New System.Drawing.Point(200, 129)
+        Me.DischargeProfileList.Name = "DischargeProfileList"
+        Me.DischargeProfileList.Size = New System.Drawing.Size(220, 21)
+        Me.DischargeProfileList.TabIndex = 9
+        '
+        'CCCVDschLabel
+        '
+        Me.CCCVDschLabel.Location = New System.Drawing.Point(6, 330)
+        Me.CCCVDschLabel.Name = "CCCVDschLabel"
+        Me.CCCVDschLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CCCVDschLabel.TabIndex = 10
+        Me.CCCVDschLabel.Text = "CCCV Dsch"
+        '
+        'CCCVDschList
+        '
+        Me.CCCVDschList.Location = New System.Drawing.Point(200, 327)
+        Me.CCCVDschList.Name = "CCCVDschList"
+        Me.CCCVDschList.Size = New System.Drawing.Size(220, 21)
+        Me.CCCVDschList.TabIndex = 11
+        '
+        'DischargeModeLabel
+        '
+        Me.DischargeModeLabel.Location = New System.Drawing.Point(6, 99)
+        Me.DischargeModeLabel.Name = "DischargeModeLabel"
+        Me.DischargeModeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.DischargeModeLabel.TabIndex = 12
+        Me.DischargeModeLabel.Text = "Discharge Mode"
+        '
+        'DischargeModeList
+        '
+        Me.DischargeModeList.Location = New System.Drawing.Point(200, 96)
+        Me.DischargeModeList.Name = "DischargeModeList"
+        Me.DischargeModeList.Size = New System.Drawing.Size(220, 21)
+        Me.DischargeModeList.TabIndex = 13
+        '
+        'DischargeAmpsLabel
+        '
+        Me.DischargeAmpsLabel.Location = New System.Drawing.Point(6, 33)
+        Me.DischargeAmpsLabel.Name = "DischargeAmpsLabel"
+        Me.DischargeAmpsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.DischargeAmpsLabel.TabIndex = 14
+        Me.DischargeAmpsLabel.Text = "Discharge Amps"
+        '
+        'DischargeAmpsList
+        '
+        Me.DischargeAmpsList.Location = New System.Drawing.Point(200, 30)
+        Me.DischargeAmpsList.Name = "DischargeAmpsList"
+        Me.DischargeAmpsList.Size = New System.Drawing.Size(220, 21)
+        Me.DischargeAmpsList.TabIndex = 15
+        '
+        'CyclesLabel
+        '
+        Me.CyclesLabel.Location = New System.Drawing.Point(6, 165)
+        Me.CyclesLabel.Name = "CyclesLabel"
+        Me.CyclesLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CyclesLabel.TabIndex = 16
+        Me.CyclesLabel.Text = "Cycles"
+        '
+        'CyclesList
+        '
+        Me.CyclesList.Location = New System.Drawing.Point(200, 162)
+        Me.CyclesList.Name = "CyclesList"
+        Me.CyclesList.Size = New System.Drawing.Size(220, 21)
+        Me.CyclesList.TabIndex = 17
+        '
+        'DischargeVoltsLabel
+        '
+        Me.DischargeVoltsLabel.Location = New System.Drawing.Point(6, 66)
+        Me.DischargeVoltsLabel.Name = "DischargeVoltsLabel"
+        Me.DischargeVoltsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.DischargeVoltsLabel.TabIndex = 18
+        Me.DischargeVoltsLabel.Text = "Discharge Volts"
+        '
+        'DischargeVoltsList
+        '
+        Me.DischargeVoltsList.Location = New System.Drawing.Point(200, 63)
+        Me.DischargeVoltsList.Name = "DischargeVoltsList"
+        Me.DischargeVoltsList.Size = New System.Drawing.Size(220, 21)
+        Me.DischargeVoltsList.TabIndex = 19
+        '
+        'PresetDischarge
+        '
+        Me.PresetDischarge.Location = New System.Drawing.Point(6, 4)
+        Me.PresetDischarge.Name = "PresetDischarge"
+        Me.PresetDischarge.Size = New System.Drawing.Size(400, 20)
+        Me.PresetDischarge.TabIndex = 20
+        Me.PresetDischarge.Text = "Preset Discharge"
+        '
+        'DschTimeOutLabel
+        '
+        Me.DschTimeOutLabel.Location = New System.Drawing.Point(6, 264)
+        Me.DschTimeOutLabel.Name = "DschTimeOutLabel"
+        Me.DschTimeOutLabel.Size = New System.Drawing.Size(190, 18)
+        Me.DschTimeOutLabel.TabIndex = 21
+        Me.DschTimeOutLabel.Text = "Dsch Time Out"
+        '
+        'DschTimeOutList
+        '
+        Me.DschTimeOutList.Location = New System.Drawing.Point(200, 261)
+        Me.DschTimeOutList.Name = "DschTimeOutList"
+        Me.DschTimeOutList.Size = New System.Drawing.Size(220, 21)
+        Me.DschTimeOutList.TabIndex = 22
+        '
+        'Screens
+        '
+        Me.Screens.Controls.Add(Me.Screen1HideList)
+        Me.Screens.Controls.Add(Me.Screen0HideList)
+        Me.Screens.Controls.Add(Me.Screen7HideList)
+        Me.Screens.Controls.Add(Me.Screen6HideList)
+        Me.Screens.Controls.Add(Me.Screen5HideList)
+        Me.Screens.Controls.Add(Me.Screen4HideList)
+        Me.Screens.Controls.Add(Me.Screen3HideList)
+        Me.Screens.Controls.Add(Me.Screen2HideList)
+        Me.Screens.Controls.Add(Me.Screen0Example)
+        Me.Screens.Controls.Add(Me.Screen1Example)
+        Me.Screens.Controls.Add(Me.Screen2List)
+        Me.Screens.Controls.Add(Me.Screen3List)
+        Me.Screens.Controls.Add(Me.Screen4List)
+        Me.Screens.Controls.Add(Me.Screen5List)
+        Me.Screens.Controls.Add(Me.Screen6List)
+        Me.Screens.Controls.Add(Me.Screen7List)
+        Me.Screens.Controls.Add(Me.Screen0List)
+        Me.Screens.Controls.Add(Me.Screen1List)
+        Me.Screens.Controls.Add(Me.PresetScreens)
+        Me.Screens.Controls.Add(Me.Screen9Example)
+        Me.Screens.Controls.Add(Me.Screen8Example)
+        Me.Screens.Controls.Add(Me.Screen7Example)
+        Me.Screens.Controls.Add(Me.Screen6Example)
+        Me.Screens.Controls.Add(Me.Screen5Example)
+        Me.Screens.Controls.Add(Me.Screen4Example)
+        Me.Screens.Controls.Add(Me.Screen3Example)
+        Me.Screens.Controls.Add(Me.Screen2Example)
+        Me.Screens.Controls.Add(Me.Screen9HideList)
+        Me.Screens.Controls.Add(Me.Screen9List)
+        Me.Screens.Controls.Add(Me.Screen8HideList)
+        Me.Screens.Controls.Add(Me.Screen8List)
+        Me.Screens.Controls.Add(Me.Screen10Example)
+        Me.Screens.Controls.Add(Me.Screen10HideList)
+        Me.Screens.Controls.Add(Me.Screen10List)
+        Me.Screens.Controls.Add(Me.Screen11Example)
+        Me.Screens.Controls.Add(Me.Screen11HideList)
+        Me.Screens.Controls.Add(Me.Screen11List)
+        Me.Screens.Controls.Add(Me.Screen0Number)
+        Me.Screens.Controls.Add(Me.Screen11Number)
+        Me.Screens.Controls.Add(Me.Screen10Number)
+        Me.Screens.Controls.Add(Me.Screen9Number)
+        Me.Screens.Controls.Add(Me.Screen8Number)
+        Me.Screens.Controls.Add(Me.Screen7Number)
+        Me.Screens.Controls.Add(Me.Screen6Number)
+        Me.Screens.Controls.Add(Me.Screen5Number)
+        Me.Screens.Controls.Add(Me.Screen4Number)
+        Me.Screens.Controls.Add(Me.Screen3Number)
+        Me.Screens.Controls.Add(Me.Screen2Number)
+        Me.Screens.Controls.Add(Me.Screen1Number)
+        Me.Screens.AutoScroll = True
+        Me.Screens.Location = New System.Drawing.Point(4, 22)
+        Me.Screens.Name = "Screens"
+        Me.Screens.Padding = New System.Windows.Forms.Padding(3)
+        Me.Screens.Size = New System.Drawing.Size(444, 448)
+        Me.Screens.TabIndex = 4
+        Me.Screens.Text = "Screens"
+        Me.Screens.UseVisualStyleBackColor = True
+        '
+        'Screen1HideList
+        '
+        Me.Screen1HideList.Location = New System.Drawing.Point(342, 63)
+        Me.Screen1HideList.Name = "Screen1HideList"
+        Me.Screen1HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen1HideList.TabIndex = 0
+        '
+        'Screen0HideList
+        '
+        Me.Screen0HideList.Location = New System.Drawing.Point(342, 30)
+        Me.Screen0HideList.Name = "Screen0HideList"
+        Me.Screen0HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen0HideList.TabIndex = 1
+        '
+        'Screen7HideList
+        '
+        Me.Screen7HideList.Location = New System.Drawing.Point(342, 261)
+        Me.Screen7HideList.Name = "Screen7HideList"
+        Me.Screen7HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen7HideList.TabIndex = 2
+        '
+        'Screen6HideList
+        '
+        Me.Screen6HideList.Location = New System.Drawing.Point(342, 228)
+        Me.Screen6HideList.Name = "Screen6HideList"
+        Me.Screen6HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen6HideList.TabIndex = 3
+        '
+        'Screen5HideList
+        '
+        Me.Screen5HideList.Location = New System.Drawing.Point(342, 195)
+        Me.Screen5HideList.Name = "Screen5HideList"
+        Me.Screen5HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen5HideList.TabIndex = 4
+        '
+        'Screen4HideList
+        '
+        Me.Screen4HideList.Location = New System.Drawing.Point(342, 162)
+        Me.Screen4HideList.Name = "Screen4HideList"
+        Me.Screen4HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen4HideList.TabIndex = 5
+        '
+        'Screen3HideList
+        '
+        Me.Screen3HideList.Location = New System.Drawing.Point(342, 129)
+        Me.Screen3HideList.Name = "Screen3HideList"
+        Me.Screen3HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen3HideList.TabIndex = 6
+        '
+        'Screen2HideList
+        '
+        Me.Screen2HideList.Location = New System.Drawing.Point(342, 96)
+        Me.Screen2HideList.Name = "Screen2HideList"
+        Me.Screen2HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen2HideList.TabIndex = 7
+        '
+        'Screen0Example
+        '
+        Me.Screen0Example.ReadOnly = True
+        Me.Screen0Example.Location = New System.Drawing.Point(196, 30)
+        Me.Screen0Example.Name = "Screen0Example"
+        Me.Screen0Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen0Example.TabIndex = 8
+        '
+        'Screen1Example
+        '
+        Me.Screen1Example.ReadOnly = True
+        Me.Screen1Example.Location = New System.Drawing.Point(196, 63)
+        Me.Screen1Example.Name = "Screen1Example"
+        Me.Screen1Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen1Example.TabIndex = 9
+        '
+        'Screen2List
+        '
+        Me.Screen2List.Location = New System.Drawing.Point(40, 96)
+        Me.Screen2List.Name = "Screen2List"
+        Me.Screen2List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen2List.TabIndex = 10
+        '
+        'Screen3List
+        '
+        Me.Screen3List.Location = New System.Drawing.Point(40, 129)
+        Me.Screen3List.Name = "Screen3List"
+        Me.Screen3List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen3List.TabIndex = 11
+        '
+        'Screen4List
+        '
+        Me.Screen4List.Location = New System.Drawing.Point(40, 162)
+        Me.Screen4List.Name = "Screen4List"
+        Me.Screen4List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen4List.TabIndex = 12
+        '
+        'Screen5List
+        '
+        Me.Screen5List.Location = New System.Drawing.Point(40, 195)
+        Me.Screen5List.Name = "Screen5List"
+        Me.Screen5List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen5List.TabIndex = 13
+        '
+        'Screen6List
+        '
+        Me.Screen6List.Location = New System.Drawing.Point(40, 228)
+        Me.Screen6List.Name = "Screen6List"
+        Me.Screen6List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen6List.TabIndex = 14
+        '
+        'Screen7List
+        '
+        Me.Screen7List.Location = New System.Drawing.Point(40, 261)
+        Me.Screen7List.Name = "Screen7List"
+        Me.Screen7List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen7List.TabIndex = 15
+        '
+        'Screen0List
+        '
+        Me.Screen0List.Location = New System.Drawing.Point(40, 30)
+        Me.Screen0List.Name = "Screen0List"
+        Me.Screen0List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen0List.TabIndex = 16
+        '
+        'Screen1List
+        '
+        Me.Screen1List.Location = New System.Drawing.Point(40, 63)
+        Me.Screen1List.Name = "Screen1List"
+        Me.Screen1List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen1List.TabIndex = 17
+        '
+        'PresetScreens
+        '
+        Me.PresetScreens.Location = New System.Drawing.Point(6, 4)
+        Me.PresetScreens.Name = "PresetScreens"
+        Me.PresetScreens.Size = New System.Drawing.Size(400, 20)
+        Me.PresetScreens.TabIndex = 18
+        Me.PresetScreens.Text = "Preset Screens"
+        '
+        'Screen9Example
+        '
+        Me.Screen9Example.ReadOnly = True
+        Me.Screen9Example.Location = New System.Drawing.Point(196, 327)
+        Me.Screen9Example.Name = "Screen9Example"
+        Me.Screen9Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen9Example.TabIndex = 19
+        '
+        'Screen8Example
+        '
+        Me.Screen8Example.ReadOnly = True
+        Me.Screen8Example.Location = New System.Drawing.Point(196, 294)
+        Me.Screen8Example.Name = "Screen8Example"
+        Me.Screen8Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen8Example.TabIndex = 20
+        '
+        'Screen7Example
+        '
+        Me.Screen7Example.ReadOnly = True
+        Me.Screen7Example.Location = New System.Drawing.Point(196, 261)
+        Me.Screen7Example.Name = "Screen7Example"
+        Me.Screen7Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen7Example.TabIndex = 21
+        '
+        'Screen6Example
+        '
+        Me.Screen6Example.ReadOnly = True
+        Me.Screen6Example.Location = New System.Drawing.Point(196, 228)
+        Me.Screen6Example.Name = "Screen6Example"
+        Me.Screen6Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen6Example.TabIndex = 22
+        '
+        'Screen5Example
+        '
+        Me.Screen5Example.ReadOnly = True
+        Me.Screen5Example.Location = New System.Drawing.Point(196, 195)
+        Me.Screen5Example.Name = "Screen5Example"
+        Me.Screen5Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen5Example.TabIndex = 23
+        '
+        'Screen4Example
+        '
+        Me.Screen4Example.ReadOnly = True
+        Me.Screen4Example.Location = New System.Drawing.Point(196, 162)
+        Me.Screen4Example.Name = "Screen4Example"
+        Me.Screen4Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen4Example.TabIndex = 24
+        '
+        'Screen3Example
+        '
+        Me.Screen3Example.ReadOnly = True
+        Me.Screen3Example.Location = New System.Drawing.Point(196, 129)
+        Me.Screen3Example.Name = "Screen3Example"
+        Me.Screen3Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen3Example.TabIndex = 25
+        '
+        'Screen2Example
+        '
+        Me.Screen2Example.ReadOnly = True
+        Me.Screen2Example.Location = New System.Drawing.Point(196, 96)
+        Me.Screen2Example.Name = "Screen2Example"
+        Me.Screen2Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen2Example.TabIndex = 26
+        '
+        'Screen9HideList
+        '
+        Me.Screen9HideList.Location = New System.Drawing.Point(342, 327)
+        Me.Screen9HideList.Name = "Screen9HideList"
+        Me.Screen9HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen9HideList.TabIndex = 27
+        '
+        'Screen9List
+        '
+        Me.Screen9List.Location = New System.Drawing.Point(40, 327)
+        Me.Screen9List.Name = "Screen9List"
+        Me.Screen9List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen9List.TabIndex = 28
+        '
+        'Screen8HideList
+        '
+        Me.Screen8HideList.Location = New System.Drawing.Point(342, 294)
+        Me.Screen8HideList.Name = "Screen8HideList"
+        Me.Screen8HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen8HideList.TabIndex = 29
+        '
+        'Screen8List
+        '
+        Me.Screen8List.Location = New System.Drawing.Point(40, 294)
+        Me.Screen8List.Name = "Screen8List"
+        Me.Screen8List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen8List.TabIndex = 30
+        '
+        'Screen10Example
+        '
+        Me.Screen10Example.ReadOnly = True
+        Me.Screen10Example.Location = New System.Drawing.Point(196, 360)
+        Me.Screen10Example.Name = "Screen10Example"
+        Me.Screen10Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen10Example.TabIndex = 31
+        '
+        'Screen10HideList
+        '
+        Me.Screen10HideList.Location = New System.Drawing.Point(342, 360)
+        Me.Screen10HideList.Name = "Screen10HideList"
+        Me.Screen10HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen10HideList.TabIndex = 32
+        '
+        'Screen10List
+        '
+        Me.Screen10List.Location = New System.Drawing.Point(40, 360)
+        Me.Screen10List.Name = "Screen10List"
+        Me.Screen10List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen10List.TabIndex = 33
+        '
+        'Screen11Example
+        '
+        Me.Screen11Example.ReadOnly = True
+        Me.Screen11Example.Location = New System.Drawing.Point(196, 393)
+        Me.Screen11Example.Name = "Screen11Example"
+        Me.Screen11Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen11Example.TabIndex = 34
+        '
+        'Screen11HideList
+        '
+        Me.Screen11HideList.Location = New System.Drawing.Point(342, 393)
+        Me.Screen11HideList.Name = "Screen11HideList"
+        Me.Screen11HideList.Size = New System.Drawing.Size(80, 21)
+        Me.Screen11HideList.TabIndex = 35
+        '
+        'Screen11List
+        '
+        Me.Screen11List.Location = New System.Drawing.Point(40, 393)
+        Me.Screen11List.Name = "Screen11List"
+        Me.Screen11List.Size = New System.Drawing.Size(150, 21)
+        Me.Screen11List.TabIndex = 36
+        '
+        'Screen0Number
+        '
+        Me.Screen0Number.Location = New System.Drawing.Point(6, 30)
+        Me.Screen0Number.Name = "Screen0Number"
+        Me.Screen0Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen0Number.TabIndex = 37
+        Me.Screen0Number.Text = "1"
+        '
+        'Screen11Number
+        '
+        Me.Screen11Number.Location = New System.Drawing.Point(6, 393)
+        Me.Screen11Number.Name = "Screen11Number"
+        Me.Screen11Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen11Number.TabIndex = 38
+        Me.Screen11Number.Text = "12"
+        '
+        'Screen10Number
+        '
+        Me.Screen10Number.Location = New System.Drawing.Point(6, 360)
+        Me.Screen10Number.Name = "Screen10Number"
+        Me.Screen10Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen10Number.TabIndex = 39
+        Me.Screen10Number.Text = "11"
+        '
+        'Screen9Number
+        '
+        Me.Screen9Number.Location = New System.Drawing.Point(6, 327)
+        Me.Screen9Number.Name = "Screen9Number"
+        Me.Screen9Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen9Number.TabIndex = 40
+        Me.Screen9Number.Text = "10"
+        '
+        'Screen8Number
+        '
+        Me.Screen8Number.Location = New System.Drawing.Point(6, 294)
+        Me.Screen8Number.Name = "Screen8Number"
+        Me.Screen8Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen8Number.TabIndex = 41
+        Me.Screen8Number.Text = "9"
+        '
+        'Screen7Number
+        '
+        Me.Screen7Number.Location = New System.Drawing.Point(6, 261)
+        Me.Screen7Number.Name = "Screen7Number"
+        Me.Screen7Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen7Number.TabIndex = 42
+        Me.Screen7Number.Text = "8"
+        '
+        'Screen6Number
+        '
+        Me.Screen6Number.Location = New System.Drawing.Point(6, 228)
+        Me.Screen6Number.Name = "Screen6Number"
+        Me.Screen6Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen6Number.TabIndex = 43
+        Me.Screen6Number.Text = "7"
+        '
+        'Screen5Number
+        '
+        Me.Screen5Number.Location = New System.Drawing.Point(6, 195)
+        Me.Screen5Number.Name = "Screen5Number"
+        Me.Screen5Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen5Number.TabIndex = 44
+        Me.Screen5Number.Text = "6"
+        '
+        'Screen4Number
+        '
+        Me.Screen4Number.Location = New System.Drawing.Point(6, 162)
+        Me.Screen4Number.Name = "Screen4Number"
+        Me.Screen4Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen4Number.TabIndex = 45
+        Me.Screen4Number.Text = "5"
+        '
+        'Screen3Number
+        '
+        Me.Screen3Number.Location = New System.Drawing.Point(6, 129)
+        Me.Screen3Number.Name = "Screen3Number"
+        Me.Screen3Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen3Number.TabIndex = 46
+        Me.Screen3Number.Text = "4"
+        '
+        'Screen2Number
+        '
+        Me.Screen2Number.Location = New System.Drawing.Point(6, 96)
+        Me.Screen2Number.Name = "Screen2Number"
+        Me.Screen2Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen2Number.TabIndex = 47
+        Me.Screen2Number.Text = "3"
+        '
+        'Screen1Number
+        '
+        Me.Screen1Number.Location = New System.Drawing.Point(6, 63)
+        Me.Screen1Number.Name = "Screen1Number"
+        Me.Screen1Number.Size = New System.Drawing.Size(30, 21)
+        Me.Screen1Number.TabIndex = 48
+        Me.Screen1Number.Text = "2"
+        '
+        'Balance
+        '
+        Me.Balance.Controls.Add(Me.RequireBalanceDoneLabel)
+        Me.Balance.Controls.Add(Me.RequireBalanceDoneList)
+        Me.Balance.Controls.Add(Me.UnbalAutoCellLimitList)
+        Me.Balance.Controls.Add(Me.UnbalAutoCellLimitLabel)
+        Me.Balance.Controls.Add(Me.BalDischargeLabel)
+        Me.Balance.Controls.Add(Me.BalDischargeList)
+        Me.Balance.Controls.Add(Me.UnbalCellLimitLabel)
+        Me.Balance.Controls.Add(Me.UnbalCellLimitList)
+        Me.Balance.Controls.Add(Me.BalanceCSETLabel)
+        Me.Balance.Controls.Add(Me.BalanceCSETList)
+        Me.Balance.Controls.Add(Me.BalanceSpeed16xLabel)
+        Me.Balance.Controls.Add(Me.BalanceSpeed16xList)
+        Me.Balance.Controls.Add(Me.BalanceStartVoltsLabel)
+        Me.Balance.Controls.Add(Me.BalanceStartVoltsList)
+        Me.Balance.Controls.Add(Me.BalAmpsLimitLabel)
+        Me.Balance.Controls.Add(Me.BalAmpsLimitList)
+        Me.Balance.Controls.Add(Me.BalSetPointLabel)
+        Me.Balance.Controls.Add(Me.BalSetPointList)
+        Me.Balance.Controls.Add(Me.BalanceModeList)
+        Me.Balance.Controls.Add(Me.BalanceModeLabel)
+        Me.Balance.Controls.Add(Me.PresetBalance)
+        Me.Balance.Controls.Add(Me.BalChargeLabel)
+        Me.Balance.Controls.Add(Me.BalChargeList)
+        Me.Balance.Controls.Add(Me.BalDeadBandLabel)
+        Me.Balance.Controls.Add(Me.BalDeadBandList)
+        Me.Balance.AutoScroll = True
+        Me.Balance.Location = New System.Drawing.Point(4, 22)
+        Me.Balance.Name = "Balance"
+        Me.Balance.Padding = New System.Windows.Forms.Padding(3)
+        Me.Balance.Size = New System.Drawing.Size(444, 448)
+        Me.Balance.TabIndex = 5
+        Me.Balance.Text = "Balance"
+        Me.Balance.UseVisualStyleBackColor = True
+        '
+        'RequireBalanceDoneLabel
+        '
+        Me.RequireBalanceDoneLabel.Location = New System.Drawing.Point(6, 330)
+        Me.RequireBalanceDoneLabel.Name = "RequireBalanceDoneLabel"
+        Me.RequireBalanceDoneLabel.Size = New System.Drawing.Size(190, 18)
+        Me.RequireBalanceDoneLabel.TabIndex = 0
+        Me.RequireBalanceDoneLabel.Text = "Require Balance Done"
+        '
+        'RequireBalanceDoneList
+        '
+        Me.RequireBalanceDoneList.Location = New System.Drawing.Point(200, 327)
+        Me.RequireBalanceDoneList.Name = "RequireBalanceDoneList"
+        Me.RequireBalanceDoneList.Size = New System.Drawing.Size(220, 21)
+        Me.RequireBalanceDoneList.TabIndex = 1
+        '
+        'UnbalAutoCellLimitList
+        '
+        Me.UnbalAutoCellLimitList.Location = New System.Drawing.Point(200, 393)
+        Me.UnbalAutoCellLimitList.Name = "UnbalAutoCellLimitList"
+        Me.UnbalAutoCellLimitList.Size = New System.Drawing.Size(220, 21)
+        Me.UnbalAutoCellLimitList.TabIndex = 2
+        '
+        'UnbalAutoCellLimitLabel
+        '
+        Me.UnbalAutoCellLimitLabel.Location = New System.Drawing.Point(6, 396)
+        Me.UnbalAutoCellLimitLabel.Name = "UnbalAutoCellLimitLabel"
+        Me.UnbalAutoCellLimitLabel.Size = New System.Drawing.Size(190, 18)
+        Me.UnbalAutoCellLimitLabel.TabIndex = 3
+        Me.UnbalAutoCellLimitLabel.Text = "Unbal Auto Cell Limit"
+        '
+        'BalDischargeLabel
+        '
+        Me.BalDischargeLabel.Location = New System.Drawing.Point(6, 198)
+        Me.BalDischargeLabel.Name = "BalDischargeLabel"
+        Me.BalDischargeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalDischargeLabel.TabIndex = 4
+        Me.BalDischargeLabel.Text = "Bal Discharge"
+        '
+        'BalDischargeList
+        '
+        Me.BalDischargeList.Location = New System.Drawing.Point(200, 195)
+        Me.BalDischargeList.Name = "BalDischargeList"
+        Me.BalDischargeList.Size = New System.Drawing.Size(220, 21)
+        Me.BalDischargeList.TabIndex = 5
+        '
+        'UnbalCellLimitLabel
+        '
+        Me.UnbalCellLimitLabel.Location = New System.Drawing.Point(6, 363)
+        Me.UnbalCellLimitLabel.Name = "UnbalCellLimitLabel"
+        Me.UnbalCellLimitLabel.Size = New System.Drawing.Size(190, 18)
+        Me.UnbalCellLimitLabel.TabIndex = 6
+        Me.UnbalCellLimitLabel.Text = "Unbal Cell Limit"
+        '
+        'UnbalCellLimitList
+        '
+        Me.UnbalCellLimitList.Location = New System.Drawing.Point(200, 360)
+        Me.UnbalCellLimitList.Name = "UnbalCellLimitList"
+        Me.UnbalCellLimitList.Size = New System.Drawing.Size(220, 21)
+        Me.UnbalCellLimitList.TabIndex = 7
+        '
+        'BalanceCSETLabel
+        '
+        Me.BalanceCSETLabel.Location = New System.Drawing.Point(6, 297)
+        Me.BalanceCSETLabel.Name = "BalanceCSETLabel"
+        Me.BalanceCSETLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalanceCSETLabel.TabIndex = 8
+        Me.BalanceCSETLabel.Text = "Balance CSET"
+        '
+        'BalanceCSETList
+        '
+        Me.BalanceCSETList.Location = New System.Drawing.Point(200, 294)
+        Me.BalanceCSETList.Name = "BalanceCSETList"
+        Me.BalanceCSETList.Size = New System.Drawing.Size(220, 21)
+        Me.BalanceCSETList.TabIndex = 9
+        '
+        'BalanceSpeed16xLabel
+        '
+        Me.BalanceSpeed16xLabel.Location = New System.Drawing.Point(6, 66)
+        Me.BalanceSpeed16xLabel.Name = "BalanceSpeed16xLabel"
+        Me.BalanceSpeed16xLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalanceSpeed16xLabel.TabIndex = 10
+        Me.BalanceSpeed16xLabel.Text = "Balance Speed16x"
+        '
+        'BalanceSpeed16xList
+        '
+        Me.BalanceSpeed16xList.Location = New System.Drawing.Point(200, 63)
+        Me.BalanceSpeed16xList.Name = "BalanceSpeed16xList"
+        Me.BalanceSpeed16xList.Size = New System.Drawing.Size(220, 21)
+        Me.BalanceSpeed16xList.TabIndex = 11
+        '
+        'BalanceStartVoltsLabel
+        '
+        Me.BalanceStartVoltsLabel.Location = New System.Drawing.Point(6, 99)
+        Me.BalanceStartVoltsLabel.Name = "BalanceStartVoltsLabel"
+        Me.BalanceStartVoltsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalanceStartVoltsLabel.TabIndex = 12
+        Me.BalanceStartVoltsLabel.Text = "Balance Start Volts"
+        '
+        'BalanceStartVoltsList
+        '
+        Me.BalanceStartVoltsList.Location = New System.Drawing.Point(200, 96)
+        Me.BalanceStartVoltsList.Name = "BalanceStartVoltsList"
+        Me.BalanceStartVoltsList.Size = New System.Drawing.Size(220, 21)
+        Me.BalanceStartVoltsList.TabIndex = 13
+        '
+        'BalAmpsLimitLabel
+        '
+        Me.BalAmpsLimitLabel.Location = New System.Drawing.Point(6, 264)
+        Me.BalAmpsLimitLabel.Name = "BalAmpsLimitLabel"
+        Me.BalAmpsLimitLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalAmpsLimitLabel.TabIndex = 14
+        Me.BalAmpsLimitLabel.Text = "Bal Amps Limit"
+        '
+        'BalAmpsLimitList
+        '
+        Me.BalAmpsLimitList.Location = New System.Drawing.Point(200, 261)
+        Me.BalAmpsLimitList.Name = "BalAmpsLimitList"
+        Me.BalAmpsLimitList.Size = New System.Drawing.Size(220, 21)
+        Me.BalAmpsLimitList.TabIndex = 15
+        '
+        'BalSetPointLabel
+        '
+        Me.BalSetPointLabel.Location = New System.Drawing.Point(6, 132)
+        Me.BalSetPointLabel.Name = "BalSetPointLabel"
+        Me.BalSetPointLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalSetPointLabel.TabIndex = 16
+        Me.BalSetPointLabel.Text = "Bal Set Point"
+        '
+        'BalSetPointList
+        '
+        Me.BalSetPointList.Location = New System.Drawing.Point(200, 129)
+        Me.BalSetPointList.Name = "BalSetPointList"
+        Me.BalSetPointList.Size = New System.Drawing.Size(220, 21)
+        Me.BalSetPointList.TabIndex = 17
+        '
+        'BalanceModeList
+        '
+        Me.BalanceModeList.Location = New System.Drawing.Point(200, 30)
+        Me.BalanceModeList.Name = "BalanceModeList"
+        Me.BalanceModeList.Size = New System.Drawing.Size(220, 21)
+        Me.BalanceModeList.TabIndex = 18
+        '
+        'BalanceModeLabel
+        '
+        Me.BalanceModeLabel.Location = New System.Drawing.Point(6, 33)
+        Me.BalanceModeLabel.Name = "BalanceModeLabel"
+        Me.BalanceModeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalanceModeLabel.TabIndex = 19
+        Me.BalanceModeLabel.Text = "Balance Mode"
+        '
+        'PresetBalance
+        '
+        Me.PresetBalance.Location = New System.Drawing.Point(6, 4)
+        Me.PresetBalance.Name = "PresetBalance"
+        Me.PresetBalance.Size = New System.Drawing.Size(400, 20)
+        Me.PresetBalance.TabIndex = 20
+        Me.PresetBalance.Text = "Preset Balance"
+        '
+        'BalChargeLabel
+        '
+        Me.BalChargeLabel.Location = New System.Drawing.Point(6, 165)
+        Me.BalChargeLabel.Name = "BalChargeLabel"
+        Me.BalChargeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalChargeLabel.TabIndex = 21
+        Me.BalChargeLabel.Text = "Bal Charge"
+        '
+        'BalChargeList
+        '
+        Me.BalChargeList.Location = New System.Drawing.Point(200, 162)
+        Me.BalChargeList.Name = "BalChargeList"
+        Me.BalChargeList.Size = New System.Drawing.Size(220, 21)
+        Me.BalChargeList.TabIndex = 22
+        '
+        'BalDeadBandLabel
+        '
+        Me.BalDeadBandLabel.Location = New System.Drawing.Point(6, 231)
+        Me.BalDeadBandLabel.Name = "BalDeadBandLabel"
+        Me.BalDeadBandLabel.Size = New System.Drawing.Size(190, 18)
+        Me.BalDeadBandLabel.TabIndex = 23
+        Me.BalDeadBandLabel.Text = "Bal Dead Band"
+        '
+        'BalDeadBandList
+        '
+        Me.BalDeadBandList.Location = New System.Drawing.Point(200, 228)
+        Me.BalDeadBandList.Name = "BalDeadBandList"
+        Me.BalDeadBandList.Size = New System.Drawing.Size(220, 21)
+        Me.BalDeadBandList.TabIndex = 24
+        '
+        'Termination
+        '
+        Me.Termination.Controls.Add(Me.RequireRenrafenVoltsLabel)
+        Me.Termination.Controls.Add(Me.RequireRenrafenVoltsList)
+        Me.Termination.Controls.Add(Me.ErrorAmpsChangeLabel)
+        Me.Termination.Controls.Add(Me.ErrorAmpsChangeList)
+        Me.Termination.Controls.Add(Me.ReduceFallbackLabel)
+        Me.Termination.Controls.Add(Me.ReduceFallbackList)
+        Me.Termination.Controls.Add(Me.ManualTermLabel)
+        Me.Termination.Controls.Add(Me.ManualTermList)
+        Me.Termination.Controls.Add(Me.CVBadPackLabel)
+        Me.Termination.Controls.Add(Me.CVBadPackList)
+        Me.Termination.Controls.Add(Me.TermModeLabel)
+        Me.Termination.Controls.Add(Me.TermModeList)
+        Me.Termination.Controls.Add(Me.CVTerminationLabel)
+        Me.Termination.Controls.Add(Me.CVTerminationList)
+        Me.Termination.Controls.Add(Me.PeakDetSkipMinLabel)
+        Me.Termination.Controls.Add(Me.PeakDetSkipMinList)
+        Me.Termination.Controls.Add(Me.FallbackVoltsLabel)
+        Me.Termination.Controls.Add(Me.FallbackVoltsList)
+        Me.Termination.Controls.Add(Me.PresetTermination)
+        Me.Termination.Controls.Add(Me.CVTimeoutLabel)
+        Me.Termination.Controls.Add(Me.CVTimeoutList)
+        Me.Termination.AutoScroll = True
+        Me.Termination.Location = New System.Drawing.Point(4, 22)
+        Me.Termination.Name = "Termination"
+        Me.Termination.Padding = New System.Windows.Forms.Padding(3)
+        Me.Termination.Size = New System.Drawing.Size(444, 448)
+        Me.Termination.TabIndex = 6
+        Me.Termination.Text = "Termination"
+        Me.Termination.UseVisualStyleBackColor = True
+        '
+        'RequireRenrafenVoltsLabel
+        '
+        Me.RequireRenrafenVoltsLabel.Location = New System.Drawing.Point(6, 297)
+        Me.RequireRenrafenVoltsLabel.Name = "RequireRenrafenVoltsLabel"
+        Me.RequireRenrafenVoltsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.RequireRenrafenVoltsLabel.TabIndex = 0
+        Me.RequireRenrafenVoltsLabel.Text = "Require Renrafen Volts"
+        '
+        'RequireRenrafenVoltsList
+        '
+        Me.RequireRenrafenVoltsList.Location = New System.Drawing.Point(200, 294)
+        Me.RequireRenrafenVoltsList.Name = "RequireRenrafenVoltsList"
+        Me.RequireRenrafenVoltsList.Size = New System.Drawing.Size(220, 21)
+        Me.RequireRenrafenVoltsList.TabIndex = 1
+        '
+        'ErrorAmpsChangeLabel
+        '
+        Me.ErrorAmpsChangeLabel.Location = New System.Drawing.Point(6, 330)
+        Me.ErrorAmpsChangeLabel.Name = "ErrorAmpsChangeLabel"
+        Me.ErrorAmpsChangeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ErrorAmpsChangeLabel.TabIndex = 2
+        Me.ErrorAmpsChangeLabel.Text = "Error Amps Change"
+        '
+        'ErrorAmpsChangeList
+        '
+        Me.ErrorAmpsChangeList.Location = New System.Drawing.Point(200, 327)
+        Me.ErrorAmpsChangeList.Name = "ErrorAmpsChangeList"
+        Me.ErrorAmpsChangeList.Size = New System.Drawing.Size(220, 21)
+        Me.ErrorAmpsChangeList.TabIndex = 3
+        '
+        'ReduceFallbackLabel
+        '
+        Me.ReduceFallbackLabel.Location = New System.Drawing.Point(6, 231)
+        Me.ReduceFallbackLabel.Name = "ReduceFallbackLabel"
+        Me.ReduceFallbackLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ReduceFallbackLabel.TabIndex = 4
+        Me.ReduceFallbackLabel.Text = "Reduce Fallback"
+        '
+        'ReduceFallbackList
+        '
+        Me.ReduceFallbackList.Location = New System.Drawing.Point(200, 228)
+        Me.ReduceFallbackList.Name = "ReduceFallbackList"
+        Me.ReduceFallbackList.Size = New System.Drawing.Size(220, 21)
+        Me.ReduceFallbackList.TabIndex = 5
+        '
+        'ManualTermLabel
+        '
+        Me.ManualTermLabel.Location = New System.Drawing.Point(6, 264)
+        Me.ManualTermLabel.Name = "ManualTermLabel"
+        Me.ManualTermLabel.Size = New System.Drawing.Size(190, 18)
+        Me.ManualTermLabel.TabIndex = 6
+        Me.ManualTermLabel.Text = "Manual Term"
+        '
+        'ManualTermList
+        '
+        Me.ManualTermList.Location = New System.Drawing.Point(200, 261)
+        Me.ManualTermList.Name = "ManualTermList"
+        Me.ManualTermList.Size = New System.Drawing.Size(220, 21)
+        Me.ManualTermList.TabIndex = 7
+        '
+        'CVBadPackLabel
+        '
+        Me.CVBadPackLabel.Location = New System.Drawing.Point(6, 132)
+        Me.CVBadPackLabel.Name = "CVBadPackLabel"
+        Me.CVBadPackLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CVBadPackLabel.TabIndex = 8
+        Me.CVBadPackLabel.Text = "CV Bad Pack"
+        '
+        'CVBadPackList
+        '
+        Me.CVBadPackList.Location = New System.Drawing.Point(200, 129)
+        Me.CVBadPackList.Name = "CVBadPackList"
+        Me.CVBadPackList.Size = New System.Drawing.Size(220, 21)
+        Me.CVBadPackList.TabIndex = 9
+        '
+        'TermModeLabel
+        '
+        Me.TermModeLabel.Location = New System.Drawing.Point(6, 33)
+        Me.TermModeLabel.Name = "TermModeLabel"
+        Me.TermModeLabel.Size = New System.Drawing.Size(190, 18)
+        Me.TermModeLabel.TabIndex = 10
+        Me.TermModeLabel.Text = "Term Mode"
+        '
+        'TermModeList
+        '
+        Me.TermModeList.Location = New System.Drawing.Point(200, 30)
+        Me.TermModeList.Name = "TermModeList"
+        Me.TermModeList.Size = New System.Drawing.Size(220, 21)
+        Me.TermModeList.TabIndex = 11
+        '
+        'CVTerminationLabel
+        '
+        Me.CVTerminationLabel.Location = New System.Drawing.Point(6, 66)
+        Me.CVTerminationLabel.Name = "CVTerminationLabel"
+        Me.CVTerminationLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CVTerminationLabel.TabIndex = 12
+        Me.CVTerminationLabel.Text = "CV Termination"
+        '
+        'CVTerminationList
+        '
+        Me.CVTerminationList.Location = New System.Drawing.Point(200, 63)
+        Me.CVTerminationList.Name = "CVTerminationList"
+        Me.CVTerminationList.Size = New System.Drawing.Size(220, 21)
+        Me.CVTerminationList.TabIndex = 13
+        '
+        'PeakDetSkipMinLabel
+        '
+        Me.PeakDetSkipMinLabel.Location = New System.Drawing.Point(6, 165)
+        Me.PeakDetSkipMinLabel.Name = "PeakDetSkipMinLabel"
+        Me.PeakDetSkipMinLabel.Size = New System.Drawing.Size(190, 18)
+        Me.PeakDetSkipMinLabel.TabIndex = 14
+        Me.PeakDetSkipMinLabel.Text = "Peak Det Skip Min"
+        '
+        'PeakDetSkipMinList
+        '
+        Me.PeakDetSkipMinList.Location = New System.Drawing.Point(200, 162)
+        Me.PeakDetSkipMinList.Name = "PeakDetSkipMinList"
+        Me.PeakDetSkipMinList.Size = New System.Drawing.Size(220, 21)
+        Me.PeakDetSkipMinList.TabIndex = 15
+        '
+        'FallbackVoltsLabel
+        '
+        Me.FallbackVoltsLabel.Location = New System.Drawing.Point(6, 198)
+        Me.FallbackVoltsLabel.Name = "FallbackVoltsLabel"
+        Me.FallbackVoltsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.FallbackVoltsLabel.TabIndex = 16
+        Me.FallbackVoltsLabel.Text = "Fallback Volts"
+        '
+        'FallbackVoltsList
+        '
+        Me.FallbackVoltsList.Location = New System.Drawing.Point(200, 195)
+        Me.FallbackVoltsList.Name = "FallbackVoltsList"
+        Me.FallbackVoltsList.Size = New System.Drawing.Size(220, 21)
+        Me.FallbackVoltsList.TabIndex = 17
+        '
+        'PresetTermination
+        '
+        Me.PresetTermination.Location = New System.Drawing.Point(6, 4)
+        Me.PresetTermination.Name = "PresetTermination"
+        Me.PresetTermination.Size = New System.Drawing.Size(400, 20)
+        Me.PresetTermination.TabIndex = 18
+        Me.PresetTermination.Text = "Preset Termination"
+        '
+        'CVTimeoutLabel
+        '
+        Me.CVTimeoutLabel.Location = New System.Drawing.Point(6, 99)
+        Me.CVTimeoutLabel.Name = "CVTimeoutLabel"
+        Me.CVTimeoutLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CVTimeoutLabel.TabIndex = 19
+        Me.CVTimeoutLabel.Text = "CV Timeout"
+        '
+        'CVTimeoutList
+        '
+        Me.CVTimeoutList.Location = New System.Drawing.Point(200, 96)
+        Me.CVTimeoutList.Name = "CVTimeoutList"
+        Me.CVTimeoutList.Size = New System.Drawing.Size(220, 21)
+        Me.CVTimeoutList.TabIndex = 20
+        '
+        'Fuel
+        '
+        Me.Fuel.Controls.Add(Me.UseFuelLabel)
+        Me.Fuel.Controls.Add(Me.UseFuelList)
+        Me.Fuel.Controls.Add(Me.CustomFuelLabel)
+        Me.Fuel.Controls.Add(Me.CustomFuelList)
+        Me.Fuel.Controls.Add(Me.PresetFuel)
+        Me.Fuel.Controls.Add(Me.FuelTable0Label)
+        Me.Fuel.Controls.Add(Me.FuelTable0List)
+        Me.Fuel.Controls.Add(Me.FuelTable40Label)
+        Me.Fuel.Controls.Add(Me.FuelTable40List)
+        Me.Fuel.Controls.Add(Me.FuelTable30Label)
+        Me.Fuel.Controls.Add(Me.FuelTable30List)
+        Me.Fuel.Controls.Add(Me.FuelTable20Label)
+        Me.Fuel.Controls.Add(Me.FuelTable20List)
+        Me.Fuel.Controls.Add(Me.FuelTable10Label)
+        Me.Fuel.Controls.Add(Me.FuelTable10List)
+        Me.Fuel.Controls.Add(Me.RenrafenOffsetLabel)
+        Me.Fuel.Controls.Add(Me.RenrafenOffsetList)
+        Me.Fuel.Controls.Add(Me.FuelTable100Label)
+        Me.Fuel.Controls.Add(Me.FuelTable100List)
+        Me.Fuel.Controls.Add(Me.FuelTable90Label)
+        Me.Fuel.Controls.Add(Me.FuelTable90List)
+        Me.Fuel.Controls.Add(Me.FuelTable80Label)
+        Me.Fuel.Controls.Add(Me.FuelTable80List)
+        Me.Fuel.Controls.Add(Me.FuelTable70Label)
+        Me.Fuel.Controls.Add(Me.FuelTable70List)
+        Me.Fuel.Controls.Add(Me.FuelTable60Label)
+        Me.Fuel.Controls.Add(Me.FuelTable60List)
+        Me.Fuel.Controls.Add(Me.FuelTable50Label)
+        Me.Fuel.Controls.Add(Me.FuelTable50List)
+        Me.Fuel.AutoScroll = True
+        Me.Fuel.Location = New System.Drawing.Point(4, 22)
+        Me.Fuel.Name = "Fuel"
+        Me.Fuel.Padding = New System.Windows.Forms.Padding(3)
+        Me.Fuel.Size = New System.Drawing.Size(444, 448)
+        Me.Fuel.TabIndex = 7
+        Me.Fuel.Text = "Fuel"
+        Me.Fuel.UseVisualStyleBackColor = True
+        '
+        'UseFuelLabel
+        '
+        Me.UseFuelLabel.Location = New System.Drawing.Point(6, 33)
+        Me.UseFuelLabel.Name = "UseFuelLabel"
+        Me.UseFuelLabel.Size = New System.Drawing.Size(190, 18)
+        Me.UseFuelLabel.TabIndex = 0
+        Me.UseFuelLabel.Text = "Use Fuel"
+        '
+        'UseFuelList
+        '
+        Me.UseFuelList.Location = New System.Drawing.Point(200, 30)
+        Me.UseFuelList.Name = "UseFuelList"
+        Me.UseFuelList.Size = New System.Drawing.Size(220, 21)
+        Me.UseFuelList.TabIndex = 1
+        '
+        'CustomFuelLabel
+        '
+        Me.CustomFuelLabel.Location = New System.Drawing.Point(6, 66)
+        Me.CustomFuelLabel.Name = "CustomFuelLabel"
+        Me.CustomFuelLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CustomFuelLabel.TabIndex = 2
+        Me.CustomFuelLabel.Text = "Custom Fuel"
+        '
+        'CustomFuelList
+        '
+        Me.CustomFuelList.Location = New System.Drawing.Point(200, 63)
+        Me.CustomFuelList.Name = "CustomFuelList"
+        Me.CustomFuelList.Size = New System.Drawing.Size(220, 21)
+        Me.CustomFuelList.TabIndex = 3
+        '
+        'PresetFuel
+        '
+        Me.PresetFuel.Location = New System.Drawing.Point(6, 4)
+        Me.PresetFuel.Name = "PresetFuel"
+        Me.PresetFuel.Size = New System.Drawing.Size(400, 20)
+        Me.PresetFuel.TabIndex = 4
+        Me.PresetFuel.Text = "Preset Fuel"
+        '
+        'FuelTable0Label
+        '
+        Me.FuelTable0Label.Location = New System.Drawing.Point(6, 132)
+        Me.FuelTable0Label.Name = "FuelTable0Label"
+        Me.FuelTable0Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable0Label.TabIndex = 5
+        Me.FuelTable0Label.Text = "Fuel Table0"
+        '
+        'FuelTable0List
+        '
+        Me.FuelTable0List.Location = New System.Drawing.Point(200, 129)
+        Me.FuelTable0List.Name = "FuelTable0List"
+        Me.FuelTable0List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable0List.TabIndex = 6
+        '
+        'FuelTable40Label
+        '
+        Me.FuelTable40Label.Location = New System.Drawing.Point(6, 264)
+        Me.FuelTable40Label.Name = "FuelTable40Label"
+        Me.FuelTable40Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable40Label.TabIndex = 7
+        Me.FuelTable40Label.Text = "Fuel Table40"
+        '
+        'FuelTable40List
+        '
+        Me.FuelTable40List.Location = New System.Drawing.Point(200, 261)
+        Me.FuelTable40List.Name = "FuelTable40List"
+        Me.FuelTable40List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable40List.TabIndex = 8
+        '
+        'FuelTable30Label
+        '
+        Me.FuelTable30Label.Location = New System.Drawing.Point(6, 231)
+        Me.FuelTable30Label.Name = "FuelTable30Label"
+        Me.FuelTable30Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable30Label.TabIndex = 9
+        Me.FuelTable30Label.Text = "Fuel Table30"
+        '
+        'FuelTable30List
+        '
+        Me.FuelTable30List.Location = New System.Drawing.Point(200, 228)
+        Me.FuelTable30List.Name = "FuelTable30List"
+        Me.FuelTable30List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable30List.TabIndex = 10
+        '
+        'FuelTable20Label
+        '
+        Me.FuelTable20Label.Location = New System.Drawing.Point(6, 198)
+        Me.FuelTable20Label.Name = "FuelTable20Label"
+        Me.FuelTable20Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable20Label.TabIndex = 11
+        Me.FuelTable20Label.Text = "Fuel Table20"
+        '
+        'FuelTable20List
+        '
+        Me.FuelTable20List.Location = New System.Drawing.Point(200, 195)
+        Me.FuelTable20List.Name = "FuelTable20List"
+        Me.FuelTable20List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable20List.TabIndex = 12
+        '
+        'FuelTable10Label
+        '
+        Me.FuelTable10Label.Location = New System.Drawing.Point(6, 165)
+        Me.FuelTable10Label.Name = "FuelTable10Label"
+        Me.FuelTable10Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable10Label.TabIndex = 13
+        Me.FuelTable10Label.Text = "Fuel Table10"
+        '
+        'FuelTable10List
+        '
+        Me.FuelTable10List.Location = New System.Drawing.Point(200, 162)
+        Me.FuelTable10List.Name = "FuelTable10List"
+        Me.FuelTable10List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable10List.TabIndex = 14
+        '
+        'RenrafenOffsetLabel
+        '
+        Me.RenrafenOffsetLabel.Location = New System.Drawing.Point(6, 99)
+        Me.RenrafenOffsetLabel.Name = "RenrafenOffsetLabel"
+        Me.RenrafenOffsetLabel.Size = New System.Drawing.Size(190, 18)
+        Me.RenrafenOffsetLabel.TabIndex = 15
+        Me.RenrafenOffsetLabel.Text = "Renrafen Offset"
+        '
+        'RenrafenOffsetList
+        '
+        Me.RenrafenOffsetList.Location = New System.Drawing.Point(200, 96)
+        Me.RenrafenOffsetList.Name = "RenrafenOffsetList"
+        Me.RenrafenOffsetList.Size = New System.Drawing.Size(220, 21)
+        Me.RenrafenOffsetList.TabIndex = 16
+        '
+        'FuelTable100Label
+        '
+        Me.FuelTable100Label.Location = New System.Drawing.Point(6, 462)
+        Me.FuelTable100Label.Name = "FuelTable100Label"
+        Me.FuelTable100Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable100Label.TabIndex = 17
+        Me.FuelTable100Label.Text = "Fuel Table100"
+        '
+        'FuelTable100List
+        '
+        Me.FuelTable100List.Location = New System.Drawing.Point(200, 459)
+        Me.FuelTable100List.Name = "FuelTable100List"
+        Me.FuelTable100List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable100List.TabIndex = 18
+        '
+        'FuelTable90Label
+        '
+        Me.FuelTable90Label.Location = New System.Drawing.Point(6, 429)
+        Me.FuelTable90Label.Name = "FuelTable90Label"
+        Me.FuelTable90Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable90Label.TabIndex = 19
+        Me.FuelTable90Label.Text = "Fuel Table90"
+        '
+        'FuelTable90List
+        '
+        Me.FuelTable90List.Location = New System.Drawing.Point(200, 426)
+        Me.FuelTable90List.Name = "FuelTable90List"
+        Me.FuelTable90List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable90List.TabIndex = 20
+        '
+        'FuelTable80Label
+        '
+        Me.FuelTable80Label.Location = New System.Drawing.Point(6, 396)
+        Me.FuelTable80Label.Name = "FuelTable80Label"
+        Me.FuelTable80Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable80Label.TabIndex = 21
+        Me.FuelTable80Label.Text = "Fuel Table80"
+        '
+        'FuelTable80List
+        '
+        Me.FuelTable80List.Location = New System.Drawing.Point(200, 393)
+        Me.FuelTable80List.Name = "FuelTable80List"
+        Me.FuelTable80List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable80List.TabIndex = 22
+        '
+        'FuelTable70Label
+        '
+        Me.FuelTable70Label.Location = New System.Drawing.Point(6, 363)
+        Me.FuelTable70Label.Name = "FuelTable70Label"
+        Me.FuelTable70Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable70Label.TabIndex = 23
+        Me.FuelTable70Label.Text = "Fuel Table70"
+        '
+        'FuelTable70List
+        '
+        Me.FuelTable70List.Location = New System.Drawing.Point(200, 360)
+        Me.FuelTable70List.Name = "FuelTable70List"
+        Me.FuelTable70List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable70List.TabIndex = 24
+        '
+        'FuelTable60Label
+        '
+        Me.FuelTable60Label.Location = New System.Drawing.Point(6, 330)
+        Me.FuelTable60Label.Name = "FuelTable60Label"
+        Me.FuelTable60Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable60Label.TabIndex = 25
+        Me.FuelTable60Label.Text = "Fuel Table60"
+        '
+        'FuelTable60List
+        '
+        Me.FuelTable60List.Location = New System.Drawing.Point(200, 327)
+        Me.FuelTable60List.Name = "FuelTable60List"
+        Me.FuelTable60List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable60List.TabIndex = 26
+        '
+        'FuelTable50Label
+        '
+        Me.FuelTable50Label.Location = New System.Drawing.Point(6, 297)
+        Me.FuelTable50Label.Name = "FuelTable50Label"
+        Me.FuelTable50Label.Size = New System.Drawing.Size(190, 18)
+        Me.FuelTable50Label.TabIndex = 27
+        Me.FuelTable50Label.Text = "Fuel Table50"
+        '
+        'FuelTable50List
+        '
+        Me.FuelTable50List.Location = New System.Drawing.Point(200, 294)
+        Me.FuelTable50List.Name = "FuelTable50List"
+        Me.FuelTable50List.Size = New System.Drawing.Size(220, 21)
+        Me.FuelTable50List.TabIndex = 28
+        '
+        'Safety
+        '
+        Me.Safety.Controls.Add(Me.SafetyRenrafenMaxLabel)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenMaxList)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenStopList)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenStopLabel)
+        Me.Safety.Controls.Add(Me.CellOverVoltageLabel)
+        Me.Safety.Controls.Add(Me.CellOverVoltageList)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenDiffLabel)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenDiffList)
+        Me.Safety.Controls.Add(Me.PresetSafety)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenAmpsList)
+        Me.Safety.Controls.Add(Me.SafetyRenrafenAmpsLabel)
+        Me.Safety.AutoScroll = True
+        Me.Safety.Location = New System.Drawing.Point(4, 22)
+        Me.Safety.Name = "Safety"
+        Me.Safety.Padding = New System.Windows.Forms.Padding(3)
+        Me.Safety.Size = New System.Drawing.Size(444, 448)
+        Me.Safety.TabIndex = 8
+        Me.Safety.Text = "Safety"
+        Me.Safety.UseVisualStyleBackColor = True
+        '
+        'SafetyRenrafenMaxLabel
+        '
+        Me.SafetyRenrafenMaxLabel.Location = New System.Drawing.Point(6, 99)
+        Me.SafetyRenrafenMaxLabel.Name = "SafetyRenrafenMaxLabel"
+        Me.SafetyRenrafenMaxLabel.Size = New System.Drawing.Size(190, 18)
+        Me.SafetyRenrafenMaxLabel.TabIndex = 0
+        Me.SafetyRenrafenMaxLabel.Text = "Safety Renrafen Max"
+        '
+        'SafetyRenrafenMaxList
+        '
+        Me.SafetyRenrafenMaxList.Location = New System.Drawing.Point(200, 96)
+        Me.SafetyRenrafenMaxList.Name = "SafetyRenrafenMaxList"
+        Me.SafetyRenrafenMaxList.Size = New System.Drawing.Size(220, 21)
+        Me.SafetyRenrafenMaxList.TabIndex = 1
+        '
+        'SafetyRenrafenStopList
+        '
+        Me.SafetyRenrafenStopList.Location = New System.Drawing.Point(200, 63)
+        Me.SafetyRenrafenStopList.Name = "SafetyRenrafenStopList"
+        Me.SafetyRenrafenStopList.Size = New System.Drawing.Size(220, 21)
+        Me.SafetyRenrafenStopList.TabIndex = 2
+        '
+        'SafetyRenrafenStopLabel
+        '
+        Me.SafetyRenrafenStopLabel.Location = New System.Drawing.Point(6, 66)
+        Me.SafetyRenrafenStopLabel.Name = "SafetyRenrafenStopLabel"
+        Me.SafetyRenrafenStopLabel.Size = New System.Drawing.Size(190, 18)
+        Me.SafetyRenrafenStopLabel.TabIndex = 3
+        Me.SafetyRenrafenStopLabel.Text = "Safety Renrafen Stop"
+        '
+        'CellOverVoltageLabel
+        '
+        Me.CellOverVoltageLabel.Location = New System.Drawing.Point(6, 165)
+        Me.CellOverVoltageLabel.Name = "CellOverVoltageLabel"
+        Me.CellOverVoltageLabel.Size = New System.Drawing.Size(190, 18)
+        Me.CellOverVoltageLabel.TabIndex = 4
+        Me.CellOverVoltageLabel.Text = "Cell Over Voltage"
+        '
+        'CellOverVoltageList
+        '
+        Me.CellOverVoltageList.Location = New System.Drawing.Point(200, 162)
+        Me.CellOverVoltageList.Name = "CellOverVoltageList"
+        Me.CellOverVoltageList.Size = New System.Drawing.Size(220, 21)
+        Me.CellOverVoltageList.TabIndex = 5
+        '
+        'SafetyRenrafenDiffLabel
+        '
+        Me.SafetyRenrafenDiffLabel.Location = New System.Drawing.Point(6, 132)
+        Me.SafetyRenrafenDiffLabel.Name = "SafetyRenrafenDiffLabel"
+        Me.SafetyRenrafenDiffLabel.Size = New System.Drawing.Size(190, 18)
+        Me.SafetyRenrafenDiffLabel.TabIndex = 6
+        Me.SafetyRenrafenDiffLabel.Text = "Safety Renrafen Diff"
+        '
+        'SafetyRenrafenDiffList
+        '
+        Me.SafetyRenrafenDiffList.Location = New System.Drawing.Point(200, 129)
+        Me.SafetyRenrafenDiffList.Name = "SafetyRenrafenDiffList"
+        Me.SafetyRenrafenDiffList.Size = New System.Drawing.Size(220, 21)
+        Me.SafetyRenrafenDiffList.TabIndex = 7
+        '
+        'PresetSafety
+        '
+        Me.PresetSafety.Location = New System.Drawing.Point(6, 4)
+        Me.PresetSafety.Name = "PresetSafety"
+        Me.PresetSafety.Size = New System.Drawing.Size(400, 20)
+        Me.PresetSafety.TabIndex = 8
+        Me.PresetSafety.Text = "Preset Safety"
+        '
+        'SafetyRenrafenAmpsList
+        '
+        Me.SafetyRenrafenAmpsList.Location = New System.Drawing.Point(200, 30)
+        Me.SafetyRenrafenAmpsList.Name = "SafetyRenrafenAmpsList"
+        Me.SafetyRenrafenAmpsList.Size = New System.Drawing.Size(220, 21)
+        Me.SafetyRenrafenAmpsList.TabIndex = 9
+        '
+        'SafetyRenrafenAmpsLabel
+        '
+        Me.SafetyRenrafenAmpsLabel.Location = New System.Drawing.Point(6, 33)
+        Me.SafetyRenrafenAmpsLabel.Name = "SafetyRenrafenAmpsLabel"
+        Me.SafetyRenrafenAmpsLabel.Size = New System.Drawing.Size(190, 18)
+        Me.SafetyRenrafenAmpsLabel.TabIndex = 10
+        Me.SafetyRenrafenAmpsLabel.Text = "Safety Renrafen Amps"
+        '
+        'Properties
+        '
+        Me.Properties.Controls.Add(Me.PresetProperties)
+        Me.Properties.AutoScroll = True
+        Me.Properties.Location = New System.Drawing.Point(4, 22)
+        Me.Properties.Name = "Properties"
+        Me.Properties.Padding = New System.Windows.Forms.Padding(3)
+        Me.Properties.Size = New System.Drawing.Size(444, 448)
+        Me.Properties.TabIndex = 9
+        Me.Properties.Text = "Properties"
+        Me.Properties.UseVisualStyleBackColor = True
+        '
+        'PresetProperties
+        '
+        Me.PresetProperties.Location = New System.Drawing.Point(6, 4)
+        Me.PresetProperties.Name = "PresetProperties"
+        Me.PresetProperties.Size = New System.Drawing.Size(400, 20)
+        Me.PresetProperties.TabIndex = 0
+        Me.PresetProperties.Text = "Preset Properties"
+        '
+        'AdvancedProperties
+        '
+        Me.AdvancedProperties.Location = New System.Drawing.Point(6, 2)
+        Me.AdvancedProperties.Name = "AdvancedProperties"
+        Me.AdvancedProperties.Size = New System.Drawing.Size(170, 20)
+        Me.AdvancedProperties.TabIndex = 2
+        Me.AdvancedProperties.Text = "Advanced Properties"
+        Me.AdvancedProperties.UseVisualStyleBackColor = True
+        '
+        'HelpPresets
+        '
+        Me.HelpPresets.Location = New System.Drawing.Point(414, 2)
+        Me.HelpPresets.Name = "HelpPresets"
+        Me.HelpPresets.Size = New System.Drawing.Size(110, 23)
+        Me.HelpPresets.TabIndex = 3
+        Me.HelpPresets.Text = "Help Presets"
+        Me.HelpPresets.UseVisualStyleBackColor = True
+        '
+        'UpdateLibrary
+        '
+        Me.UpdateLibrary.Location = New System.Drawing.Point(182, 2)
+        Me.UpdateLibrary.Name = "UpdateLibrary"
+        Me.UpdateLibrary.Size = New System.Drawing.Size(110, 23)
+        Me.UpdateLibrary.TabIndex = 4
+        Me.UpdateLibrary.Text = "Update Library"
+        Me.UpdateLibrary.UseVisualStyleBackColor = True
+        '
+        'VerifyChecksums
+        '
+        Me.VerifyChecksums.Location = New System.Drawing.Point(298, 2)
+        Me.VerifyChecksums.Name = "VerifyChecksums"
+        Me.VerifyChecksums.Size = New System.Drawing.Size(110, 23)
+        Me.VerifyChecksums.TabIndex = 5
+        Me.VerifyChecksums.Text = "Verify Checksums"
+        Me.VerifyChecksums.UseVisualStyleBackColor = True
         '
         'TabOptions
         '
-        Me.TabOptions.Controls.Add(Me.GreetingL2)
+        Me.TabOptions.Controls.Add(Me.Panel3)
+        Me.TabOptions.Controls.Add(Me.Panel7)
+        Me.TabOptions.Controls.Add(Me.HelpOptions)
         Me.TabOptions.Controls.Add(Me.GreetingL1)
+        Me.TabOptions.Controls.Add(Me.GreetingL2)
         Me.TabOptions.Controls.Add(Me.GreetingVersion)
-        Me.TabOptions.Controls.Add(Me.SaveChanges)
         Me.TabOptions.Controls.Add(Me.Label2)
-        Me.TabOptions.Controls.Add(Me.OptionsChecksumOUT)
         Me.TabOptions.Controls.Add(Me.Label23)
+        Me.TabOptions.Controls.Add(Me.SaveChanges)
+        Me.TabOptions.Controls.Add(Me.OptionsChecksumOUT)
         Me.TabOptions.Controls.Add(Me.Label14)
         Me.TabOptions.Controls.Add(Me.DoneBeeps)
-        Me.TabOptions.Controls.Add(Me.FactoryRestore)
+        Me.TabOptions.Controls.Add(Me.EuropeanDecimal)
+        Me.TabOptions.Controls.Add(Me.Label1)
+        Me.TabOptions.Controls.Add(Me.CellDecimals)
+        Me.TabOptions.Controls.Add(Me.QuietCharging)
+        Me.TabOptions.Controls.Add(Me.DisableNetwork)
+        Me.TabOptions.Controls.Add(Me.QuickStart)
+        Me.TabOptions.Controls.Add(Me.XHNodeWiring)
+        Me.TabOptions.Controls.Add(Me.Label24)
+        Me.TabOptions.Controls.Add(Me.ScrollSPD)
+        Me.TabOptions.Controls.Add(Me.Label25)
+        Me.TabOptions.Controls.Add(Me.NameL2Sec)
+        Me.TabOptions.Controls.Add(Me.Label26)
+        Me.TabOptions.Controls.Add(Me.SupplyCLimitList)
+        Me.TabOptions.Controls.Add(Me.SupplyCutOffList)
         Me.TabOptions.Controls.Add(Me.LoadOptionsBUT)
         Me.TabOptions.Controls.Add(Me.SaveOptionsBUT)
-        Me.TabOptions.Controls.Add(Me.SupplyCutOffList)
-        Me.TabOptions.Controls.Add(Me.Label26)
-        Me.TabOptions.Controls.Add(Me.EuropeanDecimal)
-        Me.TabOptions.Controls.Add(Me.CellDecimals)
-        Me.TabOptions.Controls.Add(Me.Label1)
-        Me.TabOptions.Controls.Add(Me.QuietCharging)
-        Me.TabOptions.Controls.Add(Me.Panel7)
+        Me.TabOptions.Controls.Add(Me.FactoryRestore)
+        Me.TabOptions.Controls.Add(Me.HKing)
         Me.TabOptions.Controls.Add(Me.Label54)
         Me.TabOptions.Controls.Add(Me.Label55)
-        Me.TabOptions.Controls.Add(Me.QuickStart)
-        Me.TabOptions.Controls.Add(Me.HelpOptions)
-        Me.TabOptions.Controls.Add(Me.DisableNetwork)
-        Me.TabOptions.Controls.Add(Me.XHNodeWiring)
-        Me.TabOptions.Controls.Add(Me.HKing)
-        Me.TabOptions.Controls.Add(Me.ScrollSPD)
-        Me.TabOptions.Controls.Add(Me.Label24)
-        Me.TabOptions.Controls.Add(Me.NameL2Sec)
-        Me.TabOptions.Controls.Add(Me.Label25)
-        Me.TabOptions.Controls.Add(Me.SupplyCLimitList)
-        Me.TabOptions.Controls.Add(Me.Panel3)
         Me.TabOptions.Location = New System.Drawing.Point(4, 22)
         Me.TabOptions.Name = "TabOptions"
         Me.TabOptions.Padding = New System.Windows.Forms.Padding(3)
         Me.TabOptions.Size = New System.Drawing.Size(784, 504)
-        Me.TabOptions.TabIndex = 11
+        Me.TabOptions.TabIndex = 4
         Me.TabOptions.Text = "Options"
         Me.TabOptions.UseVisualStyleBackColor = True
-        '
-        'GreetingL2
-        '
-        Me.GreetingL2.Location = New System.Drawing.Point(6, 316)
-        Me.GreetingL2.Name = "GreetingL2"
-        Me.GreetingL2.Size = New System.Drawing.Size(150, 20)
-        Me.GreetingL2.TabIndex = 0
-        '
-        'GreetingL1
-        '
-        Me.GreetingL1.Location = New System.Drawing.Point(162, 316)
-        Me.GreetingL1.Name = "GreetingL1"
-        Me.GreetingL1.Size = New System.Drawing.Size(150, 20)
-        Me.GreetingL1.TabIndex = 1
-        '
-        'GreetingVersion
-        '
-        Me.GreetingVersion.Location = New System.Drawing.Point(318, 316)
-        Me.GreetingVersion.Name = "GreetingVersion"
-        Me.GreetingVersion.Size = New System.Drawing.Size(150, 18)
-        Me.GreetingVersion.TabIndex = 2
-        Me.GreetingVersion.Text = "Greeting Version"
-        '
-        'SaveChanges
-        '
-        Me.SaveChanges.Location = New System.Drawing.Point(474, 316)
-        Me.SaveChanges.Name = "SaveChanges"
-        Me.SaveChanges.Size = New System.Drawing.Size(170, 20)
-        Me.SaveChanges.TabIndex = 3
-        Me.SaveChanges.Text = "Save Changes"
-        Me.SaveChanges.UseVisualStyleBackColor = True
-        '
-        'Label2
-        '
-        Me.Label2.Location = New System.Drawing.Point(6, 340)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(150, 18)
-        Me.Label2.TabIndex = 4
-        Me.Label2.Text = "Label2"
-        '
-        'OptionsChecksumOUT
-        '
-        Me.OptionsChecksumOUT.Location = New System.Drawing.Point(162, 340)
-        Me.OptionsChecksumOUT.Name = "OptionsChecksumOUT"
-        Me.OptionsChecksumOUT.Size = New System.Drawing.Size(150, 18)
-        Me.OptionsChecksumOUT.TabIndex = 5
-        Me.OptionsChecksumOUT.Text = ""
-        '
-        'Label23
-        '
-        Me.Label23.Location = New System.Drawing.Point(318, 340)
-        Me.Label23.Name = "Label23"
-        Me.Label23.Size = New System.Drawing.Size(150, 18)
-        Me.Label23.TabIndex = 6
-        Me.Label23.Text = "Label23"
-        '
-        'Label14
-        '
-        Me.Label14.Location = New System.Drawing.Point(474, 340)
-        Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(150, 18)
-        Me.Label14.TabIndex = 7
-        Me.Label14.Text = "Label14"
-        '
-        'DoneBeeps
-        '
-        Me.DoneBeeps.FormattingEnabled = True
-        Me.DoneBeeps.Items.AddRange(New Object() {"None", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "Max"})
-        Me.DoneBeeps.Location = New System.Drawing.Point(6, 364)
-        Me.DoneBeeps.Name = "DoneBeeps"
-        Me.DoneBeeps.Size = New System.Drawing.Size(150, 21)
-        Me.DoneBeeps.TabIndex = 8
-        '
-        'FactoryRestore
-        '
-        Me.FactoryRestore.Location = New System.Drawing.Point(162, 364)
-        Me.FactoryRestore.Name = "FactoryRestore"
-        Me.FactoryRestore.Size = New System.Drawing.Size(110, 23)
-        Me.FactoryRestore.TabIndex = 9
-        Me.FactoryRestore.Text = "Factory Restore"
-        Me.FactoryRestore.UseVisualStyleBackColor = True
-        '
-        'LoadOptionsBUT
-        '
-        Me.LoadOptionsBUT.Location = New System.Drawing.Point(278, 364)
-        Me.LoadOptionsBUT.Name = "LoadOptionsBUT"
-        Me.LoadOptionsBUT.Size = New System.Drawing.Size(110, 23)
-        Me.LoadOptionsBUT.TabIndex = 10
-        Me.LoadOptionsBUT.Text = "Load Options..."
-        Me.LoadOptionsBUT.UseVisualStyleBackColor = True
-        '
-        'SaveOptionsBUT
-        '
-        Me.SaveOptionsBUT.Location = New System.Drawing.Point(394, 364)
-        Me.SaveOptionsBUT.Name = "SaveOptionsBUT"
-        Me.SaveOptionsBUT.Size = New System.Drawing.Size(110, 23)
-        Me.SaveOptionsBUT.TabIndex = 11
-        Me.SaveOptionsBUT.Text = "Save Options..."
-        Me.SaveOptionsBUT.UseVisualStyleBackColor = True
-        '
-        'SupplyCutOffList
-        '
-        Me.SupplyCutOffList.Location = New System.Drawing.Point(510, 364)
-        Me.SupplyCutOffList.Name = "SupplyCutOffList"
-        Me.SupplyCutOffList.Size = New System.Drawing.Size(150, 21)
-        Me.SupplyCutOffList.TabIndex = 12
-        '
-        'Label26
-        '
-        Me.Label26.Location = New System.Drawing.Point(6, 388)
-        Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(150, 18)
-        Me.Label26.TabIndex = 13
-        Me.Label26.Text = "Label26"
-        '
-        'EuropeanDecimal
-        '
-        Me.EuropeanDecimal.Location = New System.Drawing.Point(162, 388)
-        Me.EuropeanDecimal.Name = "EuropeanDecimal"
-        Me.EuropeanDecimal.Size = New System.Drawing.Size(170, 20)
-        Me.EuropeanDecimal.TabIndex = 14
-        Me.EuropeanDecimal.Text = "European Decimal"
-        Me.EuropeanDecimal.UseVisualStyleBackColor = True
-        '
-        'CellDecimals
-        '
-        Me.CellDecimals.FormattingEnabled = True
-        Me.CellDecimals.Items.AddRange(New Object() {"00V", "000V"})
-        Me.CellDecimals.Location = New System.Drawing.Point(338, 388)
-        Me.CellDecimals.Name = "CellDecimals"
-        Me.CellDecimals.Size = New System.Drawing.Size(150, 21)
-        Me.CellDecimals.TabIndex = 15
-        '
-        'Label1
-        '
-        Me.Label1.Location = New System.Drawing.Point(494, 388)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(150, 18)
-        Me.Label1.TabIndex = 16
-        Me.Label1.Text = "Label1"
-        '
-        'QuietCharging
-        '
-        Me.QuietCharging.Location = New System.Drawing.Point(6, 412)
-        Me.QuietCharging.Name = "QuietCharging"
-        Me.QuietCharging.Size = New System.Drawing.Size(170, 20)
-        Me.QuietCharging.TabIndex = 17
-        Me.QuietCharging.Text = "Quiet Charging"
-        Me.QuietCharging.UseVisualStyleBackColor = True
-        '
-        'Panel7
-        '
-        Me.Panel7.Controls.Add(Me.Label33)
-        Me.Panel7.Controls.Add(Me.Label42)
-        Me.Panel7.Controls.Add(Me.RegenMaxAmpsList)
-        Me.Panel7.Controls.Add(Me.BatteryCutOffList)
-        Me.Panel7.Controls.Add(Me.Label48)
-        Me.Panel7.Controls.Add(Me.BatteryCLimitList)
-        Me.Panel7.Controls.Add(Me.Label50)
-        Me.Panel7.Controls.Add(Me.BatteryTypeList)
-        Me.Panel7.Controls.Add(Me.RegenVSetList)
-        Me.Panel7.Controls.Add(Me.Label94)
-        Me.Panel7.Controls.Add(Me.BatteryEnabled)
-        Me.Panel7.Controls.Add(Me.SupplyEnabled)
-        Me.Panel7.Controls.Add(Me.WarnDOD)
-        Me.Panel7.Controls.Add(Me.EnableRegen)
-        Me.Panel7.Controls.Add(Me.Battery24VOUT)
-        Me.Panel7.Controls.Add(Me.ChooseSource)
-        Me.Panel7.Controls.Add(Me.Label49)
-        Me.Panel7.Controls.Add(Me.SuppressUseBananas)
-        Me.Panel7.Controls.Add(Me.TotalCLimitOUT)
-        Me.Panel7.Controls.Add(Me.TotalRegenMaxAmpsOUT)
-        Me.Panel7.Controls.Add(Me.TotalBatteryCLimitOUT)
-        Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel7.Location = New System.Drawing.Point(392, 36)
-        Me.Panel7.Name = "Panel7"
-        Me.Panel7.Size = New System.Drawing.Size(380, 272)
-        Me.Panel7.TabIndex = 18
-        '
-        'Label33
-        '
-        Me.Label33.Location = New System.Drawing.Point(4, 4)
-        Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(150, 18)
-        Me.Label33.TabIndex = 0
-        Me.Label33.Text = "Label33"
-        '
-        'Label42
-        '
-        Me.Label42.Location = New System.Drawing.Point(160, 4)
-        Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(150, 18)
-        Me.Label42.TabIndex = 1
-        Me.Label42.Text = "Label42"
-        '
-        'RegenMaxAmpsList
-        '
-        Me.RegenMaxAmpsList.Location = New System.Drawing.Point(4, 28)
-        Me.RegenMaxAmpsList.Name = "RegenMaxAmpsList"
-        Me.RegenMaxAmpsList.Size = New System.Drawing.Size(150, 21)
-        Me.RegenMaxAmpsList.TabIndex = 2
-        '
-        'BatteryCutOffList
-        '
-        Me.BatteryCutOffList.Location = New System.Drawing.Point(160, 28)
-        Me.BatteryCutOffList.Name = "BatteryCutOffList"
-        Me.BatteryCutOffList.Size = New System.Drawing.Size(150, 21)
-        Me.BatteryCutOffList.TabIndex = 3
-        '
-        'Label48
-        '
-        Me.Label48.Location = New System.Drawing.Point(4, 52)
-        Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(150, 18)
-        Me.Label48.TabIndex = 4
-        Me.Label48.Text = "Label48"
-        '
-        'BatteryCLimitList
-        '
-        Me.BatteryCLimitList.Location = New System.Drawing.Point(160, 52)
-        Me.BatteryCLimitList.Name = "BatteryCLimitList"
-        Me.BatteryCLimitList.Size = New System.Drawing.Size(150, 21)
-        Me.BatteryCLimitList.TabIndex = 5
-        '
-        'Label50
-        '
-        Me.Label50.Location = New System.Drawing.Point(4, 76)
-        Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(150, 18)
-        Me.Label50.TabIndex = 6
-        Me.Label50.Text = "Label50"
-        '
-        'BatteryTypeList
-        '
-        Me.BatteryTypeList.Location = New System.Drawing.Point(160, 76)
-        Me.BatteryTypeList.Name = "BatteryTypeList"
-        Me.BatteryTypeList.Size = New System.Drawing.Size(150, 21)
-        Me.BatteryTypeList.TabIndex = 7
-        '
-        'RegenVSetList
-        '
-        Me.RegenVSetList.Location = New System.Drawing.Point(4, 100)
-        Me.RegenVSetList.Name = "RegenVSetList"
-        Me.RegenVSetList.Size = New System.Drawing.Size(150, 21)
-        Me.RegenVSetList.TabIndex = 8
-        '
-        'Label94
-        '
-        Me.Label94.Location = New System.Drawing.Point(160, 100)
-        Me.Label94.Name = "Label94"
-        Me.Label94.Size = New System.Drawing.Size(150, 18)
-        Me.Label94.TabIndex = 9
-        Me.Label94.Text = "Label94"
-        '
-        'BatteryEnabled
-        '
-        Me.BatteryEnabled.Location = New System.Drawing.Point(4, 124)
-        Me.BatteryEnabled.Name = "BatteryEnabled"
-        Me.BatteryEnabled.Size = New System.Drawing.Size(170, 20)
-        Me.BatteryEnabled.TabIndex = 10
-        Me.BatteryEnabled.Text = "Battery Enabled"
-        Me.BatteryEnabled.UseVisualStyleBackColor = True
-        '
-        'SupplyEnabled
-        '
-        Me.SupplyEnabled.Location = New System.Drawing.Point(180, 124)
-        Me.SupplyEnabled.Name = "SupplyEnabled"
-        Me.SupplyEnabled.Size = New System.Drawing.Size(170, 20)
-        Me.SupplyEnabled.TabIndex = 11
-        Me.SupplyEnabled.Text = "Supply Enabled"
-        Me.SupplyEnabled.UseVisualStyleBackColor = True
-        '
-        'WarnDOD
-        '
-        Me.WarnDOD.Location = New System.Drawing.Point(4, 148)
-        Me.WarnDOD.Name = "WarnDOD"
-        Me.WarnDOD.Size = New System.Drawing.Size(170, 20)
-        Me.WarnDOD.TabIndex = 12
-        Me.WarnDOD.Text = "Warn DOD"
-        Me.WarnDOD.UseVisualStyleBackColor = True
-        '
-        'EnableRegen
-        '
-        Me.EnableRegen.Location = New System.Drawing.Point(180, 148)
-        Me.EnableRegen.Name = "EnableRegen"
-        Me.EnableRegen.Size = New System.Drawing.Size(170, 20)
-        Me.EnableRegen.TabIndex = 13
-        Me.EnableRegen.Text = "Enable Regen"
-        Me.EnableRegen.UseVisualStyleBackColor = True
-        '
-        'Battery24VOUT
-        '
-        Me.Battery24VOUT.Location = New System.Drawing.Point(4, 172)
-        Me.Battery24VOUT.Name = "Battery24VOUT"
-        Me.Battery24VOUT.Size = New System.Drawing.Size(150, 18)
-        Me.Battery24VOUT.TabIndex = 14
-        Me.Battery24VOUT.Text = ""
-        '
-        'ChooseSource
-        '
-        Me.ChooseSource.Location = New System.Drawing.Point(160, 172)
-        Me.ChooseSource.Name = "ChooseSource"
-        Me.ChooseSource.Size = New System.Drawing.Size(170, 20)
-        Me.ChooseSource.TabIndex = 15
-        Me.ChooseSource.Text = "Choose Source"
-        Me.ChooseSource.UseVisualStyleBackColor = True
-        '
-        'Label49
-        '
-        Me.Label49.Location = New System.Drawing.Point(4, 196)
-        Me.Label49.Name = "Label49"
-        Me.Label49.Size = New System.Drawing.Size(150, 18)
-        Me.Label49.TabIndex = 16
-        Me.Label49.Text = "Label49"
-        '
-        'SuppressUseBananas
-        '
-        Me.SuppressUseBananas.Location = New System.Drawing.Point(160, 196)
-        Me.SuppressUseBananas.Name = "SuppressUseBananas"
-        Me.SuppressUseBananas.Size = New System.Drawing.Size(170, 20)
-        Me.SuppressUseBananas.TabIndex = 17
-        Me.SuppressUseBananas.Text = "Suppress Use Bananas"
-        Me.SuppressUseBananas.UseVisualStyleBackColor = True
-        '
-        'TotalCLimitOUT
-        '
-        Me.TotalCLimitOUT.Location = New System.Drawing.Point(4, 220)
-        Me.TotalCLimitOUT.Name = "TotalCLimitOUT"
-        Me.TotalCLimitOUT.Size = New System.Drawing.Size(150, 18)
-        Me.TotalCLimitOUT.TabIndex = 18
-        Me.TotalCLimitOUT.Text = ""
-        '
-        'TotalRegenMaxAmpsOUT
-        '
-        Me.TotalRegenMaxAmpsOUT.Location = New System.Drawing.Point(160, 220)
-        Me.TotalRegenMaxAmpsOUT.Name = "TotalRegenMaxAmpsOUT"
-        Me.TotalRegenMaxAmpsOUT.Size = New System.Drawing.Size(150, 18)
-        Me.TotalRegenMaxAmpsOUT.TabIndex = 19
-        Me.TotalRegenMaxAmpsOUT.Text = ""
-        '
-        'TotalBatteryCLimitOUT
-        '
-        Me.TotalBatteryCLimitOUT.Location = New System.Drawing.Point(4, 244)
-        Me.TotalBatteryCLimitOUT.Name = "TotalBatteryCLimitOUT"
-        Me.TotalBatteryCLimitOUT.Size = New System.Drawing.Size(150, 18)
-        Me.TotalBatteryCLimitOUT.TabIndex = 20
-        Me.TotalBatteryCLimitOUT.Text = ""
-        '
-        'Label54
-        '
-        Me.Label54.Location = New System.Drawing.Point(182, 412)
-        Me.Label54.Name = "Label54"
-        Me.Label54.Size = New System.Drawing.Size(150, 18)
-        Me.Label54.TabIndex = 19
-        Me.Label54.Text = "Label54"
-        '
-        'Label55
-        '
-        Me.Label55.Location = New System.Drawing.Point(338, 412)
-        Me.Label55.Name = "Label55"
-        Me.Label55.Size = New System.Drawing.Size(150, 18)
-        Me.Label55.TabIndex = 20
-        Me.Label55.Text = "Label55"
-        '
-        'QuickStart
-        '
-        Me.QuickStart.Location = New System.Drawing.Point(494, 412)
-        Me.QuickStart.Name = "QuickStart"
-        Me.QuickStart.Size = New System.Drawing.Size(170, 20)
-        Me.QuickStart.TabIndex = 21
-        Me.QuickStart.Text = "Quick Start"
-        Me.QuickStart.UseVisualStyleBackColor = True
-        '
-        'HelpOptions
-        '
-        Me.HelpOptions.Location = New System.Drawing.Point(6, 6)
-        Me.HelpOptions.Name = "HelpOptions"
-        Me.HelpOptions.Size = New System.Drawing.Size(110, 23)
-        Me.HelpOptions.TabIndex = 22
-        Me.HelpOptions.Text = "Help Options"
-        Me.HelpOptions.UseVisualStyleBackColor = True
-        '
-        'DisableNetwork
-        '
-        Me.DisableNetwork.Location = New System.Drawing.Point(6, 436)
-        Me.DisableNetwork.Name = "DisableNetwork"
-        Me.DisableNetwork.Size = New System.Drawing.Size(170, 20)
-        Me.DisableNetwork.TabIndex = 23
-        Me.DisableNetwork.Text = "Disable Network"
-        Me.DisableNetwork.UseVisualStyleBackColor = True
-        '
-        'XHNodeWiring
-        '
-        Me.XHNodeWiring.FormattingEnabled = True
-        Me.XHNodeWiring.Items.AddRange(New Object() {"XH/EH Wiring", "FMA Wiring"})
-        Me.XHNodeWiring.Location = New System.Drawing.Point(182, 436)
-        Me.XHNodeWiring.Name = "XHNodeWiring"
-        Me.XHNodeWiring.Size = New System.Drawing.Size(150, 21)
-        Me.XHNodeWiring.TabIndex = 24
-        '
-        'HKing
-        '
-        Me.HKing.Location = New System.Drawing.Point(338, 436)
-        Me.HKing.Name = "HKing"
-        Me.HKing.Size = New System.Drawing.Size(170, 20)
-        Me.HKing.TabIndex = 25
-        Me.HKing.Text = "H King"
-        Me.HKing.UseVisualStyleBackColor = True
-        '
-        'ScrollSPD
-        '
-        Me.ScrollSPD.Location = New System.Drawing.Point(514, 436)
-        Me.ScrollSPD.Name = "ScrollSPD"
-        Me.ScrollSPD.Size = New System.Drawing.Size(150, 21)
-        Me.ScrollSPD.TabIndex = 26
-        '
-        'Label24
-        '
-        Me.Label24.Location = New System.Drawing.Point(6, 460)
-        Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(150, 18)
-        Me.Label24.TabIndex = 27
-        Me.Label24.Text = "Label24"
-        '
-        'NameL2Sec
-        '
-        Me.NameL2Sec.FormattingEnabled = True
-        Me.NameL2Sec.Items.AddRange(New Object() {"1 Sec", "2 Sec", "3 Sec", "4 Sec", "5 Sec"})
-        Me.NameL2Sec.Location = New System.Drawing.Point(162, 460)
-        Me.NameL2Sec.Name = "NameL2Sec"
-        Me.NameL2Sec.Size = New System.Drawing.Size(150, 21)
-        Me.NameL2Sec.TabIndex = 28
-        '
-        'Label25
-        '
-        Me.Label25.Location = New System.Drawing.Point(318, 460)
-        Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(150, 18)
-        Me.Label25.TabIndex = 29
-        Me.Label25.Text = "Label25"
-        '
-        'SupplyCLimitList
-        '
-        Me.SupplyCLimitList.Location = New System.Drawing.Point(474, 460)
-        Me.SupplyCLimitList.Name = "SupplyCLimitList"
-        Me.SupplyCLimitList.Size = New System.Drawing.Size(150, 21)
-        Me.SupplyCLimitList.TabIndex = 30
         '
         'Panel3
         '
         Me.Panel3.Controls.Add(Me.Label53)
-        Me.Panel3.Controls.Add(Me.Label51)
         Me.Panel3.Controls.Add(Me.Volume)
         Me.Panel3.Controls.Add(Me.ClickON)
         Me.Panel3.Controls.Add(Me.Label43)
+        Me.Panel3.Controls.Add(Me.Label51)
         Me.Panel3.Controls.Add(Me.AScrollSec)
         Me.Panel3.Controls.Add(Me.Label52)
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel3.Location = New System.Drawing.Point(6, 36)
         Me.Panel3.Name = "Panel3"
-        Me.Panel3.Size = New System.Drawing.Size(380, 104)
-        Me.Panel3.TabIndex = 31
+        Me.Panel3.Size = New System.Drawing.Size(380, 88)
+        Me.Panel3.TabIndex = 0
         '
         'Label53
         '
@@ -10501,70 +9602,756 @@ Partial Class MainForm
         Me.Label53.TabIndex = 0
         Me.Label53.Text = "Label53"
         '
-        'Label51
-        '
-        Me.Label51.Location = New System.Drawing.Point(160, 4)
-        Me.Label51.Name = "Label51"
-        Me.Label51.Size = New System.Drawing.Size(150, 18)
-        Me.Label51.TabIndex = 1
-        Me.Label51.Text = "Label51"
-        '
         'Volume
         '
         Me.Volume.FormattingEnabled = True
         Me.Volume.Items.AddRange(New Object() {"Off", "1", "2", "3", "4", "5", "6", "Max"})
-        Me.Volume.Location = New System.Drawing.Point(4, 28)
+        Me.Volume.Location = New System.Drawing.Point(160, 4)
         Me.Volume.Name = "Volume"
         Me.Volume.Size = New System.Drawing.Size(150, 21)
-        Me.Volume.TabIndex = 2
+        Me.Volume.TabIndex = 1
         '
         'ClickON
         '
-        Me.ClickON.Location = New System.Drawing.Point(160, 28)
+        Me.ClickON.Location = New System.Drawing.Point(4, 24)
         Me.ClickON.Name = "ClickON"
         Me.ClickON.Size = New System.Drawing.Size(170, 20)
-        Me.ClickON.TabIndex = 3
+        Me.ClickON.TabIndex = 2
         Me.ClickON.Text = "Click ON"
         Me.ClickON.UseVisualStyleBackColor = True
         '
         'Label43
         '
-        Me.Label43.Location = New System.Drawing.Point(4, 52)
+        Me.Label43.Location = New System.Drawing.Point(180, 24)
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(150, 18)
-        Me.Label43.TabIndex = 4
+        Me.Label43.TabIndex = 3
         Me.Label43.Text = "Label43"
+        '
+        'Label51
+        '
+        Me.Label51.Location = New System.Drawing.Point(4, 44)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(150, 18)
+        Me.Label51.TabIndex = 4
+        Me.Label51.Text = "Label51"
         '
         'AScrollSec
         '
         Me.AScrollSec.FormattingEnabled = True
         Me.AScrollSec.Items.AddRange(New Object() {"None", "1 Sec", "2 Sec", "3 Sec", "4 Sec", "5 Sec", "6 Sec", "7 Sec"})
-        Me.AScrollSec.Location = New System.Drawing.Point(160, 52)
+        Me.AScrollSec.Location = New System.Drawing.Point(160, 44)
         Me.AScrollSec.Name = "AScrollSec"
         Me.AScrollSec.Size = New System.Drawing.Size(150, 21)
         Me.AScrollSec.TabIndex = 5
         '
         'Label52
         '
-        Me.Label52.Location = New System.Drawing.Point(4, 76)
+        Me.Label52.Location = New System.Drawing.Point(4, 64)
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(150, 18)
         Me.Label52.TabIndex = 6
         Me.Label52.Text = "Label52"
         '
+        'Panel7
+        '
+        Me.Panel7.Controls.Add(Me.Label33)
+        Me.Panel7.Controls.Add(Me.BatteryTypeList)
+        Me.Panel7.Controls.Add(Me.Label42)
+        Me.Panel7.Controls.Add(Me.BatteryCLimitList)
+        Me.Panel7.Controls.Add(Me.Label48)
+        Me.Panel7.Controls.Add(Me.BatteryCutOffList)
+        Me.Panel7.Controls.Add(Me.Label50)
+        Me.Panel7.Controls.Add(Me.RegenMaxAmpsList)
+        Me.Panel7.Controls.Add(Me.Label94)
+        Me.Panel7.Controls.Add(Me.RegenVSetList)
+        Me.Panel7.Controls.Add(Me.Label49)
+        Me.Panel7.Controls.Add(Me.TotalCLimitOUT)
+        Me.Panel7.Controls.Add(Me.TotalBatteryCLimitOUT)
+        Me.Panel7.Controls.Add(Me.TotalRegenMaxAmpsOUT)
+        Me.Panel7.Controls.Add(Me.Battery24VOUT)
+        Me.Panel7.Controls.Add(Me.BatteryEnabled)
+        Me.Panel7.Controls.Add(Me.SupplyEnabled)
+        Me.Panel7.Controls.Add(Me.WarnDOD)
+        Me.Panel7.Controls.Add(Me.EnableRegen)
+        Me.Panel7.Controls.Add(Me.ChooseSource)
+        Me.Panel7.Controls.Add(Me.SuppressUseBananas)
+        Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel7.Location = New System.Drawing.Point(392, 36)
+        Me.Panel7.Name = "Panel7"
+        Me.Panel7.Size = New System.Drawing.Size(380, 228)
+        Me.Panel7.TabIndex = 1
+        '
+        'Label33
+        '
+        Me.Label33.Location = New System.Drawing.Point(4, 4)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(150, 18)
+        Me.Label33.TabIndex = 0
+        Me.Label33.Text = "Label33"
+        '
+        'BatteryTypeList
+        '
+        Me.BatteryTypeList.Location = New System.Drawing.Point(160, 4)
+        Me.BatteryTypeList.Name = "BatteryTypeList"
+        Me.BatteryTypeList.Size = New System.Drawing.Size(150, 21)
+        Me.BatteryTypeList.TabIndex = 1
+        '
+        'Label42
+        '
+        Me.Label42.Location = New System.Drawing.Point(4, 24)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(150, 18)
+        Me.Label42.TabIndex = 2
+        Me.Label42.Text = "Label42"
+        '
+        'BatteryCLimitList
+        '
+        Me.BatteryCLimitList.Location = New System.Drawing.Point(160, 24)
+        Me.BatteryCLimitList.Name = "BatteryCLimitList"
+        Me.BatteryCLimitList.Size = New System.Drawing.Size(150, 21)
+        Me.BatteryCLimitList.TabIndex = 3
+        '
+        'Label48
+        '
+        Me.Label48.Location = New System.Drawing.Point(4, 44)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(150, 18)
+        Me.Label48.TabIndex = 4
+        Me.Label48.Text = "Label48"
+        '
+        'BatteryCutOffList
+        '
+        Me.BatteryCutOffList.Location = New System.Drawing.Point(160, 44)
+        Me.BatteryCutOffList.Name = "BatteryCutOffList"
+        Me.BatteryCutOffList.Size = New System.Drawing.Size(150, 21)
+        Me.BatteryCutOffList.TabIndex = 5
+        '
+        'Label50
+        '
+        Me.Label50.Location = New System.Drawing.Point(4, 64)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(150, 18)
+        Me.Label50.TabIndex = 6
+        Me.Label50.Text = "Label50"
+        '
+        'RegenMaxAmpsList
+        '
+        Me.RegenMaxAmpsList.Location = New System.Drawing.Point(160, 64)
+        Me.RegenMaxAmpsList.Name = "RegenMaxAmpsList"
+        Me.RegenMaxAmpsList.Size = New System.Drawing.Size(150, 21)
+        Me.RegenMaxAmpsList.TabIndex = 7
+        '
+        'Label94
+        '
+        Me.Label94.Location = New System.Drawing.Point(4, 84)
+        Me.Label94.Name = "Label94"
+        Me.Label94.Size = New System.Drawing.Size(150, 18)
+        Me.Label94.TabIndex = 8
+        Me.Label94.Text = "Label94"
+        '
+        'RegenVSetList
+        '
+        Me.RegenVSetList.Location = New System.Drawing.Point(160, 84)
+        Me.RegenVSetList.Name = "RegenVSetList"
+        Me.RegenVSetList.Size = New System.Drawing.Size(150, 21)
+        Me.RegenVSetList.TabIndex = 9
+        '
+        'Label49
+        '
+        Me.Label49.Location = New System.Drawing.Point(4, 104)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(150, 18)
+        Me.Label49.TabIndex = 10
+        Me.Label49.Text = "Label49"
+        '
+        'TotalCLimitOUT
+        '
+        Me.TotalCLimitOUT.Location = New System.Drawing.Point(160, 104)
+        Me.TotalCLimitOUT.Name = "TotalCLimitOUT"
+        Me.TotalCLimitOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TotalCLimitOUT.TabIndex = 11
+        Me.TotalCLimitOUT.Text = ""
+        '
+        'TotalBatteryCLimitOUT
+        '
+        Me.TotalBatteryCLimitOUT.Location = New System.Drawing.Point(4, 124)
+        Me.TotalBatteryCLimitOUT.Name = "TotalBatteryCLimitOUT"
+        Me.TotalBatteryCLimitOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TotalBatteryCLimitOUT.TabIndex = 12
+        Me.TotalBatteryCLimitOUT.Text = ""
+        '
+        'TotalRegenMaxAmpsOUT
+        '
+        Me.TotalRegenMaxAmpsOUT.Location = New System.Drawing.Point(160, 124)
+        Me.TotalRegenMaxAmpsOUT.Name = "TotalRegenMaxAmpsOUT"
+        Me.TotalRegenMaxAmpsOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TotalRegenMaxAmpsOUT.TabIndex = 13
+        Me.TotalRegenMaxAmpsOUT.Text = ""
+        '
+        'Battery24VOUT
+        '
+        Me.Battery24VOUT.Location = New System.Drawing.Point(4, 144)
+        Me.Battery24VOUT.Name = "Battery24VOUT"
+        Me.Battery24VOUT.Size = New System.Drawing.Size(150, 18)
+        Me.Battery24VOUT.TabIndex = 14
+        Me.Battery24VOUT.Text = ""
+        '
+        'BatteryEnabled
+        '
+        Me.BatteryEnabled.Location = New System.Drawing.Point(160, 144)
+        Me.BatteryEnabled.Name = "BatteryEnabled"
+        Me.BatteryEnabled.Size = New System.Drawing.Size(170, 20)
+        Me.BatteryEnabled.TabIndex = 15
+        Me.BatteryEnabled.Text = "Battery Enabled"
+        Me.BatteryEnabled.UseVisualStyleBackColor = True
+        '
+        'SupplyEnabled
+        '
+        Me.SupplyEnabled.Location = New System.Drawing.Point(4, 164)
+        Me.SupplyEnabled.Name = "SupplyEnabled"
+        Me.SupplyEnabled.Size = New System.Drawing.Size(170, 20)
+        Me.SupplyEnabled.TabIndex = 16
+        Me.SupplyEnabled.Text = "Supply Enabled"
+        Me.SupplyEnabled.UseVisualStyleBackColor = True
+        '
+        'WarnDOD
+        '
+        Me.WarnDOD.Location = New System.Drawing.Point(180, 164)
+        Me.WarnDOD.Name = "WarnDOD"
+        Me.WarnDOD.Size = New System.Drawing.Size(170, 20)
+        Me.WarnDOD.TabIndex = 17
+        Me.WarnDOD.Text = "Warn DOD"
+        Me.WarnDOD.UseVisualStyleBackColor = True
+        '
+        'EnableRegen
+        '
+        Me.EnableRegen.Location = New System.Drawing.Point(4, 184)
+        Me.EnableRegen.Name = "EnableRegen"
+        Me.EnableRegen.Size = New System.Drawing.Size(170, 20)
+        Me.EnableRegen.TabIndex = 18
+        Me.EnableRegen.Text = "Enable Regen"
+        Me.EnableRegen.UseVisualStyleBackColor = True
+        '
+        'ChooseSource
+        '
+        Me.ChooseSource.Location = New System.Drawing.Point(180, 184)
+        Me.ChooseSource.Name = "ChooseSource"
+        Me.ChooseSource.Size = New System.Drawing.Size(170, 20)
+        Me.ChooseSource.TabIndex = 19
+        Me.ChooseSource.Text = "Choose Source"
+        Me.ChooseSource.UseVisualStyleBackColor = True
+        '
+        'SuppressUseBananas
+        '
+        Me.SuppressUseBananas.Location = New System.Drawing.Point(4, 204)
+        Me.SuppressUseBananas.Name = "SuppressUseBananas"
+        Me.SuppressUseBananas.Size = New System.Drawing.Size(170, 20)
+        Me.SuppressUseBananas.TabIndex = 20
+        Me.SuppressUseBananas.Text = "Suppress Use Bananas"
+        Me.SuppressUseBananas.UseVisualStyleBackColor = True
+        '
+        'HelpOptions
+        '
+        Me.HelpOptions.Location = New System.Drawing.Point(6, 6)
+        Me.HelpOptions.Name = "HelpOptions"
+        Me.HelpOptions.Size = New System.Drawing.Size(110, 23)
+        Me.HelpOptions.TabIndex = 2
+        Me.HelpOptions.Text = "Help Options"
+        Me.HelpOptions.UseVisualStyleBackColor = True
+        '
+        'GreetingL1
+        '
+        Me.GreetingL1.Location = New System.Drawing.Point(6, 272)
+        Me.GreetingL1.Name = "GreetingL1"
+        Me.GreetingL1.Size = New System.Drawing.Size(150, 20)
+        Me.GreetingL1.TabIndex = 3
+        '
+        'GreetingL2
+        '
+        Me.GreetingL2.Location = New System.Drawing.Point(162, 272)
+        Me.GreetingL2.Name = "GreetingL2"
+        Me.GreetingL2.Size = New System.Drawing.Size(150, 20)
+        Me.GreetingL2.TabIndex = 4
+        '
+        'GreetingVersion
+        '
+        Me.GreetingVersion.Location = New System.Drawing.Point(318, 272)
+        Me.GreetingVersion.Name = "GreetingVersion"
+        Me.GreetingVersion.Size = New System.Drawing.Size(150, 18)
+        Me.GreetingVersion.TabIndex = 5
+        Me.GreetingVersion.Text = "Greeting Version"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(474, 272)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(150, 18)
+        Me.Label2.TabIndex = 6
+        Me.Label2.Text = "Label2"
+        '
+        'Label23
+        '
+        Me.Label23.Location = New System.Drawing.Point(6, 296)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(150, 18)
+        Me.Label23.TabIndex = 7
+        Me.Label23.Text = "Label23"
+        '
+        'SaveChanges
+        '
+        Me.SaveChanges.Location = New System.Drawing.Point(162, 296)
+        Me.SaveChanges.Name = "SaveChanges"
+        Me.SaveChanges.Size = New System.Drawing.Size(170, 20)
+        Me.SaveChanges.TabIndex = 8
+        Me.SaveChanges.Text = "Save Changes"
+        Me.SaveChanges.UseVisualStyleBackColor = True
+        '
+        'OptionsChecksumOUT
+        '
+        Me.OptionsChecksumOUT.Location = New System.Drawing.Point(338, 296)
+        Me.OptionsChecksumOUT.Name = "OptionsChecksumOUT"
+        Me.OptionsChecksumOUT.Size = New System.Drawing.Size(150, 18)
+        Me.OptionsChecksumOUT.TabIndex = 9
+        Me.OptionsChecksumOUT.Text = ""
+        '
+        'Label14
+        '
+        Me.Label14.Location = New System.Drawing.Point(494, 296)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(150, 18)
+        Me.Label14.TabIndex = 10
+        Me.Label14.Text = "Label14"
+        '
+        'DoneBeeps
+        '
+        Me.DoneBeeps.FormattingEnabled = True
+        Me.DoneBeeps.Items.AddRange(New Object() {"None", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "Max"})
+        Me.DoneBeeps.Location = New System.Drawing.Point(6, 320)
+        Me.DoneBeeps.Name = "DoneBeeps"
+        Me.DoneBeeps.Size = New System.Drawing.Size(150, 21)
+        Me.DoneBeeps.TabIndex = 11
+        '
+        'EuropeanDecimal
+        '
+        Me.EuropeanDecimal.Location = New System.Drawing.Point(162, 320)
+        Me.EuropeanDecimal.Name = "EuropeanDecimal"
+        Me.EuropeanDecimal.Size = New System.Drawing.Size(170, 20)
+        Me.EuropeanDecimal.TabIndex = 12
+        Me.EuropeanDecimal.Text = "European Decimal"
+        Me.EuropeanDecimal.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(338, 320)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(150, 18)
+        Me.Label1.TabIndex = 13
+        Me.Label1.Text = "Label1"
+        '
+        'CellDecimals
+        '
+        Me.CellDecimals.FormattingEnabled = True
+        Me.CellDecimals.Items.AddRange(New Object() {"00V", "000V"})
+        Me.CellDecimals.Location = New System.Drawing.Point(494, 320)
+        Me.CellDecimals.Name = "CellDecimals"
+        Me.CellDecimals.Size = New System.Drawing.Size(150, 21)
+        Me.CellDecimals.TabIndex = 14
+        '
+        'QuietCharging
+        '
+        Me.QuietCharging.Location = New System.Drawing.Point(6, 344)
+        Me.QuietCharging.Name = "QuietCharging"
+        Me.QuietCharging.Size = New System.Drawing.Size(170, 20)
+        Me.QuietCharging.TabIndex = 15
+        Me.QuietCharging.Text = "Quiet Charging"
+        Me.QuietCharging.UseVisualStyleBackColor = True
+        '
+        'DisableNetwork
+        '
+        Me.DisableNetwork.Location = New System.Drawing.Point(182, 344)
+        Me.DisableNetwork.Name = "DisableNetwork"
+        Me.DisableNetwork.Size = New System.Drawing.Size(170, 20)
+        Me.DisableNetwork.TabIndex = 16
+        Me.DisableNetwork.Text = "Disable Network"
+        Me.DisableNetwork.UseVisualStyleBackColor = True
+        '
+        'QuickStart
+        '
+        Me.QuickStart.Location = New System.Drawing.Point(358, 344)
+        Me.QuickStart.Name = "QuickStart"
+        Me.QuickStart.Size = New System.Drawing.Size(170, 20)
+        Me.QuickStart.TabIndex = 17
+        Me.QuickStart.Text = "Quick Start"
+        Me.QuickStart.UseVisualStyleBackColor = True
+        '
+        'XHNodeWiring
+        '
+        Me.XHNodeWiring.FormattingEnabled = True
+        Me.XHNodeWiring.Items.AddRange(New Object() {"XH/EH Wiring", "FMA Wiring"})
+        Me.XHNodeWiring.Location = New System.Drawing.Point(534, 344)
+        Me.XHNodeWiring.Name = "XHNodeWiring"
+        Me.XHNodeWiring.Size = New System.Drawing.Size(150, 21)
+        Me.XHNodeWiring.TabIndex = 18
+        '
+        'Label24
+        '
+        Me.Label24.Location = New System.Drawing.Point(6, 368)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(150, 18)
+        Me.Label24.TabIndex = 19
+        Me.Label24.Text = "Label24"
+        '
+        'ScrollSPD
+        '
+        Me.ScrollSPD.Location = New System.Drawing.Point(162, 368)
+        Me.ScrollSPD.Name = "ScrollSPD"
+        Me.ScrollSPD.Size = New System.Drawing.Size(150, 21)
+        Me.ScrollSPD.TabIndex = 20
+        '
+        'Label25
+        '
+        Me.Label25.Location = New System.Drawing.Point(318, 368)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(150, 18)
+        Me.Label25.TabIndex = 21
+        Me.Label25.Text = "Label25"
+        '
+        'NameL2Sec
+        '
+        Me.NameL2Sec.FormattingEnabled = True
+        Me.NameL2Sec.Items.AddRange(New Object() {"1 Sec", "2 Sec", "3 Sec", "4 Sec", "5 Sec"})
+        Me.NameL2Sec.Location = New System.Drawing.Point(474, 368)
+        Me.NameL2Sec.Name = "NameL2Sec"
+        Me.NameL2Sec.Size = New System.Drawing.Size(150, 21)
+        Me.NameL2Sec.TabIndex = 22
+        '
+        'Label26
+        '
+        Me.Label26.Location = New System.Drawing.Point(6, 392)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(150, 18)
+        Me.Label26.TabIndex = 23
+        Me.Label26.Text = "Label26"
+        '
+        'SupplyCLimitList
+        '
+        Me.SupplyCLimitList.Location = New System.Drawing.Point(162, 392)
+        Me.SupplyCLimitList.Name = "SupplyCLimitList"
+        Me.SupplyCLimitList.Size = New System.Drawing.Size(150, 21)
+        Me.SupplyCLimitList.TabIndex = 24
+        '
+        'SupplyCutOffList
+        '
+        Me.SupplyCutOffList.Location = New System.Drawing.Point(318, 392)
+        Me.SupplyCutOffList.Name = "SupplyCutOffList"
+        Me.SupplyCutOffList.Size = New System.Drawing.Size(150, 21)
+        Me.SupplyCutOffList.TabIndex = 25
+        '
+        'LoadOptionsBUT
+        '
+        Me.LoadOptionsBUT.Location = New System.Drawing.Point(474, 392)
+        Me.LoadOptionsBUT.Name = "LoadOptionsBUT"
+        Me.LoadOptionsBUT.Size = New System.Drawing.Size(110, 23)
+        Me.LoadOptionsBUT.TabIndex = 26
+        Me.LoadOptionsBUT.Text = "Load Options..."
+        Me.LoadOptionsBUT.UseVisualStyleBackColor = True
+        '
+        'SaveOptionsBUT
+        '
+        Me.SaveOptionsBUT.Location = New System.Drawing.Point(590, 392)
+        Me.SaveOptionsBUT.Name = "SaveOptionsBUT"
+        Me.SaveOptionsBUT.Size = New System.Drawing.Size(110, 23)
+        Me.SaveOptionsBUT.TabIndex = 27
+        Me.SaveOptionsBUT.Text = "Save Options..."
+        Me.SaveOptionsBUT.UseVisualStyleBackColor = True
+        '
+        'FactoryRestore
+        '
+        Me.FactoryRestore.Location = New System.Drawing.Point(6, 416)
+        Me.FactoryRestore.Name = "FactoryRestore"
+        Me.FactoryRestore.Size = New System.Drawing.Size(110, 23)
+        Me.FactoryRestore.TabIndex = 28
+        Me.FactoryRestore.Text = "Factory Restore"
+        Me.FactoryRestore.UseVisualStyleBackColor = True
+        '
+        'HKing
+        '
+        Me.HKing.Location = New System.Drawing.Point(122, 416)
+        Me.HKing.Name = "HKing"
+        Me.HKing.Size = New System.Drawing.Size(170, 20)
+        Me.HKing.TabIndex = 29
+        Me.HKing.Text = "H King"
+        Me.HKing.UseVisualStyleBackColor = True
+        '
+        'Label54
+        '
+        Me.Label54.Location = New System.Drawing.Point(298, 416)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(150, 18)
+        Me.Label54.TabIndex = 30
+        Me.Label54.Text = "Label54"
+        '
+        'Label55
+        '
+        Me.Label55.Location = New System.Drawing.Point(454, 416)
+        Me.Label55.Name = "Label55"
+        Me.Label55.Size = New System.Drawing.Size(150, 18)
+        Me.Label55.TabIndex = 31
+        Me.Label55.Text = "Label55"
+        '
+        'TabFirmware
+        '
+        Me.TabFirmware.Controls.Add(Me.FirmwareOUT)
+        Me.TabFirmware.Controls.Add(Me.FirmwareList)
+        Me.TabFirmware.Controls.Add(Me.UpdateFirm)
+        Me.TabFirmware.Controls.Add(Me.ShowLog)
+        Me.TabFirmware.Controls.Add(Me.HelpFirmware)
+        Me.TabFirmware.Controls.Add(Me.Firmware19KBS)
+        Me.TabFirmware.Controls.Add(Me.FatboyWarning)
+        Me.TabFirmware.Controls.Add(Me.FirmwareBox)
+        Me.TabFirmware.Location = New System.Drawing.Point(4, 22)
+        Me.TabFirmware.Name = "TabFirmware"
+        Me.TabFirmware.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabFirmware.Size = New System.Drawing.Size(784, 504)
+        Me.TabFirmware.TabIndex = 5
+        Me.TabFirmware.Text = "Firmware"
+        Me.TabFirmware.UseVisualStyleBackColor = True
+        '
+        'FirmwareOUT
+        '
+        Me.FirmwareOUT.Location = New System.Drawing.Point(6, 6)
+        Me.FirmwareOUT.Name = "FirmwareOUT"
+        Me.FirmwareOUT.Size = New System.Drawing.Size(300, 18)
+        Me.FirmwareOUT.TabIndex = 0
+        Me.FirmwareOUT.Text = ""
+        '
+        'FirmwareList
+        '
+        Me.FirmwareList.FormattingEnabled = True
+        Me.FirmwareList.Items.AddRange(New Object() {"Click to view instructions", "Click to install V3.20 firmware", "Click to install V3.21 firmware", "Click to install V3.22 firmware", "Click to install V3.24 firmware", "Click to install V3.25 firmware", "Click to install V3.29 firmware", "Click to install V3.30 firmware", "Click to install V3.31 firmware", "Click to install V3.32 firmware", "Click to install V3.33 firmware", "Click to install V3.34 firmware", "Click to install V3.35 firmware", "Click to install V3.36 firmware", "Click to view firmware history"})
+        Me.FirmwareList.FormattingEnabled = True
+        Me.FirmwareList.Location = New System.Drawing.Point(6, 28)
+        Me.FirmwareList.Name = "FirmwareList"
+        Me.FirmwareList.Size = New System.Drawing.Size(260, 290)
+        Me.FirmwareList.TabIndex = 1
+        '
+        'UpdateFirm
+        '
+        Me.UpdateFirm.Location = New System.Drawing.Point(6, 326)
+        Me.UpdateFirm.Name = "UpdateFirm"
+        Me.UpdateFirm.Size = New System.Drawing.Size(260, 30)
+        Me.UpdateFirm.TabIndex = 2
+        Me.UpdateFirm.Text = "UPDATE FIRMWARE"
+        Me.UpdateFirm.UseVisualStyleBackColor = True
+        '
+        'ShowLog
+        '
+        Me.ShowLog.Location = New System.Drawing.Point(6, 362)
+        Me.ShowLog.Name = "ShowLog"
+        Me.ShowLog.Size = New System.Drawing.Size(125, 23)
+        Me.ShowLog.TabIndex = 3
+        Me.ShowLog.Text = "Show Log"
+        Me.ShowLog.UseVisualStyleBackColor = True
+        '
+        'HelpFirmware
+        '
+        Me.HelpFirmware.Location = New System.Drawing.Point(141, 362)
+        Me.HelpFirmware.Name = "HelpFirmware"
+        Me.HelpFirmware.Size = New System.Drawing.Size(125, 23)
+        Me.HelpFirmware.TabIndex = 4
+        Me.HelpFirmware.Text = "Help Firmware"
+        Me.HelpFirmware.UseVisualStyleBackColor = True
+        '
+        'Firmware19KBS
+        '
+        Me.Firmware19KBS.Location = New System.Drawing.Point(6, 392)
+        Me.Firmware19KBS.Name = "Firmware19KBS"
+        Me.Firmware19KBS.Size = New System.Drawing.Size(170, 20)
+        Me.Firmware19KBS.TabIndex = 5
+        Me.Firmware19KBS.Text = "Firmware19 KBS"
+        Me.Firmware19KBS.UseVisualStyleBackColor = True
+        Me.Firmware19KBS.Visible = False
+        '
+        'FatboyWarning
+        '
+        Me.FatboyWarning.Location = New System.Drawing.Point(6, 418)
+        Me.FatboyWarning.Name = "FatboyWarning"
+        Me.FatboyWarning.Size = New System.Drawing.Size(260, 18)
+        Me.FatboyWarning.TabIndex = 6
+        Me.FatboyWarning.Text = "Firmware warning"
+        '
+        'FirmwareBox
+        '
+        Me.FirmwareBox.Multiline = True
+        Me.FirmwareBox.ReadOnly = True
+        Me.FirmwareBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.FirmwareBox.Location = New System.Drawing.Point(272, 28)
+        Me.FirmwareBox.Name = "FirmwareBox"
+        Me.FirmwareBox.Size = New System.Drawing.Size(506, 470)
+        Me.FirmwareBox.TabIndex = 7
+        '
+        'TabErrors
+        '
+        Me.TabErrors.Controls.Add(Me.ErrorBox)
+        Me.TabErrors.Controls.Add(Me.HelpErrors)
+        Me.TabErrors.Location = New System.Drawing.Point(4, 22)
+        Me.TabErrors.Name = "TabErrors"
+        Me.TabErrors.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabErrors.Size = New System.Drawing.Size(784, 504)
+        Me.TabErrors.TabIndex = 6
+        Me.TabErrors.Text = "Errors"
+        Me.TabErrors.UseVisualStyleBackColor = True
+        '
+        'ErrorBox
+        '
+        Me.ErrorBox.Multiline = True
+        Me.ErrorBox.ReadOnly = True
+        Me.ErrorBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.ErrorBox.Location = New System.Drawing.Point(6, 34)
+        Me.ErrorBox.Name = "ErrorBox"
+        Me.ErrorBox.Size = New System.Drawing.Size(772, 464)
+        Me.ErrorBox.TabIndex = 0
+        '
+        'HelpErrors
+        '
+        Me.HelpErrors.Location = New System.Drawing.Point(6, 6)
+        Me.HelpErrors.Name = "HelpErrors"
+        Me.HelpErrors.Size = New System.Drawing.Size(110, 23)
+        Me.HelpErrors.TabIndex = 1
+        Me.HelpErrors.Text = "Help Errors"
+        Me.HelpErrors.UseVisualStyleBackColor = True
+        '
+        'TabWeb
+        '
+        Me.TabWeb.Controls.Add(Me.TreeViewWeb)
+        Me.TabWeb.Controls.Add(Me.DataGridWeb)
+        Me.TabWeb.Controls.Add(Me.Panel5)
+        Me.TabWeb.Controls.Add(Me.WebFilter)
+        Me.TabWeb.Controls.Add(Me.UploadGraph)
+        Me.TabWeb.Controls.Add(Me.DownloadPresetsBut)
+        Me.TabWeb.Controls.Add(Me.SaveWebBut)
+        Me.TabWeb.Location = New System.Drawing.Point(4, 22)
+        Me.TabWeb.Name = "TabWeb"
+        Me.TabWeb.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabWeb.Size = New System.Drawing.Size(784, 504)
+        Me.TabWeb.TabIndex = 7
+        Me.TabWeb.Text = "Web"
+        Me.TabWeb.UseVisualStyleBackColor = True
+        '
+        'TreeViewWeb
+        '
+        Me.TreeViewWeb.Location = New System.Drawing.Point(6, 6)
+        Me.TreeViewWeb.Name = "TreeViewWeb"
+        Me.TreeViewWeb.Size = New System.Drawing.Size(220, 430)
+        Me.TreeViewWeb.TabIndex = 0
+        '
+        'DataGridWeb
+        '
+        Me.DataGridWeb.AllowUserToAddRows = False
+        Me.DataGridWeb.AllowUserToDeleteRows = False
+        Me.DataGridWeb.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.DataGridWeb.AutoGenerateColumns = False
+        Me.DataGridWeb.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridWeb.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.BrandNameDataGridViewTextBoxColumn, Me.RatedCapacityDataGridViewTextBoxColumn, Me.DescriptionDataGridViewTextBoxColumn, Me.RenrafenMinutesDataGridViewTextBoxColumn, Me.Cyc80DataGridViewTextBoxColumn, Me.CustomFuelDataGridViewCheckBoxColumn, Me.DschAhOUTDataGridViewTextBoxColumn, Me.AvgDschVoltsDataGridViewTextBoxColumn, Me.CostPerWhDataGridViewTextBoxColumn, Me.ChemistryDataGridViewTextBoxColumn, Me.InternalResDataGridViewTextBoxColumn, Me.CRC32DataGridViewTextBoxColumn, Me.DateTimeDataGridViewTextBoxColumn, Me.ChargeCRateDataGridViewTextBoxColumn, Me.RenrafenVoltsDataGridViewTextBoxColumn, Me.UserNameDataGridViewTextBoxColumn, Me.ManufacturerLinkDataGridViewTextBoxColumn, Me.DistributorLinkDataGridViewTextBoxColumn, Me.CostPerCellDataGridViewTextBoxColumn, Me.WhPerCellDataGridViewTextBoxColumn, Me.TestedByDataGridViewTextBoxColumn, Me.HasGraphDataGridViewCheckBoxColumn1, Me.HasPresetDataGridViewCheckBoxColumn, Me.LCD1DataGridViewTextBoxColumn, Me.LCD2DataGridViewTextBoxColumn, Me.PresetVerDataGridViewTextBoxColumn, Me.ChargerDataGridViewTextBoxColumn, Me.CopyCNTDataGridViewTextBoxColumn, Me.PresetDataDataGridViewImageColumn, Me.TempTestedDataGridViewTextBoxColumn, Me.DschCRateDataGridViewTextBoxColumn, Me.DschVoltsDataGridViewTextBoxColumn, Me.CyclesTestedDataGridViewTextBoxColumn, Me.DschCRatingDataGridViewTextBoxColumn, Me.DeleteDataGridViewCheckBoxColumn, Me.DataDataGridViewImageColumn})
+        Me.DataGridWeb.DataSource = Me.WebPresetsBindingSource
+        Me.DataGridWeb.Location = New System.Drawing.Point(232, 6)
+        Me.DataGridWeb.Name = "DataGridWeb"
+        Me.DataGridWeb.Size = New System.Drawing.Size(546, 430)
+        Me.DataGridWeb.TabIndex = 1
+        '
+        'Panel5
+        '
+        Me.Panel5.Controls.Add(Me.Label3)
+        Me.Panel5.Controls.Add(Me.Label5)
+        Me.Panel5.Controls.Add(Me.DownloadInstruction)
+        Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel5.Location = New System.Drawing.Point(232, 470)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(546, 28)
+        Me.Panel5.TabIndex = 2
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(4, 2)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(150, 18)
+        Me.Label3.TabIndex = 0
+        Me.Label3.Text = "Label3"
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(160, 2)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(150, 18)
+        Me.Label5.TabIndex = 1
+        Me.Label5.Text = "Label5"
+        '
+        'DownloadInstruction
+        '
+        Me.DownloadInstruction.ReadOnly = True
+        Me.DownloadInstruction.Location = New System.Drawing.Point(4, 26)
+        Me.DownloadInstruction.Name = "DownloadInstruction"
+        Me.DownloadInstruction.Size = New System.Drawing.Size(300, 20)
+        Me.DownloadInstruction.TabIndex = 2
+        '
+        'WebFilter
+        '
+        Me.WebFilter.FormattingEnabled = True
+        Me.WebFilter.Items.AddRange(New Object() {"Select a Filter", "Only Show Factory Tested Presets", "Only Show Presets Not Factory Tested", "Only Show Presets for the PowerLab 8v2"})
+        Me.WebFilter.Location = New System.Drawing.Point(6, 444)
+        Me.WebFilter.Name = "WebFilter"
+        Me.WebFilter.Size = New System.Drawing.Size(220, 21)
+        Me.WebFilter.TabIndex = 3
+        Me.WebFilter.Text = "Select a Filter"
+        '
+        'UploadGraph
+        '
+        Me.UploadGraph.Location = New System.Drawing.Point(232, 442)
+        Me.UploadGraph.Name = "UploadGraph"
+        Me.UploadGraph.Size = New System.Drawing.Size(110, 23)
+        Me.UploadGraph.TabIndex = 4
+        Me.UploadGraph.Text = "Upload Graph"
+        Me.UploadGraph.UseVisualStyleBackColor = True
+        '
+        'DownloadPresetsBut
+        '
+        Me.DownloadPresetsBut.Location = New System.Drawing.Point(348, 442)
+        Me.DownloadPresetsBut.Name = "DownloadPresetsBut"
+        Me.DownloadPresetsBut.Size = New System.Drawing.Size(110, 23)
+        Me.DownloadPresetsBut.TabIndex = 5
+        Me.DownloadPresetsBut.Text = "Download Presets"
+        Me.DownloadPresetsBut.UseVisualStyleBackColor = True
+        '
+        'SaveWebBut
+        '
+        Me.SaveWebBut.Location = New System.Drawing.Point(464, 442)
+        Me.SaveWebBut.Name = "SaveWebBut"
+        Me.SaveWebBut.Size = New System.Drawing.Size(110, 23)
+        Me.SaveWebBut.TabIndex = 6
+        Me.SaveWebBut.Text = "Save Web"
+        Me.SaveWebBut.UseVisualStyleBackColor = True
+        Me.SaveWebBut.Visible = False
+        '
         'TabTechnical
         '
+        Me.TabTechnical.Controls.Add(Me.Panel1)
+        Me.TabTechnical.Controls.Add(Me.Panel2)
+        Me.TabTechnical.Controls.Add(Me.Panel6)
+        Me.TabTechnical.Controls.Add(Me.TechSlaveNumBox)
+        Me.TabTechnical.Controls.Add(Me.ReadingNow)
+        Me.TabTechnical.Controls.Add(Me.SelreDex)
+        Me.TabTechnical.Controls.Add(Me.CalOscillator)
         Me.TabTechnical.Controls.Add(Me.FLOPS)
+        Me.TabTechnical.Controls.Add(Me.ShowLogBut)
         Me.TabTechnical.Controls.Add(Me.HighTempOUT)
         Me.TabTechnical.Controls.Add(Me.Label27)
         Me.TabTechnical.Controls.Add(Me.NDFallBackOUT)
         Me.TabTechnical.Controls.Add(Me.PresetOUT)
         Me.TabTechnical.Controls.Add(Me.Label10)
         Me.TabTechnical.Controls.Add(Me.Label11)
-        Me.TabTechnical.Controls.Add(Me.ShowLogBut)
         Me.TabTechnical.Controls.Add(Me.Label15)
         Me.TabTechnical.Controls.Add(Me.FuelOffsetOUT)
-        Me.TabTechnical.Controls.Add(Me.CalOscillator)
         Me.TabTechnical.Controls.Add(Me.RawAmpsADCOUT)
         Me.TabTechnical.Controls.Add(Me.Label22)
         Me.TabTechnical.Controls.Add(Me.DschPWMOUT)
@@ -10585,21 +10372,15 @@ Partial Class MainForm
         Me.TabTechnical.Controls.Add(Me.Label35)
         Me.TabTechnical.Controls.Add(Me.LSupplyOUT)
         Me.TabTechnical.Controls.Add(Me.Label46)
-        Me.TabTechnical.Controls.Add(Me.Panel6)
         Me.TabTechnical.Controls.Add(Me.GenerateFuelOUT)
         Me.TabTechnical.Controls.Add(Me.StartSupplyOUT)
         Me.TabTechnical.Controls.Add(Me.Label95)
         Me.TabTechnical.Controls.Add(Me.MaxCellOUT)
         Me.TabTechnical.Controls.Add(Me.Label39)
-        Me.TabTechnical.Controls.Add(Me.TechSlaveNumBox)
-        Me.TabTechnical.Controls.Add(Me.ReadingNow)
         Me.TabTechnical.Controls.Add(Me.NodataCntOUT)
         Me.TabTechnical.Controls.Add(Me.BadFramesCRCOUT)
         Me.TabTechnical.Controls.Add(Me.Label4)
         Me.TabTechnical.Controls.Add(Me.Label7)
-        Me.TabTechnical.Controls.Add(Me.Panel2)
-        Me.TabTechnical.Controls.Add(Me.Panel1)
-        Me.TabTechnical.Controls.Add(Me.SelreDex)
         Me.TabTechnical.Controls.Add(Me.CellsOUT)
         Me.TabTechnical.Controls.Add(Me.TempLabel)
         Me.TabTechnical.Controls.Add(Me.TempOUT)
@@ -10626,606 +10407,29 @@ Partial Class MainForm
         Me.TabTechnical.Name = "TabTechnical"
         Me.TabTechnical.Padding = New System.Windows.Forms.Padding(3)
         Me.TabTechnical.Size = New System.Drawing.Size(784, 504)
-        Me.TabTechnical.TabIndex = 12
+        Me.TabTechnical.TabIndex = 8
         Me.TabTechnical.Text = "Technical"
         Me.TabTechnical.UseVisualStyleBackColor = True
-        '
-        'FLOPS
-        '
-        Me.FLOPS.Location = New System.Drawing.Point(6, 32)
-        Me.FLOPS.Name = "FLOPS"
-        Me.FLOPS.Size = New System.Drawing.Size(110, 23)
-        Me.FLOPS.TabIndex = 0
-        Me.FLOPS.Text = "FLOPS"
-        Me.FLOPS.UseVisualStyleBackColor = True
-        '
-        'HighTempOUT
-        '
-        Me.HighTempOUT.Location = New System.Drawing.Point(471, 360)
-        Me.HighTempOUT.Name = "HighTempOUT"
-        Me.HighTempOUT.Size = New System.Drawing.Size(150, 18)
-        Me.HighTempOUT.TabIndex = 1
-        Me.HighTempOUT.Text = ""
-        '
-        'Label27
-        '
-        Me.Label27.Location = New System.Drawing.Point(316, 426)
-        Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(150, 18)
-        Me.Label27.TabIndex = 2
-        Me.Label27.Text = "Label27"
-        '
-        'NDFallBackOUT
-        '
-        Me.NDFallBackOUT.Location = New System.Drawing.Point(161, 558)
-        Me.NDFallBackOUT.Name = "NDFallBackOUT"
-        Me.NDFallBackOUT.Size = New System.Drawing.Size(150, 18)
-        Me.NDFallBackOUT.TabIndex = 3
-        Me.NDFallBackOUT.Text = ""
-        '
-        'PresetOUT
-        '
-        Me.PresetOUT.Location = New System.Drawing.Point(6, 580)
-        Me.PresetOUT.Name = "PresetOUT"
-        Me.PresetOUT.Size = New System.Drawing.Size(150, 18)
-        Me.PresetOUT.TabIndex = 4
-        Me.PresetOUT.Text = ""
-        '
-        'Label10
-        '
-        Me.Label10.Location = New System.Drawing.Point(316, 382)
-        Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(150, 18)
-        Me.Label10.TabIndex = 5
-        Me.Label10.Text = "Label10"
-        '
-        'Label11
-        '
-        Me.Label11.Location = New System.Drawing.Point(471, 382)
-        Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(150, 18)
-        Me.Label11.TabIndex = 6
-        Me.Label11.Text = "Label11"
-        '
-        'ShowLogBut
-        '
-        Me.ShowLogBut.Location = New System.Drawing.Point(122, 32)
-        Me.ShowLogBut.Name = "ShowLogBut"
-        Me.ShowLogBut.Size = New System.Drawing.Size(110, 23)
-        Me.ShowLogBut.TabIndex = 7
-        Me.ShowLogBut.Text = "Show LogBox"
-        Me.ShowLogBut.UseVisualStyleBackColor = True
-        '
-        'Label15
-        '
-        Me.Label15.Location = New System.Drawing.Point(316, 404)
-        Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(150, 18)
-        Me.Label15.TabIndex = 8
-        Me.Label15.Text = "Label15"
-        '
-        'FuelOffsetOUT
-        '
-        Me.FuelOffsetOUT.Location = New System.Drawing.Point(161, 360)
-        Me.FuelOffsetOUT.Name = "FuelOffsetOUT"
-        Me.FuelOffsetOUT.Size = New System.Drawing.Size(150, 18)
-        Me.FuelOffsetOUT.TabIndex = 9
-        Me.FuelOffsetOUT.Text = ""
-        '
-        'CalOscillator
-        '
-        Me.CalOscillator.Location = New System.Drawing.Point(494, 6)
-        Me.CalOscillator.Name = "CalOscillator"
-        Me.CalOscillator.Size = New System.Drawing.Size(170, 20)
-        Me.CalOscillator.TabIndex = 10
-        Me.CalOscillator.Text = "Cal Oscillator"
-        Me.CalOscillator.UseVisualStyleBackColor = True
-        '
-        'RawAmpsADCOUT
-        '
-        Me.RawAmpsADCOUT.Location = New System.Drawing.Point(161, 580)
-        Me.RawAmpsADCOUT.Name = "RawAmpsADCOUT"
-        Me.RawAmpsADCOUT.Size = New System.Drawing.Size(150, 18)
-        Me.RawAmpsADCOUT.TabIndex = 11
-        Me.RawAmpsADCOUT.Text = ""
-        '
-        'Label22
-        '
-        Me.Label22.Location = New System.Drawing.Point(161, 426)
-        Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(150, 18)
-        Me.Label22.TabIndex = 12
-        Me.Label22.Text = "Label22"
-        '
-        'DschPWMOUT
-        '
-        Me.DschPWMOUT.Location = New System.Drawing.Point(6, 360)
-        Me.DschPWMOUT.Name = "DschPWMOUT"
-        Me.DschPWMOUT.Size = New System.Drawing.Size(150, 18)
-        Me.DschPWMOUT.TabIndex = 13
-        Me.DschPWMOUT.Text = ""
-        '
-        'Label30
-        '
-        Me.Label30.Location = New System.Drawing.Point(471, 426)
-        Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(150, 18)
-        Me.Label30.TabIndex = 14
-        Me.Label30.Text = "Label30"
-        '
-        'VDropOUT
-        '
-        Me.VDropOUT.Location = New System.Drawing.Point(161, 624)
-        Me.VDropOUT.Name = "VDropOUT"
-        Me.VDropOUT.Size = New System.Drawing.Size(150, 18)
-        Me.VDropOUT.TabIndex = 15
-        Me.VDropOUT.Text = ""
-        '
-        'Label31
-        '
-        Me.Label31.Location = New System.Drawing.Point(6, 448)
-        Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(150, 18)
-        Me.Label31.TabIndex = 16
-        Me.Label31.Text = "Label31"
-        '
-        'BattNegOUT
-        '
-        Me.BattNegOUT.Location = New System.Drawing.Point(316, 316)
-        Me.BattNegOUT.Name = "BattNegOUT"
-        Me.BattNegOUT.Size = New System.Drawing.Size(150, 18)
-        Me.BattNegOUT.TabIndex = 17
-        Me.BattNegOUT.Text = ""
-        '
-        'MeasuredDutyOUT
-        '
-        Me.MeasuredDutyOUT.Location = New System.Drawing.Point(316, 536)
-        Me.MeasuredDutyOUT.Name = "MeasuredDutyOUT"
-        Me.MeasuredDutyOUT.Size = New System.Drawing.Size(150, 18)
-        Me.MeasuredDutyOUT.TabIndex = 18
-        Me.MeasuredDutyOUT.Text = ""
-        '
-        'Label36
-        '
-        Me.Label36.Location = New System.Drawing.Point(471, 448)
-        Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(150, 18)
-        Me.Label36.TabIndex = 19
-        Me.Label36.Text = "Label36"
-        '
-        'Debug316OUT
-        '
-        Me.Debug316OUT.Location = New System.Drawing.Point(471, 338)
-        Me.Debug316OUT.Name = "Debug316OUT"
-        Me.Debug316OUT.Size = New System.Drawing.Size(150, 18)
-        Me.Debug316OUT.TabIndex = 20
-        Me.Debug316OUT.Text = ""
-        '
-        'Label40
-        '
-        Me.Label40.Location = New System.Drawing.Point(6, 492)
-        Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(150, 18)
-        Me.Label40.TabIndex = 21
-        Me.Label40.Text = "Label40"
-        '
-        'Debug216OUT
-        '
-        Me.Debug216OUT.Location = New System.Drawing.Point(316, 338)
-        Me.Debug216OUT.Name = "Debug216OUT"
-        Me.Debug216OUT.Size = New System.Drawing.Size(150, 18)
-        Me.Debug216OUT.TabIndex = 22
-        Me.Debug216OUT.Text = ""
-        '
-        'Label38
-        '
-        Me.Label38.Location = New System.Drawing.Point(161, 470)
-        Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(150, 18)
-        Me.Label38.TabIndex = 23
-        Me.Label38.Text = "Label38"
-        '
-        'SlowAvgAmpsOUT
-        '
-        Me.SlowAvgAmpsOUT.Location = New System.Drawing.Point(471, 580)
-        Me.SlowAvgAmpsOUT.Name = "SlowAvgAmpsOUT"
-        Me.SlowAvgAmpsOUT.Size = New System.Drawing.Size(150, 18)
-        Me.SlowAvgAmpsOUT.TabIndex = 24
-        Me.SlowAvgAmpsOUT.Text = ""
-        '
-        'RegenVSetOUT
-        '
-        Me.RegenVSetOUT.Location = New System.Drawing.Point(316, 580)
-        Me.RegenVSetOUT.Name = "RegenVSetOUT"
-        Me.RegenVSetOUT.Size = New System.Drawing.Size(150, 18)
-        Me.RegenVSetOUT.TabIndex = 25
-        Me.RegenVSetOUT.Text = ""
-        '
-        'Label45
-        '
-        Me.Label45.Location = New System.Drawing.Point(316, 492)
-        Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(150, 18)
-        Me.Label45.TabIndex = 26
-        Me.Label45.Text = "Label45"
-        '
-        'SupplyOUT2
-        '
-        Me.SupplyOUT2.Location = New System.Drawing.Point(316, 602)
-        Me.SupplyOUT2.Name = "SupplyOUT2"
-        Me.SupplyOUT2.Size = New System.Drawing.Size(150, 18)
-        Me.SupplyOUT2.TabIndex = 27
-        Me.SupplyOUT2.Text = "Supply OUT2"
-        '
-        'Label35
-        '
-        Me.Label35.Location = New System.Drawing.Point(316, 448)
-        Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(150, 18)
-        Me.Label35.TabIndex = 28
-        Me.Label35.Text = "Label35"
-        '
-        'LSupplyOUT
-        '
-        Me.LSupplyOUT.Location = New System.Drawing.Point(6, 382)
-        Me.LSupplyOUT.Name = "LSupplyOUT"
-        Me.LSupplyOUT.Size = New System.Drawing.Size(150, 18)
-        Me.LSupplyOUT.TabIndex = 29
-        Me.LSupplyOUT.Text = ""
-        '
-        'Label46
-        '
-        Me.Label46.Location = New System.Drawing.Point(471, 492)
-        Me.Label46.Name = "Label46"
-        Me.Label46.Size = New System.Drawing.Size(150, 18)
-        Me.Label46.TabIndex = 30
-        Me.Label46.Text = "Label46"
-        '
-        'Panel6
-        '
-        Me.Panel6.Controls.Add(Me.CheckBPEnable)
-        Me.Panel6.Controls.Add(Me.CheckRenrafenEnable)
-        Me.Panel6.Controls.Add(Me.CheckDschEnable)
-        Me.Panel6.Controls.Add(Me.CheckAmpsLowRange)
-        Me.Panel6.Controls.Add(Me.CheckAmpsDschRange)
-        Me.Panel6.Controls.Add(Me.CheckRegenEnable)
-        Me.Panel6.Controls.Add(Me.Label29)
-        Me.Panel6.Controls.Add(Me.CheckUseNodes)
-        Me.Panel6.Controls.Add(Me.CheckFastAVG)
-        Me.Panel6.Controls.Add(Me.CheckShuntFET)
-        Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel6.Location = New System.Drawing.Point(470, 62)
-        Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(308, 248)
-        Me.Panel6.TabIndex = 31
-        '
-        'CheckBPEnable
-        '
-        Me.CheckBPEnable.Location = New System.Drawing.Point(4, 4)
-        Me.CheckBPEnable.Name = "CheckBPEnable"
-        Me.CheckBPEnable.Size = New System.Drawing.Size(170, 20)
-        Me.CheckBPEnable.TabIndex = 0
-        Me.CheckBPEnable.Text = "Check BP Enable"
-        Me.CheckBPEnable.UseVisualStyleBackColor = True
-        '
-        'CheckRenrafenEnable
-        '
-        Me.CheckRenrafenEnable.Location = New System.Drawing.Point(4, 28)
-        Me.CheckRenrafenEnable.Name = "CheckRenrafenEnable"
-        Me.CheckRenrafenEnable.Size = New System.Drawing.Size(170, 20)
-        Me.CheckRenrafenEnable.TabIndex = 1
-        Me.CheckRenrafenEnable.Text = "Check Renrafen Enable"
-        Me.CheckRenrafenEnable.UseVisualStyleBackColor = True
-        '
-        'CheckDschEnable
-        '
-        Me.CheckDschEnable.Location = New System.Drawing.Point(4, 52)
-        Me.CheckDschEnable.Name = "CheckDschEnable"
-        Me.CheckDschEnable.Size = New System.Drawing.Size(170, 20)
-        Me.CheckDschEnable.TabIndex = 2
-        Me.CheckDschEnable.Text = "Check Dsch Enable"
-        Me.CheckDschEnable.UseVisualStyleBackColor = True
-        '
-        'CheckAmpsLowRange
-        '
-        Me.CheckAmpsLowRange.Location = New System.Drawing.Point(4, 76)
-        Me.CheckAmpsLowRange.Name = "CheckAmpsLowRange"
-        Me.CheckAmpsLowRange.Size = New System.Drawing.Size(170, 20)
-        Me.CheckAmpsLowRange.TabIndex = 3
-        Me.CheckAmpsLowRange.Text = "Check Amps Low Range"
-        Me.CheckAmpsLowRange.UseVisualStyleBackColor = True
-        '
-        'CheckAmpsDschRange
-        '
-        Me.CheckAmpsDschRange.Location = New System.Drawing.Point(4, 100)
-        Me.CheckAmpsDschRange.Name = "CheckAmpsDschRange"
-        Me.CheckAmpsDschRange.Size = New System.Drawing.Size(170, 20)
-        Me.CheckAmpsDschRange.TabIndex = 4
-        Me.CheckAmpsDschRange.Text = "Check Amps Dsch Range"
-        Me.CheckAmpsDschRange.UseVisualStyleBackColor = True
-        '
-        'CheckRegenEnable
-        '
-        Me.CheckRegenEnable.Location = New System.Drawing.Point(4, 124)
-        Me.CheckRegenEnable.Name = "CheckRegenEnable"
-        Me.CheckRegenEnable.Size = New System.Drawing.Size(170, 20)
-        Me.CheckRegenEnable.TabIndex = 5
-        Me.CheckRegenEnable.Text = "Check Regen Enable"
-        Me.CheckRegenEnable.UseVisualStyleBackColor = True
-        '
-        'Label29
-        '
-        Me.Label29.Location = New System.Drawing.Point(4, 148)
-        Me.Label29.Name = "Label29"
-        Me.Label29.Size = New System.Drawing.Size(150, 18)
-        Me.Label29.TabIndex = 6
-        Me.Label29.Text = "Label29"
-        '
-        'CheckUseNodes
-        '
-        Me.CheckUseNodes.Location = New System.Drawing.Point(4, 172)
-        Me.CheckUseNodes.Name = "CheckUseNodes"
-        Me.CheckUseNodes.Size = New System.Drawing.Size(170, 20)
-        Me.CheckUseNodes.TabIndex = 7
-        Me.CheckUseNodes.Text = "Check Use Nodes"
-        Me.CheckUseNodes.UseVisualStyleBackColor = True
-        '
-        'CheckFastAVG
-        '
-        Me.CheckFastAVG.Location = New System.Drawing.Point(4, 196)
-        Me.CheckFastAVG.Name = "CheckFastAVG"
-        Me.CheckFastAVG.Size = New System.Drawing.Size(170, 20)
-        Me.CheckFastAVG.TabIndex = 8
-        Me.CheckFastAVG.Text = "Check Fast AVG"
-        Me.CheckFastAVG.UseVisualStyleBackColor = True
-        '
-        'CheckShuntFET
-        '
-        Me.CheckShuntFET.Location = New System.Drawing.Point(4, 220)
-        Me.CheckShuntFET.Name = "CheckShuntFET"
-        Me.CheckShuntFET.Size = New System.Drawing.Size(170, 20)
-        Me.CheckShuntFET.TabIndex = 9
-        Me.CheckShuntFET.Text = "Check Shunt FET"
-        Me.CheckShuntFET.UseVisualStyleBackColor = True
-        '
-        'GenerateFuelOUT
-        '
-        Me.GenerateFuelOUT.Location = New System.Drawing.Point(316, 360)
-        Me.GenerateFuelOUT.Name = "GenerateFuelOUT"
-        Me.GenerateFuelOUT.Size = New System.Drawing.Size(150, 18)
-        Me.GenerateFuelOUT.TabIndex = 32
-        Me.GenerateFuelOUT.Text = ""
-        '
-        'StartSupplyOUT
-        '
-        Me.StartSupplyOUT.Location = New System.Drawing.Point(161, 602)
-        Me.StartSupplyOUT.Name = "StartSupplyOUT"
-        Me.StartSupplyOUT.Size = New System.Drawing.Size(150, 18)
-        Me.StartSupplyOUT.TabIndex = 33
-        Me.StartSupplyOUT.Text = ""
-        '
-        'Label95
-        '
-        Me.Label95.Location = New System.Drawing.Point(6, 536)
-        Me.Label95.Name = "Label95"
-        Me.Label95.Size = New System.Drawing.Size(150, 18)
-        Me.Label95.TabIndex = 34
-        Me.Label95.Text = "Label95"
-        '
-        'MaxCellOUT
-        '
-        Me.MaxCellOUT.Location = New System.Drawing.Point(161, 536)
-        Me.MaxCellOUT.Name = "MaxCellOUT"
-        Me.MaxCellOUT.Size = New System.Drawing.Size(150, 18)
-        Me.MaxCellOUT.TabIndex = 35
-        Me.MaxCellOUT.Text = ""
-        '
-        'Label39
-        '
-        Me.Label39.Location = New System.Drawing.Point(316, 470)
-        Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(150, 18)
-        Me.Label39.TabIndex = 36
-        Me.Label39.Text = "Label39"
-        '
-        'TechSlaveNumBox
-        '
-        Me.TechSlaveNumBox.Location = New System.Drawing.Point(6, 6)
-        Me.TechSlaveNumBox.Name = "TechSlaveNumBox"
-        Me.TechSlaveNumBox.Size = New System.Drawing.Size(150, 21)
-        Me.TechSlaveNumBox.TabIndex = 37
-        '
-        'ReadingNow
-        '
-        Me.ReadingNow.Location = New System.Drawing.Point(162, 8)
-        Me.ReadingNow.Name = "ReadingNow"
-        Me.ReadingNow.Size = New System.Drawing.Size(150, 18)
-        Me.ReadingNow.TabIndex = 38
-        Me.ReadingNow.Text = "Reading Now"
-        '
-        'NodataCntOUT
-        '
-        Me.NodataCntOUT.Location = New System.Drawing.Point(316, 558)
-        Me.NodataCntOUT.Name = "NodataCntOUT"
-        Me.NodataCntOUT.Size = New System.Drawing.Size(150, 18)
-        Me.NodataCntOUT.TabIndex = 39
-        Me.NodataCntOUT.Text = ""
-        '
-        'BadFramesCRCOUT
-        '
-        Me.BadFramesCRCOUT.Location = New System.Drawing.Point(161, 316)
-        Me.BadFramesCRCOUT.Name = "BadFramesCRCOUT"
-        Me.BadFramesCRCOUT.Size = New System.Drawing.Size(150, 18)
-        Me.BadFramesCRCOUT.TabIndex = 40
-        Me.BadFramesCRCOUT.Text = ""
-        '
-        'Label4
-        '
-        Me.Label4.Location = New System.Drawing.Point(471, 470)
-        Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(150, 18)
-        Me.Label4.TabIndex = 41
-        Me.Label4.Text = "Label4"
-        '
-        'Label7
-        '
-        Me.Label7.Location = New System.Drawing.Point(316, 514)
-        Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(150, 18)
-        Me.Label7.TabIndex = 42
-        Me.Label7.Text = "Label7"
-        '
-        'Panel2
-        '
-        Me.Panel2.Controls.Add(Me.ResetBut)
-        Me.Panel2.Controls.Add(Me.PWMBut)
-        Me.Panel2.Controls.Add(Me.FlagsBut)
-        Me.Panel2.Controls.Add(Me.CellsBut)
-        Me.Panel2.Controls.Add(Me.Label16)
-        Me.Panel2.Controls.Add(Me.Label20)
-        Me.Panel2.Controls.Add(Me.DSCHPWMBut)
-        Me.Panel2.Controls.Add(Me.ManualDSCHPWM)
-        Me.Panel2.Controls.Add(Me.Label34)
-        Me.Panel2.Controls.Add(Me.EndBut)
-        Me.Panel2.Controls.Add(Me.ManualPWM)
-        Me.Panel2.Controls.Add(Me.SetCh1Cells)
-        Me.Panel2.Controls.Add(Me.SlaveModeBut)
-        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel2.Location = New System.Drawing.Point(200, 62)
-        Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(264, 200)
-        Me.Panel2.TabIndex = 43
-        '
-        'ResetBut
-        '
-        Me.ResetBut.Location = New System.Drawing.Point(4, 4)
-        Me.ResetBut.Name = "ResetBut"
-        Me.ResetBut.Size = New System.Drawing.Size(110, 23)
-        Me.ResetBut.TabIndex = 0
-        Me.ResetBut.Text = "Reset"
-        Me.ResetBut.UseVisualStyleBackColor = True
-        '
-        'PWMBut
-        '
-        Me.PWMBut.Location = New System.Drawing.Point(120, 4)
-        Me.PWMBut.Name = "PWMBut"
-        Me.PWMBut.Size = New System.Drawing.Size(110, 23)
-        Me.PWMBut.TabIndex = 1
-        Me.PWMBut.Text = "PWM"
-        Me.PWMBut.UseVisualStyleBackColor = True
-        '
-        'FlagsBut
-        '
-        Me.FlagsBut.Location = New System.Drawing.Point(4, 28)
-        Me.FlagsBut.Name = "FlagsBut"
-        Me.FlagsBut.Size = New System.Drawing.Size(110, 23)
-        Me.FlagsBut.TabIndex = 2
-        Me.FlagsBut.Text = "Flags"
-        Me.FlagsBut.UseVisualStyleBackColor = True
-        '
-        'CellsBut
-        '
-        Me.CellsBut.Location = New System.Drawing.Point(120, 28)
-        Me.CellsBut.Name = "CellsBut"
-        Me.CellsBut.Size = New System.Drawing.Size(110, 23)
-        Me.CellsBut.TabIndex = 3
-        Me.CellsBut.Text = "Cells"
-        Me.CellsBut.UseVisualStyleBackColor = True
-        '
-        'Label16
-        '
-        Me.Label16.Location = New System.Drawing.Point(4, 52)
-        Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(150, 18)
-        Me.Label16.TabIndex = 4
-        Me.Label16.Text = "Label16"
-        '
-        'Label20
-        '
-        Me.Label20.Location = New System.Drawing.Point(4, 76)
-        Me.Label20.Name = "Label20"
-        Me.Label20.Size = New System.Drawing.Size(150, 18)
-        Me.Label20.TabIndex = 5
-        Me.Label20.Text = "Label20"
-        '
-        'DSCHPWMBut
-        '
-        Me.DSCHPWMBut.Location = New System.Drawing.Point(4, 100)
-        Me.DSCHPWMBut.Name = "DSCHPWMBut"
-        Me.DSCHPWMBut.Size = New System.Drawing.Size(110, 23)
-        Me.DSCHPWMBut.TabIndex = 6
-        Me.DSCHPWMBut.Text = "DSCHPWM"
-        Me.DSCHPWMBut.UseVisualStyleBackColor = True
-        '
-        'ManualDSCHPWM
-        '
-        Me.ManualDSCHPWM.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.ManualDSCHPWM.Location = New System.Drawing.Point(120, 100)
-        Me.ManualDSCHPWM.Name = "ManualDSCHPWM"
-        Me.ManualDSCHPWM.Size = New System.Drawing.Size(60, 20)
-        Me.ManualDSCHPWM.TabIndex = 7
-        '
-        'Label34
-        '
-        Me.Label34.Location = New System.Drawing.Point(4, 124)
-        Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(150, 18)
-        Me.Label34.TabIndex = 8
-        Me.Label34.Text = "Label34"
-        '
-        'EndBut
-        '
-        Me.EndBut.Location = New System.Drawing.Point(4, 148)
-        Me.EndBut.Name = "EndBut"
-        Me.EndBut.Size = New System.Drawing.Size(110, 23)
-        Me.EndBut.TabIndex = 9
-        Me.EndBut.Text = "End"
-        Me.EndBut.UseVisualStyleBackColor = True
-        '
-        'ManualPWM
-        '
-        Me.ManualPWM.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.ManualPWM.Location = New System.Drawing.Point(120, 148)
-        Me.ManualPWM.Name = "ManualPWM"
-        Me.ManualPWM.Size = New System.Drawing.Size(60, 20)
-        Me.ManualPWM.TabIndex = 10
-        '
-        'SetCh1Cells
-        '
-        Me.SetCh1Cells.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.SetCh1Cells.Location = New System.Drawing.Point(186, 148)
-        Me.SetCh1Cells.Name = "SetCh1Cells"
-        Me.SetCh1Cells.Size = New System.Drawing.Size(60, 20)
-        Me.SetCh1Cells.TabIndex = 11
-        '
-        'SlaveModeBut
-        '
-        Me.SlaveModeBut.Location = New System.Drawing.Point(4, 172)
-        Me.SlaveModeBut.Name = "SlaveModeBut"
-        Me.SlaveModeBut.Size = New System.Drawing.Size(110, 23)
-        Me.SlaveModeBut.TabIndex = 12
-        Me.SlaveModeBut.Text = "Slave Mode"
-        Me.SlaveModeBut.UseVisualStyleBackColor = True
         '
         'Panel1
         '
         Me.Panel1.Controls.Add(Me.BPPWM1)
         Me.Panel1.Controls.Add(Me.BP12But)
-        Me.Panel1.Controls.Add(Me.BP34But)
-        Me.Panel1.Controls.Add(Me.BPPWM3)
-        Me.Panel1.Controls.Add(Me.BPPWM4)
-        Me.Panel1.Controls.Add(Me.BP78But)
-        Me.Panel1.Controls.Add(Me.BPPWM7)
-        Me.Panel1.Controls.Add(Me.BPPWM8)
-        Me.Panel1.Controls.Add(Me.BP56But)
-        Me.Panel1.Controls.Add(Me.BPPWM5)
-        Me.Panel1.Controls.Add(Me.BPPWM6)
         Me.Panel1.Controls.Add(Me.BPPWM2)
+        Me.Panel1.Controls.Add(Me.BPPWM3)
+        Me.Panel1.Controls.Add(Me.BP34But)
+        Me.Panel1.Controls.Add(Me.BPPWM4)
+        Me.Panel1.Controls.Add(Me.BPPWM5)
+        Me.Panel1.Controls.Add(Me.BP56But)
+        Me.Panel1.Controls.Add(Me.BPPWM6)
+        Me.Panel1.Controls.Add(Me.BPPWM7)
+        Me.Panel1.Controls.Add(Me.BP78But)
+        Me.Panel1.Controls.Add(Me.BPPWM8)
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel1.Location = New System.Drawing.Point(6, 62)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(188, 224)
-        Me.Panel1.TabIndex = 44
+        Me.Panel1.TabIndex = 0
         '
         'BPPWM1
         '
@@ -11244,97 +10448,674 @@ Partial Class MainForm
         Me.BP12But.Text = "BP12"
         Me.BP12But.UseVisualStyleBackColor = True
         '
-        'BP34But
+        'BPPWM2
         '
-        Me.BP34But.Location = New System.Drawing.Point(4, 52)
-        Me.BP34But.Name = "BP34But"
-        Me.BP34But.Size = New System.Drawing.Size(110, 23)
-        Me.BP34But.TabIndex = 2
-        Me.BP34But.Text = "BP34"
-        Me.BP34But.UseVisualStyleBackColor = True
+        Me.BPPWM2.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.BPPWM2.Location = New System.Drawing.Point(4, 52)
+        Me.BPPWM2.Name = "BPPWM2"
+        Me.BPPWM2.Size = New System.Drawing.Size(60, 20)
+        Me.BPPWM2.TabIndex = 2
         '
         'BPPWM3
         '
         Me.BPPWM3.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM3.Location = New System.Drawing.Point(4, 76)
+        Me.BPPWM3.Location = New System.Drawing.Point(70, 52)
         Me.BPPWM3.Name = "BPPWM3"
         Me.BPPWM3.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM3.TabIndex = 3
         '
+        'BP34But
+        '
+        Me.BP34But.Location = New System.Drawing.Point(4, 76)
+        Me.BP34But.Name = "BP34But"
+        Me.BP34But.Size = New System.Drawing.Size(110, 23)
+        Me.BP34But.TabIndex = 4
+        Me.BP34But.Text = "BP34"
+        Me.BP34But.UseVisualStyleBackColor = True
+        '
         'BPPWM4
         '
         Me.BPPWM4.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM4.Location = New System.Drawing.Point(70, 76)
+        Me.BPPWM4.Location = New System.Drawing.Point(4, 100)
         Me.BPPWM4.Name = "BPPWM4"
         Me.BPPWM4.Size = New System.Drawing.Size(60, 20)
-        Me.BPPWM4.TabIndex = 4
-        '
-        'BP78But
-        '
-        Me.BP78But.Location = New System.Drawing.Point(4, 100)
-        Me.BP78But.Name = "BP78But"
-        Me.BP78But.Size = New System.Drawing.Size(110, 23)
-        Me.BP78But.TabIndex = 5
-        Me.BP78But.Text = "BP78"
-        Me.BP78But.UseVisualStyleBackColor = True
-        '
-        'BPPWM7
-        '
-        Me.BPPWM7.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM7.Location = New System.Drawing.Point(4, 124)
-        Me.BPPWM7.Name = "BPPWM7"
-        Me.BPPWM7.Size = New System.Drawing.Size(60, 20)
-        Me.BPPWM7.TabIndex = 6
-        '
-        'BPPWM8
-        '
-        Me.BPPWM8.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM8.Location = New System.Drawing.Point(70, 124)
-        Me.BPPWM8.Name = "BPPWM8"
-        Me.BPPWM8.Size = New System.Drawing.Size(60, 20)
-        Me.BPPWM8.TabIndex = 7
-        '
-        'BP56But
-        '
-        Me.BP56But.Location = New System.Drawing.Point(4, 148)
-        Me.BP56But.Name = "BP56But"
-        Me.BP56But.Size = New System.Drawing.Size(110, 23)
-        Me.BP56But.TabIndex = 8
-        Me.BP56But.Text = "BP56"
-        Me.BP56But.UseVisualStyleBackColor = True
+        Me.BPPWM4.TabIndex = 5
         '
         'BPPWM5
         '
         Me.BPPWM5.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM5.Location = New System.Drawing.Point(4, 172)
+        Me.BPPWM5.Location = New System.Drawing.Point(70, 100)
         Me.BPPWM5.Name = "BPPWM5"
         Me.BPPWM5.Size = New System.Drawing.Size(60, 20)
-        Me.BPPWM5.TabIndex = 9
+        Me.BPPWM5.TabIndex = 6
+        '
+        'BP56But
+        '
+        Me.BP56But.Location = New System.Drawing.Point(4, 124)
+        Me.BP56But.Name = "BP56But"
+        Me.BP56But.Size = New System.Drawing.Size(110, 23)
+        Me.BP56But.TabIndex = 7
+        Me.BP56But.Text = "BP56"
+        Me.BP56But.UseVisualStyleBackColor = True
         '
         'BPPWM6
         '
         Me.BPPWM6.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM6.Location = New System.Drawing.Point(70, 172)
+        Me.BPPWM6.Location = New System.Drawing.Point(4, 148)
         Me.BPPWM6.Name = "BPPWM6"
         Me.BPPWM6.Size = New System.Drawing.Size(60, 20)
-        Me.BPPWM6.TabIndex = 10
+        Me.BPPWM6.TabIndex = 8
         '
-        'BPPWM2
+        'BPPWM7
         '
-        Me.BPPWM2.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM2.Location = New System.Drawing.Point(4, 196)
-        Me.BPPWM2.Name = "BPPWM2"
-        Me.BPPWM2.Size = New System.Drawing.Size(60, 20)
-        Me.BPPWM2.TabIndex = 11
+        Me.BPPWM7.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.BPPWM7.Location = New System.Drawing.Point(70, 148)
+        Me.BPPWM7.Name = "BPPWM7"
+        Me.BPPWM7.Size = New System.Drawing.Size(60, 20)
+        Me.BPPWM7.TabIndex = 9
+        '
+        'BP78But
+        '
+        Me.BP78But.Location = New System.Drawing.Point(4, 172)
+        Me.BP78But.Name = "BP78But"
+        Me.BP78But.Size = New System.Drawing.Size(110, 23)
+        Me.BP78But.TabIndex = 10
+        Me.BP78But.Text = "BP78"
+        Me.BP78But.UseVisualStyleBackColor = True
+        '
+        'BPPWM8
+        '
+        Me.BPPWM8.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.BPPWM8.Location = New System.Drawing.Point(4, 196)
+        Me.BPPWM8.Name = "BPPWM8"
+        Me.BPPWM8.Size = New System.Drawing.Size(60, 20)
+        Me.BPPWM8.TabIndex = 11
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.Label16)
+        Me.Panel2.Controls.Add(Me.ManualPWM)
+        Me.Panel2.Controls.Add(Me.PWMBut)
+        Me.Panel2.Controls.Add(Me.Label20)
+        Me.Panel2.Controls.Add(Me.ManualDSCHPWM)
+        Me.Panel2.Controls.Add(Me.DSCHPWMBut)
+        Me.Panel2.Controls.Add(Me.Label34)
+        Me.Panel2.Controls.Add(Me.SetCh1Cells)
+        Me.Panel2.Controls.Add(Me.CellsBut)
+        Me.Panel2.Controls.Add(Me.FlagsBut)
+        Me.Panel2.Controls.Add(Me.ResetBut)
+        Me.Panel2.Controls.Add(Me.EndBut)
+        Me.Panel2.Controls.Add(Me.SlaveModeBut)
+        Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel2.Location = New System.Drawing.Point(200, 62)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(264, 200)
+        Me.Panel2.TabIndex = 1
+        '
+        'Label16
+        '
+        Me.Label16.Location = New System.Drawing.Point(4, 4)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(150, 18)
+        Me.Label16.TabIndex = 0
+        Me.Label16.Text = "Label16"
+        '
+        'ManualPWM
+        '
+        Me.ManualPWM.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.ManualPWM.Location = New System.Drawing.Point(160, 4)
+        Me.ManualPWM.Name = "ManualPWM"
+        Me.ManualPWM.Size = New System.Drawing.Size(60, 20)
+        Me.ManualPWM.TabIndex = 1
+        '
+        'PWMBut
+        '
+        Me.PWMBut.Location = New System.Drawing.Point(4, 28)
+        Me.PWMBut.Name = "PWMBut"
+        Me.PWMBut.Size = New System.Drawing.Size(110, 23)
+        Me.PWMBut.TabIndex = 2
+        Me.PWMBut.Text = "PWM"
+        Me.PWMBut.UseVisualStyleBackColor = True
+        '
+        'Label20
+        '
+        Me.Label20.Location = New System.Drawing.Point(4, 52)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(150, 18)
+        Me.Label20.TabIndex = 3
+        Me.Label20.Text = "Label20"
+        '
+        'ManualDSCHPWM
+        '
+        Me.ManualDSCHPWM.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.ManualDSCHPWM.Location = New System.Drawing.Point(160, 52)
+        Me.ManualDSCHPWM.Name = "ManualDSCHPWM"
+        Me.ManualDSCHPWM.Size = New System.Drawing.Size(60, 20)
+        Me.ManualDSCHPWM.TabIndex = 4
+        '
+        'DSCHPWMBut
+        '
+        Me.DSCHPWMBut.Location = New System.Drawing.Point(4, 76)
+        Me.DSCHPWMBut.Name = "DSCHPWMBut"
+        Me.DSCHPWMBut.Size = New System.Drawing.Size(110, 23)
+        Me.DSCHPWMBut.TabIndex = 5
+        Me.DSCHPWMBut.Text = "DSCHPWM"
+        Me.DSCHPWMBut.UseVisualStyleBackColor = True
+        '
+        'Label34
+        '
+        Me.Label34.Location = New System.Drawing.Point(4, 100)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(150, 18)
+        Me.Label34.TabIndex = 6
+        Me.Label34.Text = "Label34"
+        '
+        'SetCh1Cells
+        '
+        Me.SetCh1Cells.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
+        Me.SetCh1Cells.Location = New System.Drawing.Point(160, 100)
+        Me.SetCh1Cells.Name = "SetCh1Cells"
+        Me.SetCh1Cells.Size = New System.Drawing.Size(60, 20)
+        Me.SetCh1Cells.TabIndex = 7
+        '
+        'CellsBut
+        '
+        Me.CellsBut.Location = New System.Drawing.Point(4, 124)
+        Me.CellsBut.Name = "CellsBut"
+        Me.CellsBut.Size = New System.Drawing.Size(110, 23)
+        Me.CellsBut.TabIndex = 8
+        Me.CellsBut.Text = "Cells"
+        Me.CellsBut.UseVisualStyleBackColor = True
+        '
+        'FlagsBut
+        '
+        Me.FlagsBut.Location = New System.Drawing.Point(120, 124)
+        Me.FlagsBut.Name = "FlagsBut"
+        Me.FlagsBut.Size = New System.Drawing.Size(110, 23)
+        Me.FlagsBut.TabIndex = 9
+        Me.FlagsBut.Text = "Flags"
+        Me.FlagsBut.UseVisualStyleBackColor = True
+        '
+        'ResetBut
+        '
+        Me.ResetBut.Location = New System.Drawing.Point(4, 148)
+        Me.ResetBut.Name = "ResetBut"
+        Me.ResetBut.Size = New System.Drawing.Size(110, 23)
+        Me.ResetBut.TabIndex = 10
+        Me.ResetBut.Text = "Reset"
+        Me.ResetBut.UseVisualStyleBackColor = True
+        '
+        'EndBut
+        '
+        Me.EndBut.Location = New System.Drawing.Point(120, 148)
+        Me.EndBut.Name = "EndBut"
+        Me.EndBut.Size = New System.Drawing.Size(110, 23)
+        Me.EndBut.TabIndex = 11
+        Me.EndBut.Text = "End"
+        Me.EndBut.UseVisualStyleBackColor = True
+        '
+        'SlaveModeBut
+        '
+        Me.SlaveModeBut.Location = New System.Drawing.Point(4, 172)
+        Me.SlaveModeBut.Name = "SlaveModeBut"
+        Me.SlaveModeBut.Size = New System.Drawing.Size(110, 23)
+        Me.SlaveModeBut.TabIndex = 12
+        Me.SlaveModeBut.Text = "Slave Mode"
+        Me.SlaveModeBut.UseVisualStyleBackColor = True
+        '
+        'Panel6
+        '
+        Me.Panel6.Controls.Add(Me.CheckShuntFET)
+        Me.Panel6.Controls.Add(Me.CheckDschEnable)
+        Me.Panel6.Controls.Add(Me.CheckRegenEnable)
+        Me.Panel6.Controls.Add(Me.CheckFastAVG)
+        Me.Panel6.Controls.Add(Me.CheckRenrafenEnable)
+        Me.Panel6.Controls.Add(Me.CheckBPEnable)
+        Me.Panel6.Controls.Add(Me.CheckUseNodes)
+        Me.Panel6.Controls.Add(Me.CheckAmpsLowRange)
+        Me.Panel6.Controls.Add(Me.CheckAmpsDschRange)
+        Me.Panel6.Controls.Add(Me.Label29)
+        Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel6.Location = New System.Drawing.Point(470, 62)
+        Me.Panel6.Name = "Panel6"
+        Me.Panel6.Size = New System.Drawing.Size(308, 248)
+        Me.Panel6.TabIndex = 2
+        '
+        'CheckShuntFET
+        '
+        Me.CheckShuntFET.Location = New System.Drawing.Point(4, 4)
+        Me.CheckShuntFET.Name = "CheckShuntFET"
+        Me.CheckShuntFET.Size = New System.Drawing.Size(170, 20)
+        Me.CheckShuntFET.TabIndex = 0
+        Me.CheckShuntFET.Text = "Check Shunt FET"
+        Me.CheckShuntFET.UseVisualStyleBackColor = True
+        '
+        'CheckDschEnable
+        '
+        Me.CheckDschEnable.Location = New System.Drawing.Point(4, 28)
+        Me.CheckDschEnable.Name = "CheckDschEnable"
+        Me.CheckDschEnable.Size = New System.Drawing.Size(170, 20)
+        Me.CheckDschEnable.TabIndex = 1
+        Me.CheckDschEnable.Text = "Check Dsch Enable"
+        Me.CheckDschEnable.UseVisualStyleBackColor = True
+        '
+        'CheckRegenEnable
+        '
+        Me.CheckRegenEnable.Location = New System.Drawing.Point(4, 52)
+        Me.CheckRegenEnable.Name = "CheckRegenEnable"
+        Me.CheckRegenEnable.Size = New System.Drawing.Size(170, 20)
+        Me.CheckRegenEnable.TabIndex = 2
+        Me.CheckRegenEnable.Text = "Check Regen Enable"
+        Me.CheckRegenEnable.UseVisualStyleBackColor = True
+        '
+        'CheckFastAVG
+        '
+        Me.CheckFastAVG.Location = New System.Drawing.Point(4, 76)
+        Me.CheckFastAVG.Name = "CheckFastAVG"
+        Me.CheckFastAVG.Size = New System.Drawing.Size(170, 20)
+        Me.CheckFastAVG.TabIndex = 3
+        Me.CheckFastAVG.Text = "Check Fast AVG"
+        Me.CheckFastAVG.UseVisualStyleBackColor = True
+        '
+        'CheckRenrafenEnable
+        '
+        Me.CheckRenrafenEnable.Location = New System.Drawing.Point(4, 100)
+        Me.CheckRenrafenEnable.Name = "CheckRenrafenEnable"
+        Me.CheckRenrafenEnable.Size = New System.Drawing.Size(170, 20)
+        Me.CheckRenrafenEnable.TabIndex = 4
+        Me.CheckRenrafenEnable.Text = "Check Renrafen Enable"
+        Me.CheckRenrafenEnable.UseVisualStyleBackColor = True
+        '
+        'CheckBPEnable
+        '
+        Me.CheckBPEnable.Location = New System.Drawing.Point(4, 124)
+        Me.CheckBPEnable.Name = "CheckBPEnable"
+        Me.CheckBPEnable.Size = New System.Drawing.Size(170, 20)
+        Me.CheckBPEnable.TabIndex = 5
+        Me.CheckBPEnable.Text = "Check BP Enable"
+        Me.CheckBPEnable.UseVisualStyleBackColor = True
+        '
+        'CheckUseNodes
+        '
+        Me.CheckUseNodes.Location = New System.Drawing.Point(4, 148)
+        Me.CheckUseNodes.Name = "CheckUseNodes"
+        Me.CheckUseNodes.Size = New System.Drawing.Size(170, 20)
+        Me.CheckUseNodes.TabIndex = 6
+        Me.CheckUseNodes.Text = "Check Use Nodes"
+        Me.CheckUseNodes.UseVisualStyleBackColor = True
+        '
+        'CheckAmpsLowRange
+        '
+        Me.CheckAmpsLowRange.Location = New System.Drawing.Point(4, 172)
+        Me.CheckAmpsLowRange.Name = "CheckAmpsLowRange"
+        Me.CheckAmpsLowRange.Size = New System.Drawing.Size(170, 20)
+        Me.CheckAmpsLowRange.TabIndex = 7
+        Me.CheckAmpsLowRange.Text = "Check Amps Low Range"
+        Me.CheckAmpsLowRange.UseVisualStyleBackColor = True
+        '
+        'CheckAmpsDschRange
+        '
+        Me.CheckAmpsDschRange.Location = New System.Drawing.Point(4, 196)
+        Me.CheckAmpsDschRange.Name = "CheckAmpsDschRange"
+        Me.CheckAmpsDschRange.Size = New System.Drawing.Size(170, 20)
+        Me.CheckAmpsDschRange.TabIndex = 8
+        Me.CheckAmpsDschRange.Text = "Check Amps Dsch Range"
+        Me.CheckAmpsDschRange.UseVisualStyleBackColor = True
+        '
+        'Label29
+        '
+        Me.Label29.Location = New System.Drawing.Point(4, 220)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(150, 18)
+        Me.Label29.TabIndex = 9
+        Me.Label29.Text = "Label29"
+        '
+        'TechSlaveNumBox
+        '
+        Me.TechSlaveNumBox.Location = New System.Drawing.Point(6, 6)
+        Me.TechSlaveNumBox.Name = "TechSlaveNumBox"
+        Me.TechSlaveNumBox.Size = New System.Drawing.Size(150, 21)
+        Me.TechSlaveNumBox.TabIndex = 3
+        '
+        'ReadingNow
+        '
+        Me.ReadingNow.Location = New System.Drawing.Point(162, 8)
+        Me.ReadingNow.Name = "ReadingNow"
+        Me.ReadingNow.Size = New System.Drawing.Size(150, 18)
+        Me.ReadingNow.TabIndex = 4
+        Me.ReadingNow.Text = "Reading Now"
         '
         'SelreDex
         '
         Me.SelreDex.Location = New System.Drawing.Point(318, 6)
         Me.SelreDex.Name = "SelreDex"
         Me.SelreDex.Size = New System.Drawing.Size(170, 20)
-        Me.SelreDex.TabIndex = 45
+        Me.SelreDex.TabIndex = 5
         Me.SelreDex.Text = "Selre Dex"
         Me.SelreDex.UseVisualStyleBackColor = True
+        '
+        'CalOscillator
+        '
+        Me.CalOscillator.Location = New System.Drawing.Point(494, 6)
+        Me.CalOscillator.Name = "CalOscillator"
+        Me.CalOscillator.Size = New System.Drawing.Size(170, 20)
+        Me.CalOscillator.TabIndex = 6
+        Me.CalOscillator.Text = "Cal Oscillator"
+        Me.CalOscillator.UseVisualStyleBackColor = True
+        '
+        'FLOPS
+        '
+        Me.FLOPS.Location = New System.Drawing.Point(6, 32)
+        Me.FLOPS.Name = "FLOPS"
+        Me.FLOPS.Size = New System.Drawing.Size(110, 23)
+        Me.FLOPS.TabIndex = 7
+        Me.FLOPS.Text = "FLOPS"
+        Me.FLOPS.UseVisualStyleBackColor = True
+        '
+        'ShowLogBut
+        '
+        Me.ShowLogBut.Location = New System.Drawing.Point(122, 32)
+        Me.ShowLogBut.Name = "ShowLogBut"
+        Me.ShowLogBut.Size = New System.Drawing.Size(110, 23)
+        Me.ShowLogBut.TabIndex = 8
+        Me.ShowLogBut.Text = "Show LogBox"
+        Me.ShowLogBut.UseVisualStyleBackColor = True
+        '
+        'HighTempOUT
+        '
+        Me.HighTempOUT.Location = New System.Drawing.Point(471, 360)
+        Me.HighTempOUT.Name = "HighTempOUT"
+        Me.HighTempOUT.Size = New System.Drawing.Size(150, 18)
+        Me.HighTempOUT.TabIndex = 9
+        Me.HighTempOUT.Text = ""
+        '
+        'Label27
+        '
+        Me.Label27.Location = New System.Drawing.Point(316, 426)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(150, 18)
+        Me.Label27.TabIndex = 10
+        Me.Label27.Text = "Label27"
+        '
+        'NDFallBackOUT
+        '
+        Me.NDFallBackOUT.Location = New System.Drawing.Point(161, 558)
+        Me.NDFallBackOUT.Name = "NDFallBackOUT"
+        Me.NDFallBackOUT.Size = New System.Drawing.Size(150, 18)
+        Me.NDFallBackOUT.TabIndex = 11
+        Me.NDFallBackOUT.Text = ""
+        '
+        'PresetOUT
+        '
+        Me.PresetOUT.Location = New System.Drawing.Point(6, 580)
+        Me.PresetOUT.Name = "PresetOUT"
+        Me.PresetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PresetOUT.TabIndex = 12
+        Me.PresetOUT.Text = ""
+        '
+        'Label10
+        '
+        Me.Label10.Location = New System.Drawing.Point(316, 382)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(150, 18)
+        Me.Label10.TabIndex = 13
+        Me.Label10.Text = "Label10"
+        '
+        'Label11
+        '
+        Me.Label11.Location = New System.Drawing.Point(471, 382)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(150, 18)
+        Me.Label11.TabIndex = 14
+        Me.Label11.Text = "Label11"
+        '
+        'Label15
+        '
+        Me.Label15.Location = New System.Drawing.Point(316, 404)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(150, 18)
+        Me.Label15.TabIndex = 15
+        Me.Label15.Text = "Label15"
+        '
+        'FuelOffsetOUT
+        '
+        Me.FuelOffsetOUT.Location = New System.Drawing.Point(161, 360)
+        Me.FuelOffsetOUT.Name = "FuelOffsetOUT"
+        Me.FuelOffsetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.FuelOffsetOUT.TabIndex = 16
+        Me.FuelOffsetOUT.Text = ""
+        '
+        'RawAmpsADCOUT
+        '
+        Me.RawAmpsADCOUT.Location = New System.Drawing.Point(161, 580)
+        Me.RawAmpsADCOUT.Name = "RawAmpsADCOUT"
+        Me.RawAmpsADCOUT.Size = New System.Drawing.Size(150, 18)
+        Me.RawAmpsADCOUT.TabIndex = 17
+        Me.RawAmpsADCOUT.Text = ""
+        '
+        'Label22
+        '
+        Me.Label22.Location = New System.Drawing.Point(161, 426)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(150, 18)
+        Me.Label22.TabIndex = 18
+        Me.Label22.Text = "Label22"
+        '
+        'DschPWMOUT
+        '
+        Me.DschPWMOUT.Location = New System.Drawing.Point(6, 360)
+        Me.DschPWMOUT.Name = "DschPWMOUT"
+        Me.DschPWMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.DschPWMOUT.TabIndex = 19
+        Me.DschPWMOUT.Text = ""
+        '
+        'Label30
+        '
+        Me.Label30.Location = New System.Drawing.Point(471, 426)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(150, 18)
+        Me.Label30.TabIndex = 20
+        Me.Label30.Text = "Label30"
+        '
+        'VDropOUT
+        '
+        Me.VDropOUT.Location = New System.Drawing.Point(161, 624)
+        Me.VDropOUT.Name = "VDropOUT"
+        Me.VDropOUT.Size = New System.Drawing.Size(150, 18)
+        Me.VDropOUT.TabIndex = 21
+        Me.VDropOUT.Text = ""
+        '
+        'Label31
+        '
+        Me.Label31.Location = New System.Drawing.Point(6, 448)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(150, 18)
+        Me.Label31.TabIndex = 22
+        Me.Label31.Text = "Label31"
+        '
+        'BattNegOUT
+        '
+        Me.BattNegOUT.Location = New System.Drawing.Point(316, 316)
+        Me.BattNegOUT.Name = "BattNegOUT"
+        Me.BattNegOUT.Size = New System.Drawing.Size(150, 18)
+        Me.BattNegOUT.TabIndex = 23
+        Me.BattNegOUT.Text = ""
+        '
+        'MeasuredDutyOUT
+        '
+        Me.MeasuredDutyOUT.Location = New System.Drawing.Point(316, 536)
+        Me.MeasuredDutyOUT.Name = "MeasuredDutyOUT"
+        Me.MeasuredDutyOUT.Size = New System.Drawing.Size(150, 18)
+        Me.MeasuredDutyOUT.TabIndex = 24
+        Me.MeasuredDutyOUT.Text = ""
+        '
+        'Label36
+        '
+        Me.Label36.Location = New System.Drawing.Point(471, 448)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(150, 18)
+        Me.Label36.TabIndex = 25
+        Me.Label36.Text = "Label36"
+        '
+        'Debug316OUT
+        '
+        Me.Debug316OUT.Location = New System.Drawing.Point(471, 338)
+        Me.Debug316OUT.Name = "Debug316OUT"
+        Me.Debug316OUT.Size = New System.Drawing.Size(150, 18)
+        Me.Debug316OUT.TabIndex = 26
+        Me.Debug316OUT.Text = ""
+        '
+        'Label40
+        '
+        Me.Label40.Location = New System.Drawing.Point(6, 492)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(150, 18)
+        Me.Label40.TabIndex = 27
+        Me.Label40.Text = "Label40"
+        '
+        'Debug216OUT
+        '
+        Me.Debug216OUT.Location = New System.Drawing.Point(316, 338)
+        Me.Debug216OUT.Name = "Debug216OUT"
+        Me.Debug216OUT.Size = New System.Drawing.Size(150, 18)
+        Me.Debug216OUT.TabIndex = 28
+        Me.Debug216OUT.Text = ""
+        '
+        'Label38
+        '
+        Me.Label38.Location = New System.Drawing.Point(161, 470)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(150, 18)
+        Me.Label38.TabIndex = 29
+        Me.Label38.Text = "Label38"
+        '
+        'SlowAvgAmpsOUT
+        '
+        Me.SlowAvgAmpsOUT.Location = New System.Drawing.Point(471, 580)
+        Me.SlowAvgAmpsOUT.Name = "SlowAvgAmpsOUT"
+        Me.SlowAvgAmpsOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SlowAvgAmpsOUT.TabIndex = 30
+        Me.SlowAvgAmpsOUT.Text = ""
+        '
+        'RegenVSetOUT
+        '
+        Me.RegenVSetOUT.Location = New System.Drawing.Point(316, 580)
+        Me.RegenVSetOUT.Name = "RegenVSetOUT"
+        Me.RegenVSetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.RegenVSetOUT.TabIndex = 31
+        Me.RegenVSetOUT.Text = ""
+        '
+        'Label45
+        '
+        Me.Label45.Location = New System.Drawing.Point(316, 492)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(150, 18)
+        Me.Label45.TabIndex = 32
+        Me.Label45.Text = "Label45"
+        '
+        'SupplyOUT2
+        '
+        Me.SupplyOUT2.Location = New System.Drawing.Point(316, 602)
+        Me.SupplyOUT2.Name = "SupplyOUT2"
+        Me.SupplyOUT2.Size = New System.Drawing.Size(150, 18)
+        Me.SupplyOUT2.TabIndex = 33
+        Me.SupplyOUT2.Text = "Supply OUT2"
+        '
+        'Label35
+        '
+        Me.Label35.Location = New System.Drawing.Point(316, 448)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(150, 18)
+        Me.Label35.TabIndex = 34
+        Me.Label35.Text = "Label35"
+        '
+        'LSupplyOUT
+        '
+        Me.LSupplyOUT.Location = New System.Drawing.Point(6, 382)
+        Me.LSupplyOUT.Name = "LSupplyOUT"
+        Me.LSupplyOUT.Size = New System.Drawing.Size(150, 18)
+        Me.LSupplyOUT.TabIndex = 35
+        Me.LSupplyOUT.Text = ""
+        '
+        'Label46
+        '
+        Me.Label46.Location = New System.Drawing.Point(471, 492)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(150, 18)
+        Me.Label46.TabIndex = 36
+        Me.Label46.Text = "Label46"
+        '
+        'GenerateFuelOUT
+        '
+        Me.GenerateFuelOUT.Location = New System.Drawing.Point(316, 360)
+        Me.GenerateFuelOUT.Name = "GenerateFuelOUT"
+        Me.GenerateFuelOUT.Size = New System.Drawing.Size(150, 18)
+        Me.GenerateFuelOUT.TabIndex = 37
+        Me.GenerateFuelOUT.Text = ""
+        '
+        'StartSupplyOUT
+        '
+        Me.StartSupplyOUT.Location = New System.Drawing.Point(161, 602)
+        Me.StartSupplyOUT.Name = "StartSupplyOUT"
+        Me.StartSupplyOUT.Size = New System.Drawing.Size(150, 18)
+        Me.StartSupplyOUT.TabIndex = 38
+        Me.StartSupplyOUT.Text = ""
+        '
+        'Label95
+        '
+        Me.Label95.Location = New System.Drawing.Point(6, 536)
+        Me.Label95.Name = "Label95"
+        Me.Label95.Size = New System.Drawing.Size(150, 18)
+        Me.Label95.TabIndex = 39
+        Me.Label95.Text = "Label95"
+        '
+        'MaxCellOUT
+        '
+        Me.MaxCellOUT.Location = New System.Drawing.Point(161, 536)
+        Me.MaxCellOUT.Name = "MaxCellOUT"
+        Me.MaxCellOUT.Size = New System.Drawing.Size(150, 18)
+        Me.MaxCellOUT.TabIndex = 40
+        Me.MaxCellOUT.Text = ""
+        '
+        'Label39
+        '
+        Me.Label39.Location = New System.Drawing.Point(316, 470)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(150, 18)
+        Me.Label39.TabIndex = 41
+        Me.Label39.Text = "Label39"
+        '
+        'NodataCntOUT
+        '
+        Me.NodataCntOUT.Location = New System.Drawing.Point(316, 558)
+        Me.NodataCntOUT.Name = "NodataCntOUT"
+        Me.NodataCntOUT.Size = New System.Drawing.Size(150, 18)
+        Me.NodataCntOUT.TabIndex = 42
+        Me.NodataCntOUT.Text = ""
+        '
+        'BadFramesCRCOUT
+        '
+        Me.BadFramesCRCOUT.Location = New System.Drawing.Point(161, 316)
+        Me.BadFramesCRCOUT.Name = "BadFramesCRCOUT"
+        Me.BadFramesCRCOUT.Size = New System.Drawing.Size(150, 18)
+        Me.BadFramesCRCOUT.TabIndex = 43
+        Me.BadFramesCRCOUT.Text = ""
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(471, 470)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(150, 18)
+        Me.Label4.TabIndex = 44
+        Me.Label4.Text = "Label4"
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(316, 514)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(150, 18)
+        Me.Label7.TabIndex = 45
+        Me.Label7.Text = "Label7"
         '
         'CellsOUT
         '
@@ -11512,43 +11293,221 @@ Partial Class MainForm
         Me.Label47.TabIndex = 67
         Me.Label47.Text = "Label47"
         '
-        'CommLabel
+        'TabData
         '
-        Me.CommLabel.Location = New System.Drawing.Point(4, 562)
-        Me.CommLabel.Name = "CommLabel"
-        Me.CommLabel.Size = New System.Drawing.Size(70, 18)
-        Me.CommLabel.TabIndex = 8
-        Me.CommLabel.Text = "Comm Port"
+        Me.TabData.Controls.Add(Me.DataGridView1)
+        Me.TabData.Controls.Add(Me.DataFilter)
+        Me.TabData.Location = New System.Drawing.Point(4, 22)
+        Me.TabData.Name = "TabData"
+        Me.TabData.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabData.Size = New System.Drawing.Size(784, 504)
+        Me.TabData.TabIndex = 9
+        Me.TabData.Text = "Data"
+        Me.TabData.UseVisualStyleBackColor = True
+        '
+        'DataGridView1
+        '
+        Me.DataGridView1.AllowUserToAddRows = False
+        Me.DataGridView1.AllowUserToDeleteRows = False
+        Me.DataGridView1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView1.AutoGenerateColumns = False
+        Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateTimeDataGridViewTextBoxColumn1, Me.SlaveNumDataGridViewTextBoxColumn, Me.CycleDataGridViewTextBoxColumn, Me.ModeDataGridViewTextBoxColumn, Me.SupplyVoltsDataGridViewTextBoxColumn, Me.LSupplyVoltsDataGridViewTextBoxColumn, Me.SupplyAmpsDataGridViewTextBoxColumn, Me.PWMDataGridViewTextBoxColumn, Me.SecTimerDataGridViewTextBoxColumn, Me.AvgCellVoltsDataGridViewTextBoxColumn, Me.MaxCellVoltsDataGridViewTextBoxColumn, Me.AvgIRDataGridViewTextBoxColumn, Me.FallBackVoltsDataGridViewTextBoxColumn, Me.CVStartedDataGridViewCheckBoxColumn, Me.SlowAmpsDataGridViewTextBoxColumn, Me.AvgAmpsDataGridViewTextBoxColumn, Me.FastAmpsDataGridViewTextBoxColumn, Me.SetAmpsDataGridViewTextBoxColumn, Me.AhrINDataGridViewTextBoxColumn, Me.AhrOUTDataGridViewTextBoxColumn, Me.PackVoltsDataGridViewTextBoxColumn, Me.AvgPackVoltsDataGridViewTextBoxColumn, Me.Fuel1DataGridViewTextBoxColumn, Me.SumErrorDataGridViewTextBoxColumn, Me.Cell1VoltsDataGridViewTextBoxColumn, Me.Cell2VoltsDataGridViewTextBoxColumn, Me.Cell3VoltsDataGridViewTextBoxColumn, Me.Cell4VoltsDataGridViewTextBoxColumn, Me.Cell5VoltsDataGridViewTextBoxColumn, Me.Cell6VoltsDataGridViewTextBoxColumn, Me.Cell7VoltsDataGridViewTextBoxColumn, Me.Cell8VoltsDataGridViewTextBoxColumn, Me.Cell9VoltsDataGridViewTextBoxColumn, Me.Cell10VoltsDataGridViewTextBoxColumn, Me.Cell11VoltsDataGridViewTextBoxColumn, Me.Cell12VoltsDataGridViewTextBoxColumn, Me.Cell13VoltsDataGridViewTextBoxColumn, Me.Cell14VoltsDataGridViewTextBoxColumn, Me.Cell15VoltsDataGridViewTextBoxColumn, Me.Cell16VoltsDataGridViewTextBoxColumn, Me.Cell1IRDataGridViewTextBoxColumn, Me.Cell2IRDataGridViewTextBoxColumn, Me.Cell3IRDataGridViewTextBoxColumn, Me.Cell4IRDataGridViewTextBoxColumn, Me.Cell5IRDataGridViewTextBoxColumn, Me.Cell6IRDataGridViewTextBoxColumn, Me.Cell7IRDataGridViewTextBoxColumn, Me.Cell8IRDataGridViewTextBoxColumn, Me.Cell9IRDataGridViewTextBoxColumn, Me.Cell10IRDataGridViewTextBoxColumn, Me.Cell11IRDataGridViewTextBoxColumn, Me.Cell12IRDataGridViewTextBoxColumn, Me.Cell13IRDataGridViewTextBoxColumn, Me.Cell14IRDataGridViewTextBoxColumn, Me.Cell15IRDataGridViewTextBoxColumn, Me.Cell16IRDataGridViewTextBoxColumn, Me.BP1PWMDataGridViewTextBoxColumn, Me.BP2PWMDataGridViewTextBoxColumn, Me.BP3PWMDataGridViewTextBoxColumn, Me.BP4PWMDataGridViewTextBoxColumn, Me.BP5PWMDataGridViewTextBoxColumn, Me.BP6PWMDataGridViewTextBoxColumn, Me.BP7PWMDataGridViewTextBoxColumn, Me.BP8PWMDataGridViewTextBoxColumn, Me.BP9PWMDataGridViewTextBoxColumn, Me.BP10PWMDataGridViewTextBoxColumn, Me.BP11PWMDataGridViewTextBoxColumn, Me.BP12PWMDataGridViewTextBoxColumn, Me.BP13PWMDataGridViewTextBoxColumn, Me.BP14PWMDataGridViewTextBoxColumn, Me.BP15PWMDataGridViewTextBoxColumn, Me.BP16PWMDataGridViewTextBoxColumn, Me.Debug1DataGridViewTextBoxColumn, Me.Debug2DataGridViewTextBoxColumn, Me.Debug3DataGridViewTextBoxColumn})
+        Me.DataGridView1.DataSource = Me.DataBindingSource
+        Me.DataGridView1.Location = New System.Drawing.Point(6, 6)
+        Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.Size = New System.Drawing.Size(772, 460)
+        Me.DataGridView1.TabIndex = 0
+        '
+        'DataFilter
+        '
+        Me.DataFilter.Location = New System.Drawing.Point(6, 472)
+        Me.DataFilter.Name = "DataFilter"
+        Me.DataFilter.Size = New System.Drawing.Size(150, 21)
+        Me.DataFilter.TabIndex = 1
+        '
+        'TabInfo
+        '
+        Me.TabInfo.Controls.Add(Me.DataGridView2)
+        Me.TabInfo.Location = New System.Drawing.Point(4, 22)
+        Me.TabInfo.Name = "TabInfo"
+        Me.TabInfo.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabInfo.Size = New System.Drawing.Size(784, 504)
+        Me.TabInfo.TabIndex = 10
+        Me.TabInfo.Text = "Info"
+        Me.TabInfo.UseVisualStyleBackColor = True
+        '
+        'DataGridView2
+        '
+        Me.DataGridView2.AllowUserToAddRows = False
+        Me.DataGridView2.AllowUserToDeleteRows = False
+        Me.DataGridView2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridView2.AutoGenerateColumns = False
+        Me.DataGridView2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.StartDateTimeDataGridViewTextBoxColumn, Me.SlaveNumDataGridViewTextBoxColumn1, Me.PresetLCDDataGridViewTextBoxColumn, Me.NotesDataGridViewTextBoxColumn, Me.SinglePackDataGridViewCheckBoxColumn, Me.UseNodesDataGridViewCheckBoxColumn, Me.UseFuelDataGridViewCheckBoxColumn, Me.GenerateFuelDataGridViewCheckBoxColumn, Me.ChemistryDataGridViewTextBoxColumn1, Me.RenrafenVoltsDataGridViewTextBoxColumn1, Me.DschVoltsDataGridViewTextBoxColumn1, Me.DschAhrDataGridViewTextBoxColumn, Me.RenrafenCDataGridViewTextBoxColumn, Me.DschCDataGridViewTextBoxColumn, Me.CellsDataGridViewTextBoxColumn, Me.PSLimitDataGridViewTextBoxColumn, Me.BananasConnectedDataGridViewCheckBoxColumn, Me.OptimizedFastChargeDataGridViewCheckBoxColumn, Me.CRC32DataGridViewTextBoxColumn1, Me.FirmwareDataGridViewTextBoxColumn2, Me.DataIntervalDataGridViewTextBoxColumn, Me.DataGridViewTextBoxColumn2, Me.ChargeAhrCyc1DataGridViewTextBoxColumn, Me.DischargeAhrCyc1DataGridViewTextBoxColumn, Me.AvgRenrafenVoltsCyc1DataGridViewTextBoxColumn, Me.AvgRenrafenAmpsCyc1DataGridViewTextBoxColumn, Me.ManualAmpsCyc1DataGridViewCheckBoxColumn, Me.AvgDschAmpsCyc1DataGridViewTextBoxColumn, Me.AvgDschVoltsCyc1DataGridViewTextBoxColumn, Me.AvgIRCyc1DataGridViewTextBoxColumn, Me.RenrafenCCyc1DataGridViewTextBoxColumn, Me.DschCCyc1DataGridViewTextBoxColumn, Me.ChargeAhrCyc2DataGridViewTextBoxColumn, Me.DischargeAhrCyc2DataGridViewTextBoxColumn, Me.AvgRenrafenVoltsCyc2DataGridViewTextBoxColumn, Me.AvgRenrafenAmpsCyc2DataGridViewTextBoxColumn, Me.ManualAmpsCyc2DataGridViewCheckBoxColumn, Me.AvgDschAmpsCyc2DataGridViewTextBoxColumn, Me.AvgDschVoltsCyc2DataGridViewTextBoxColumn, Me.AvgIRCyc2DataGridViewTextBoxColumn, Me.RenrafenCCyc2DataGridViewTextBoxColumn, Me.RenrafenMinCyc2DataGridViewTextBoxColumn, Me.DschCCyc2DataGridViewTextBoxColumn, Me.ChargeAhrCycLDataGridViewTextBoxColumn, Me.DischargeAhrCycLDataGridViewTextBoxColumn, Me.AvgRenrafenVoltsCycLDataGridViewTextBoxColumn, Me.AvgRenrafenAmpsCycLDataGridViewTextBoxColumn, Me.ManualAmpsCycLDataGridViewCheckBoxColumn, Me.AvgDschAmpsCycLDataGridViewTextBoxColumn, Me.AvgDschVoltsCycLDataGridViewTextBoxColumn, Me.AvgIRCycLDataGridViewTextBoxColumn, Me.RenrafenCCycLDataGridViewTextBoxColumn, Me.DschCCycLDataGridViewTextBoxColumn, Me.CycLastDataGridViewTextBoxColumn, Me.DischargeAhrCycMDataGridViewTextBoxColumn, Me.CycMaxDataGridViewTextBoxColumn, Me.CyclesDecreasedDataGridViewTextBoxColumn, Me.PercentRemainingDataGridViewTextBoxColumn, Me.AhrPerCycleDataGridViewTextBoxColumn, Me.DataGridViewTextBoxColumn3, Me.RowsCalculatedDataGridViewTextBoxColumn, Me.CalculatedErrorDataGridViewTextBoxColumn, Me.PersetVerDataGridViewTextBoxColumn, Me.LCD1DataGridViewTextBoxColumn1, Me.LCD2DataGridViewTextBoxColumn1, Me.RatedCapacityDataGridViewTextBoxColumn1, Me.CustomFuelDataGridViewCheckBoxColumn1, Me.PresetDataDataGridViewImageColumn1})
+        Me.DataGridView2.DataSource = Me.InfoBindingSource
+        Me.DataGridView2.Location = New System.Drawing.Point(6, 6)
+        Me.DataGridView2.Name = "DataGridView2"
+        Me.DataGridView2.Size = New System.Drawing.Size(772, 492)
+        Me.DataGridView2.TabIndex = 0
+        '
+        'TabErrorLog
+        '
+        Me.TabErrorLog.Controls.Add(Me.DataGridErrors)
+        Me.TabErrorLog.Controls.Add(Me.ErrorLogFilter)
+        Me.TabErrorLog.Controls.Add(Me.CountErrorBut)
+        Me.TabErrorLog.Controls.Add(Me.SaveErrorBut)
+        Me.TabErrorLog.Controls.Add(Me.DownloadErrorsBut)
+        Me.TabErrorLog.Location = New System.Drawing.Point(4, 22)
+        Me.TabErrorLog.Name = "TabErrorLog"
+        Me.TabErrorLog.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabErrorLog.Size = New System.Drawing.Size(784, 504)
+        Me.TabErrorLog.TabIndex = 11
+        Me.TabErrorLog.Text = "Error Log"
+        Me.TabErrorLog.UseVisualStyleBackColor = True
+        '
+        'DataGridErrors
+        '
+        Me.DataGridErrors.AllowUserToAddRows = False
+        Me.DataGridErrors.AllowUserToDeleteRows = False
+        Me.DataGridErrors.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridErrors.AutoGenerateColumns = False
+        Me.DataGridErrors.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridErrors.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateTimeDataGridViewTextBoxColumn2, Me.FirmwareDataGridViewTextBoxColumn, Me.ErrorTextDataGridViewTextBoxColumn, Me.CommentsDataGridViewTextBoxColumn, Me.ResolutionDataGridViewTextBoxColumn, Me.PossibleCauseDataGridViewTextBoxColumn, Me.SerialNumberDataGridViewTextBoxColumn, Me.UserNameDataGridViewTextBoxColumn1, Me.BrandNameDataGridViewTextBoxColumn1, Me.ChemDataGridViewTextBoxColumn, Me.RunningDataGridViewCheckBoxColumn, Me.HasGraphDataGridViewCheckBoxColumn, Me.IgnoreErrorDataGridViewCheckBoxColumn, Me.ModeDataGridViewTextBoxColumn1, Me.PresetNumDataGridViewTextBoxColumn, Me.ErrorNumDataGridViewTextBoxColumn, Me.IDNumDataGridViewTextBoxColumn, Me.ErrorCNTDataGridViewTextBoxColumn, Me.SaveCNTDataGridViewTextBoxColumn, Me.ContactInfoDataGridViewTextBoxColumn, Me.PresetDataGridViewTextBoxColumn, Me.LCDDataGridViewTextBoxColumn, Me.DeleteDataGridViewCheckBoxColumn1})
+        Me.DataGridErrors.DataSource = Me.ErrorLogBindingSource
+        Me.DataGridErrors.Location = New System.Drawing.Point(6, 6)
+        Me.DataGridErrors.Name = "DataGridErrors"
+        Me.DataGridErrors.Size = New System.Drawing.Size(772, 460)
+        Me.DataGridErrors.TabIndex = 0
+        '
+        'ErrorLogFilter
+        '
+        Me.ErrorLogFilter.FormattingEnabled = True
+        Me.ErrorLogFilter.Items.AddRange(New Object() {"Filter Error Log", "Last 7 Days", "Last 30 Days", "Latest Revision"})
+        Me.ErrorLogFilter.Location = New System.Drawing.Point(6, 472)
+        Me.ErrorLogFilter.Name = "ErrorLogFilter"
+        Me.ErrorLogFilter.Size = New System.Drawing.Size(150, 21)
+        Me.ErrorLogFilter.TabIndex = 1
+        Me.ErrorLogFilter.Text = "Filter Error Log"
+        '
+        'CountErrorBut
+        '
+        Me.CountErrorBut.Location = New System.Drawing.Point(162, 472)
+        Me.CountErrorBut.Name = "CountErrorBut"
+        Me.CountErrorBut.Size = New System.Drawing.Size(110, 23)
+        Me.CountErrorBut.TabIndex = 2
+        Me.CountErrorBut.Text = "Count Errors"
+        Me.CountErrorBut.UseVisualStyleBackColor = True
+        '
+        'SaveErrorBut
+        '
+        Me.SaveErrorBut.Location = New System.Drawing.Point(278, 472)
+        Me.SaveErrorBut.Name = "SaveErrorBut"
+        Me.SaveErrorBut.Size = New System.Drawing.Size(110, 23)
+        Me.SaveErrorBut.TabIndex = 3
+        Me.SaveErrorBut.Text = "Save Errors"
+        Me.SaveErrorBut.UseVisualStyleBackColor = True
+        '
+        'DownloadErrorsBut
+        '
+        Me.DownloadErrorsBut.Location = New System.Drawing.Point(394, 472)
+        Me.DownloadErrorsBut.Name = "DownloadErrorsBut"
+        Me.DownloadErrorsBut.Size = New System.Drawing.Size(110, 23)
+        Me.DownloadErrorsBut.TabIndex = 4
+        Me.DownloadErrorsBut.Text = "Download Errors"
+        Me.DownloadErrorsBut.UseVisualStyleBackColor = True
+        '
+        'TabPCErrorLog
+        '
+        Me.TabPCErrorLog.Controls.Add(Me.DataGridPCErrors)
+        Me.TabPCErrorLog.Controls.Add(Me.DownloadPCErrorsBut)
+        Me.TabPCErrorLog.Location = New System.Drawing.Point(4, 22)
+        Me.TabPCErrorLog.Name = "TabPCErrorLog"
+        Me.TabPCErrorLog.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPCErrorLog.Size = New System.Drawing.Size(784, 504)
+        Me.TabPCErrorLog.TabIndex = 12
+        Me.TabPCErrorLog.Text = "PC Error Log"
+        Me.TabPCErrorLog.UseVisualStyleBackColor = True
+        '
+        'DataGridPCErrors
+        '
+        Me.DataGridPCErrors.AllowUserToAddRows = False
+        Me.DataGridPCErrors.AllowUserToDeleteRows = False
+        Me.DataGridPCErrors.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DataGridPCErrors.AutoGenerateColumns = False
+        Me.DataGridPCErrors.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.DataGridPCErrors.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IDNumDataGridViewTextBoxColumn1, Me.DateTimeDataGridViewTextBoxColumn3, Me.IgnoreErrorDataGridViewCheckBoxColumn1, Me.FirmwareDataGridViewTextBoxColumn1, Me.PCVersionDataGridViewTextBoxColumn, Me.OSVersionDataGridViewTextBoxColumn, Me.CommentsDataGridViewTextBoxColumn1, Me.PossibleCauseDataGridViewTextBoxColumn1, Me.ResolutionDataGridViewTextBoxColumn1, Me.DeleteDataGridViewCheckBoxColumn2, Me.NoDataCNTDataGridViewTextBoxColumn, Me.ExceptionDataGridViewTextBoxColumn})
+        Me.DataGridPCErrors.DataSource = Me.PCErrorLogBindingSource
+        Me.DataGridPCErrors.Location = New System.Drawing.Point(6, 6)
+        Me.DataGridPCErrors.Name = "DataGridPCErrors"
+        Me.DataGridPCErrors.Size = New System.Drawing.Size(772, 460)
+        Me.DataGridPCErrors.TabIndex = 0
+        '
+        'DownloadPCErrorsBut
+        '
+        Me.DownloadPCErrorsBut.Location = New System.Drawing.Point(6, 472)
+        Me.DownloadPCErrorsBut.Name = "DownloadPCErrorsBut"
+        Me.DownloadPCErrorsBut.Size = New System.Drawing.Size(110, 23)
+        Me.DownloadPCErrorsBut.TabIndex = 1
+        Me.DownloadPCErrorsBut.Text = "Download PC Errors"
+        Me.DownloadPCErrorsBut.UseVisualStyleBackColor = True
         '
         'Status
         '
         Me.Status.Location = New System.Drawing.Point(296, 2)
         Me.Status.Name = "Status"
         Me.Status.Size = New System.Drawing.Size(200, 18)
-        Me.Status.TabIndex = 9
+        Me.Status.TabIndex = 1
         Me.Status.Text = "Status"
         '
-        'PrintOUT
+        'LogBox
         '
-        Me.PrintOUT.Location = New System.Drawing.Point(502, 2)
-        Me.PrintOUT.Name = "PrintOUT"
-        Me.PrintOUT.Size = New System.Drawing.Size(140, 18)
-        Me.PrintOUT.TabIndex = 10
-        Me.PrintOUT.Text = ""
+        Me.LogBox.Multiline = True
+        Me.LogBox.ReadOnly = True
+        Me.LogBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.LogBox.Location = New System.Drawing.Point(548, 42)
+        Me.LogBox.Name = "LogBox"
+        Me.LogBox.Size = New System.Drawing.Size(240, 300)
+        Me.LogBox.TabIndex = 2
+        Me.LogBox.Visible = False
+        '
+        'CommLabel
+        '
+        Me.CommLabel.Location = New System.Drawing.Point(4, 562)
+        Me.CommLabel.Name = "CommLabel"
+        Me.CommLabel.Size = New System.Drawing.Size(70, 18)
+        Me.CommLabel.TabIndex = 3
+        Me.CommLabel.Text = "Comm Port"
         '
         'CommList
         '
         Me.CommList.Location = New System.Drawing.Point(76, 558)
         Me.CommList.Name = "CommList"
         Me.CommList.Size = New System.Drawing.Size(90, 21)
-        Me.CommList.TabIndex = 11
+        Me.CommList.TabIndex = 4
+        '
+        'Port1OPEN
+        '
+        Me.Port1OPEN.Location = New System.Drawing.Point(172, 562)
+        Me.Port1OPEN.Name = "Port1OPEN"
+        Me.Port1OPEN.Size = New System.Drawing.Size(110, 18)
+        Me.Port1OPEN.TabIndex = 5
+        Me.Port1OPEN.Text = "Port1 OPEN"
+        '
+        'USBDriverLink
+        '
+        Me.USBDriverLink.Location = New System.Drawing.Point(4, 590)
+        Me.USBDriverLink.Name = "USBDriverLink"
+        Me.USBDriverLink.Size = New System.Drawing.Size(110, 18)
+        Me.USBDriverLink.TabIndex = 6
+        Me.USBDriverLink.Text = "USB Driver"
         '
         'UpdateBut
         '
         Me.UpdateBut.Location = New System.Drawing.Point(300, 556)
         Me.UpdateBut.Name = "UpdateBut"
         Me.UpdateBut.Size = New System.Drawing.Size(90, 26)
-        Me.UpdateBut.TabIndex = 12
+        Me.UpdateBut.TabIndex = 7
         Me.UpdateBut.Text = "UPDATE"
         Me.UpdateBut.UseVisualStyleBackColor = True
         '
@@ -11557,7 +11516,7 @@ Partial Class MainForm
         Me.CancelBut.Location = New System.Drawing.Point(400, 556)
         Me.CancelBut.Name = "CancelBut"
         Me.CancelBut.Size = New System.Drawing.Size(90, 26)
-        Me.CancelBut.TabIndex = 13
+        Me.CancelBut.TabIndex = 8
         Me.CancelBut.Text = "CANCEL"
         Me.CancelBut.UseVisualStyleBackColor = True
         '
@@ -11566,16 +11525,58 @@ Partial Class MainForm
         Me.PresetStatus.Location = New System.Drawing.Point(296, 590)
         Me.PresetStatus.Name = "PresetStatus"
         Me.PresetStatus.Size = New System.Drawing.Size(200, 18)
-        Me.PresetStatus.TabIndex = 14
+        Me.PresetStatus.TabIndex = 9
         Me.PresetStatus.Text = "Preset Status"
         '
-        'USBDriverLink
+        'GraphChangedOUT
         '
-        Me.USBDriverLink.Location = New System.Drawing.Point(4, 590)
-        Me.USBDriverLink.Name = "USBDriverLink"
-        Me.USBDriverLink.Size = New System.Drawing.Size(110, 18)
-        Me.USBDriverLink.TabIndex = 15
-        Me.USBDriverLink.Text = "USB Driver"
+        Me.GraphChangedOUT.Location = New System.Drawing.Point(630, 562)
+        Me.GraphChangedOUT.Name = "GraphChangedOUT"
+        Me.GraphChangedOUT.Size = New System.Drawing.Size(150, 18)
+        Me.GraphChangedOUT.TabIndex = 10
+        Me.GraphChangedOUT.Text = ""
+        '
+        'PresetsChangedOUT
+        '
+        Me.PresetsChangedOUT.Location = New System.Drawing.Point(630, 590)
+        Me.PresetsChangedOUT.Name = "PresetsChangedOUT"
+        Me.PresetsChangedOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PresetsChangedOUT.TabIndex = 11
+        Me.PresetsChangedOUT.Text = ""
+        '
+        'OEMPasswordOUT
+        '
+        Me.OEMPasswordOUT.Location = New System.Drawing.Point(520, 562)
+        Me.OEMPasswordOUT.Name = "OEMPasswordOUT"
+        Me.OEMPasswordOUT.Size = New System.Drawing.Size(100, 18)
+        Me.OEMPasswordOUT.TabIndex = 12
+        Me.OEMPasswordOUT.Text = ""
+        '
+        'ProductionReady
+        '
+        Me.ProductionReady.Location = New System.Drawing.Point(4, 2)
+        Me.ProductionReady.Name = "ProductionReady"
+        Me.ProductionReady.Size = New System.Drawing.Size(140, 18)
+        Me.ProductionReady.TabIndex = 13
+        Me.ProductionReady.Text = "Production Ready"
+        Me.ProductionReady.Visible = False
+        '
+        'ProductionReady2
+        '
+        Me.ProductionReady2.Location = New System.Drawing.Point(150, 2)
+        Me.ProductionReady2.Name = "ProductionReady2"
+        Me.ProductionReady2.Size = New System.Drawing.Size(140, 18)
+        Me.ProductionReady2.TabIndex = 14
+        Me.ProductionReady2.Text = "Production Ready2"
+        Me.ProductionReady2.Visible = False
+        '
+        'PrintOUT
+        '
+        Me.PrintOUT.Location = New System.Drawing.Point(502, 2)
+        Me.PrintOUT.Name = "PrintOUT"
+        Me.PrintOUT.Size = New System.Drawing.Size(140, 18)
+        Me.PrintOUT.TabIndex = 15
+        Me.PrintOUT.Text = ""
         '
         'BrandNameDataGridViewTextBoxColumn
         '
@@ -12950,22 +12951,22 @@ Partial Class MainForm
         'MainForm
         '
         Me.ClientSize = New System.Drawing.Size(792, 620)
-        Me.Controls.Add(Me.LogBox)
-        Me.Controls.Add(Me.ProductionReady)
-        Me.Controls.Add(Me.PresetsChangedOUT)
-        Me.Controls.Add(Me.GraphChangedOUT)
-        Me.Controls.Add(Me.OEMPasswordOUT)
-        Me.Controls.Add(Me.ProductionReady2)
-        Me.Controls.Add(Me.Port1OPEN)
         Me.Controls.Add(Me.ChargerTabs)
-        Me.Controls.Add(Me.CommLabel)
         Me.Controls.Add(Me.Status)
-        Me.Controls.Add(Me.PrintOUT)
+        Me.Controls.Add(Me.LogBox)
+        Me.Controls.Add(Me.CommLabel)
         Me.Controls.Add(Me.CommList)
+        Me.Controls.Add(Me.Port1OPEN)
+        Me.Controls.Add(Me.USBDriverLink)
         Me.Controls.Add(Me.UpdateBut)
         Me.Controls.Add(Me.CancelBut)
         Me.Controls.Add(Me.PresetStatus)
-        Me.Controls.Add(Me.USBDriverLink)
+        Me.Controls.Add(Me.GraphChangedOUT)
+        Me.Controls.Add(Me.PresetsChangedOUT)
+        Me.Controls.Add(Me.OEMPasswordOUT)
+        Me.Controls.Add(Me.ProductionReady)
+        Me.Controls.Add(Me.ProductionReady2)
+        Me.Controls.Add(Me.PrintOUT)
         Me.Menu = Me.MainMenu1
         Me.Name = "MainForm"
         Me.Text = "PL8v2"

@@ -287,7 +287,16 @@ Partial Public Class MainForm
             WriteLog("Write failed: " & ex.Message)
         End Try
 
-        WaitRXData(10)
+        ' WaitRXData ends at once where ReceivedBytesThreshold is not supported (Mono), so the
+        ' wait of up to 500 mS for the echo counts the bytes itself.
+        Waited = 0
+        Try
+            Do While SerialPort1.BytesToRead < Len(Request) And Waited < 10
+                Thread.Sleep(50)
+                Waited += 1S
+            Loop
+        Catch ex As Exception
+        End Try
 
         For Index = 0 To 10
             Reply(Index) = 0

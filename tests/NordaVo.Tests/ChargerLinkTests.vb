@@ -12,7 +12,7 @@ Imports NordaVo
 Public Class ChargerLine
     Implements IDisposable
 
-    Public ReadOnly Port As String = Path.Combine(Path.GetTempPath(), "nordavo-charger-tests")
+    Public ReadOnly Port As String = Path.Combine(Path.GetTempPath(), "nordavo-charger-tests-" & Process.GetCurrentProcess().Id)
     Private ReadOnly Script As String
     ' A good status frame saves its port as the program's last good port; the user's is put back.
     Private ReadOnly LastGoodPort As String = GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "")
