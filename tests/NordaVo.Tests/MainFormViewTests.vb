@@ -25,7 +25,8 @@ Public Class MainFormViewTests
             Dim Tabs As TabControl = CType(Member(F, "ChargerTabs"), TabControl)
             Assert.True(Tabs.Controls.ContainsKey("TabCell"))
             Assert.True(Tabs.Controls.ContainsKey("TabPresets"))
-            Assert.Equal("TabCell", Tabs.SelectedTab.Name)
+            ' Start-up loaded the example presets of Factory Defaults, so it shows them.
+            Assert.Equal("TabPresets", Tabs.SelectedTab.Name)
             Dim Menu As MainMenu = CType(Member(F, "MainMenu1"), MainMenu)
             Assert.Same(Menu, F.Menu)
             Assert.Equal("&File", Menu.MenuItems(0).Text)
