@@ -474,6 +474,15 @@ Partial Public Class MainForm
                 CoreDumpMessageShowing = False
             End If
 
+            ' The safety-code log that DoWork read opens as a new report.
+            If NewErrorRead Then
+                NewErrorRead = False
+                SubmitWin.NewError = True
+                SubmitWin.SlaveNum = 0
+                SubmitWin.UpdateAll()
+                SubmitWin.Show()
+            End If
+
         End If
 
         ' This runs even while a web operation is busy, and only once. The listed bits are cleared

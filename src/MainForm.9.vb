@@ -197,6 +197,7 @@ Partial Public Class MainForm
         If ReadErrorLog(0) Then
             ReadErrorLog(0) = False
             If ReadErrorLogs(0) Then
+                NewErrorRead = True
             End If
             GoTo ExitDoEvents
         End If
