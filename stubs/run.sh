@@ -15,7 +15,11 @@
 #
 # PATH defaults to /dev/ttyUSB0 (a name Mono's SerialPort.GetPortNames lists; needs root).
 # Stand-in options (see stubs/charger/Charger.vb): --cells N, --slaves N, --safety-code N,
-# --bad-crc N (the Nth status frame goes out once with a wrong CRC).
+# --bad-crc N (the Nth status frame goes out once with a wrong CRC), --presets FILE (a .PB8/.LB8
+# preset file as its starting presets). With the program, the stand-in starts with the shipped
+# example presets and options (src/Factory Defaults/Factory Default User Presets.PB8 and
+# Factory Default Options.8OP) unless --presets/--options is given; with --stand-in-only it keeps
+# its own plain ones.
 # The process that opens the port needs the shim: LD_PRELOAD=<repo>/stubs/build/ptyshim.so.
 set -e
 
@@ -40,6 +44,12 @@ while [ $# -gt 0 ]; do
     shift
 done
 STATE="$BUILD/line-$(basename "$PORT")"
+if [ "$MODE" = run ] && [[ " ${ARGS[*]} " != *" --presets "* ]]; then
+    ARGS+=(--presets "$ROOT/src/Factory Defaults/Factory Default User Presets.PB8")
+fi
+if [ "$MODE" = run ] && [[ " ${ARGS[*]} " != *" --options "* ]]; then
+    ARGS+=(--options "$ROOT/src/Factory Defaults/Factory Default Options.8OP")
+fi
 
 stop_line() {
     local name

@@ -5,12 +5,15 @@
 ' (Device.vb) and from what was sent. Bytes that are no command (the speed probe, the firmware
 ' update) are echoed, with "P" after every 2048 bytes of firmware, until a pause ends the run.
 '
-'   mono Charger.exe <pty path> [--cells N] [--slaves N] [--safety-code N] [--bad-crc N]
+'   mono Charger.exe <pty path> [--cells N] [--slaves N] [--safety-code N] [--bad-crc N] [--presets FILE] [--options FILE]
 '
 '   --cells N        cells on the master and on every expansion charger (1 to 8, default 4)
 '   --slaves N       expansion chargers 1 to N on the link (default 0)
 '   --safety-code N  starts with safety code N shown and in the log
 '   --bad-crc N      sends the Nth status frame once with a wrong CRC
+'   --presets FILE   starts with the presets of a program's preset file (.PB8 from preset 1,
+'                    .LB8 from preset 26) in place of the plain ones it holds otherwise
+'   --options FILE   starts with the options words of a program's options file (.8OP)
 '
 ' One line per command goes to standard output.
 Imports System.IO
@@ -35,13 +38,15 @@ Module Charger
         Dim Cells As Integer = 4
         Dim Slaves As Integer = 0
         Dim SafetyCode As Integer = 0
+        Dim PresetFile As String = ""
+        Dim OptionFile As String = ""
         Dim Buffer(8191) As Byte
         Dim Count As Integer
         Dim LastData As Long
         Dim Clock As Stopwatch = Stopwatch.StartNew()
 
         If Args.Length < 1 Then
-            Console.Error.WriteLine("usage: mono Charger.exe <pty path> [--cells N] [--slaves N] [--safety-code N] [--bad-crc N]")
+            Console.Error.WriteLine("usage: mono Charger.exe <pty path> [--cells N] [--slaves N] [--safety-code N] [--bad-crc N] [--presets FILE] [--options FILE]")
             Environment.Exit(2)
         End If
         For I = 1 To Args.Length - 2 Step 2
@@ -50,12 +55,17 @@ Module Charger
                 Case "--slaves" : Slaves = Math.Max(0, Math.Min(15, CInt(Args(I + 1))))
                 Case "--safety-code" : SafetyCode = CInt(Args(I + 1))
                 Case "--bad-crc" : BadCrcFrame = CInt(Args(I + 1))
+                Case "--presets" : PresetFile = Args(I + 1)
+                Case "--options" : OptionFile = Args(I + 1)
             End Select
         Next
         Device.Setup(Cells, Slaves, SafetyCode)
+        If PresetFile <> "" Then Device.LoadPresets(PresetFile)
+        If OptionFile <> "" Then Device.LoadOptions(OptionFile)
 
         ' The script has set the line raw (stty); a buffer of 1 makes every read and write direct.
         Line = New FileStream(Args(0), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+        If PresetFile <> "" Then Console.WriteLine("presets from " & PresetFile)
         Console.WriteLine("charger stand-in on " & Args(0))
 
         Do

@@ -52,6 +52,43 @@ Module Device
         End If
     End Sub
 
+    ' The words of a program's preset file (FileSavePresetToFile writes it, LoadPresetToTemp reads
+    ' it): each "DW" line holds one word as 16 binary digits, the highest bit first, in memory
+    ' order from the file's first preset (1 for .PB8 user presets, 26 for .LB8 library presets);
+    ' a line with "//" in column 1 is a comment. The segment check words are computed again.
+    Public Sub LoadPresets(ByVal FileName As String)
+        Dim Line As String
+        Dim Word As Integer = PStart(1)
+        If FileName.ToUpper().EndsWith(".LB8") Then Word = PStart(26)
+        For Each Line In IO.File.ReadAllLines(FileName)
+            If Line.StartsWith("//") Then Continue For
+            Line = Line.TrimStart()
+            If Line.StartsWith("DW") Then
+                Line = Line.Substring(2).TrimStart()
+                If Line.Length >= 16 And Word < Presets.Length Then
+                    Presets(Word) = Convert.ToInt32(Line.Substring(0, 16), 2)
+                    Word += 1
+                End If
+            End If
+        Next
+        SegmentChecks()
+    End Sub
+
+    ' The words of a program's options file (FileSaveOptionsToFile writes it, LoadFileToOptions
+    ' reads it): each "DW" line holds one EEPROM word in decimal, then "//" and its number (64 to
+    ' 95, 95 being the checksum).
+    Public Sub LoadOptions(ByVal FileName As String)
+        Dim Line As String
+        Dim Parts() As String
+        For Each Line In IO.File.ReadAllLines(FileName)
+            Line = Line.Trim()
+            If Line.StartsWith("DW") And Line.Contains("//") Then
+                Parts = Line.Substring(2).Split(New String() {"//"}, StringSplitOptions.None)
+                Options(CInt(Parts(1))) = CInt(Parts(0))
+            End If
+        Next
+    End Sub
+
     ' The program's PStart: the first word of preset P (1 to 75).
     Public Function PStart(ByVal P As Integer) As Integer
         Return (P - 1) * 51 + (P - 1) \ 5

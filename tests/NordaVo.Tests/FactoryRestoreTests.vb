@@ -5,8 +5,8 @@ Imports NordaVo
 ''' <summary>
 ''' The shipped data files (src/Factory Defaults, copied next to the program) read at start-up and
 ''' written to the charger stand-in by the program's own Factory Restore and Update Library code.
-''' The stand-in starts with 25 user presets of 1 A; the shipped presets are empty, so a restore
-''' visibly changes what the stand-in holds.
+''' The stand-in starts with 25 plain user presets of 1 A; the shipped ones are three example presets
+''' and empty slots, so a restore visibly changes what the stand-in holds.
 ''' </summary>
 <Collection("MainForm")>
 Public Class FactoryRestoreTests
