@@ -289,7 +289,7 @@ Public Class Channel
         If Complete Then Flags = Flags Or (1 << 8)
         Put(P, 44, Flags)
         If Mode = 8 Then Put(P, 46, 1 << 1)                      ' discharge enabled
-        Put(P, 74, CInt(4.2 / 4.55 * 4095 * 16))                 ' highest allowed cell volts
+        Put(P, 74, CInt(CellMv.Max() / 4550 * 4095 * 16))        ' highest cell volts
         Flags = 1 << 5                                           ' preset good
         If Master And LogLength > 0 Then Flags = Flags Or (1 << 15)   ' safety codes logged
         Put(P, 76, Flags)
