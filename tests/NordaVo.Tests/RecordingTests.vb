@@ -25,6 +25,8 @@ Public Class RecordingTests
     Public Sub RecordSaveAndOpenGiveTheSameRows()
         Dim F As New MainForm()
         Dim FName As String = Path.Combine(Path.GetTempPath(), "RecordingTest.CP8")
+        ' Opening a graph remembers it as the user's last graph file; the user's is put back.
+        Dim LastFile As String = GetSetting(MainForm.RegTitle, "config", "Data File2", "")
         Try
             Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
             DS.Clear()
@@ -58,6 +60,7 @@ Public Class RecordingTests
             Assert.Equal(1, DS.Info.Rows.Count)
             Assert.Equal(102, DS.Info(0).PresetData.Length)
         Finally
+            SaveSetting(MainForm.RegTitle, "config", "Data File2", LastFile)
             F.Dispose()
         End Try
     End Sub
