@@ -179,6 +179,7 @@ Partial Public Class MainForm
         WebBusy = True
         ' A missing local file returns False without contacting the server.
         Dim Cancel As Boolean = Not File.Exists(LFN)
+        Dim FtpStream As Stream = Nothing
         If Not Cancel Then
             Dim FtpRequest As FtpWebRequest = DirectCast(WebRequest.Create(RFN), FtpWebRequest)
             FtpRequest.Credentials = New NetworkCredential(WebSubmitWin.WebUsername, WebSubmitWin.WebPassword)
@@ -188,7 +189,15 @@ Partial Public Class MainForm
             FtpRequest.Method = WebRequestMethods.Ftp.UploadFile
 
             'Create Stream for File
-            Dim FtpStream As Stream = FtpRequest.GetRequestStream()
+            ' The login happens here, so a refused login (a wrong password) fails the upload as a
+            ' failed write does.
+            Try
+                FtpStream = FtpRequest.GetRequestStream()
+            Catch ex As Exception
+                Cancel = True
+            End Try
+        End If
+        If Not Cancel Then
             Dim FtpFileStream As New FileStream(LFN, FileMode.Open, FileAccess.Read)
 
             Dim FileInBytes As Byte() = New Byte(2047) {}

@@ -123,6 +123,8 @@ Partial Public Class MainForm
     ''' Random record ID of 1 to 999,999,999, so it fits the nine-digit file names.
     ''' </summary>
     Public Function RandomIDNum() As Long
+        ' Seeded from the clock here, since the graph code seeds Rnd with a fixed value.
+        Randomize()
         Return CLng(Int(Rnd() * 999999999.0#)) + 1
     End Function
 #End Region
