@@ -38,6 +38,10 @@ Partial Public Class Graphs
     End Sub
 
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
     End Sub
 
 End Class
