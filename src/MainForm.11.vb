@@ -272,6 +272,11 @@ Partial Public Class MainForm
     End Function
     Public Sub WriteLogBox(ByVal Tstr As String)
         Try
+            ' Called from another thread (DoWork), the write is passed to the window's own thread.
+            If LogBox.InvokeRequired Then
+                LogBox.BeginInvoke(New Action(Of String)(AddressOf WriteLogBox), Tstr)
+                Exit Sub
+            End If
             ' Messages are dropped while the log box is hidden.
             If LogBox.Visible Then
                 LogBox.Text = LogBox.Text & vbNewLine & Tstr

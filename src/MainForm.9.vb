@@ -137,6 +137,15 @@ Partial Public Class MainForm
             GoTo ExitDoEvents
         End If
 
+        ' One pending Technical tab command per call, in button order.
+        For w = 0 To 10
+            If TechNext(w) Then
+                TechNext(w) = False
+                SetTechnical(w)
+                GoTo ExitDoEvents
+            End If
+        Next
+
         ' Each of these load branches can block for up to about 3 seconds, because every failed
         ' try sleeps 1 second.
         If NoDataCNT < NoDataMAX And Not PresetsLoaded And Not PresetCRCErrorsFound And Not SegmentCRCErrorsFound Then

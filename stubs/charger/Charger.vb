@@ -23,7 +23,7 @@ Module Charger
     ' The commands, matched at the start of the unused input: "#" is a channel byte (0 to 15),
     ' "?" any byte. The first pattern that matches, or could still match, wins.
     Private ReadOnly Commands() As String = {"RamD?", "RamE?", "HamD?", "HamE?", "Ram#", "Ham#",
-        "Prst", "PrsI", "ErsP", "ErsC", "WrtP", "wrtP", "WrtC", "wrtC", "SelP?", "Se??"}
+        "Prst", "PrsI", "ErsP", "ErsC", "WrtP", "wrtP", "WrtC", "wrtC", "SelP?", "Se??", "Man?#????"}
     ' A gap this long (ms) ends an echoed run and drops an unfinished command.
     Private Const Pause As Integer = 50
 
@@ -201,7 +201,14 @@ Module Charger
                 Add16(Out, Crc16(Command, 4, 1, &H1114))
                 Log("SelP: preset " & (Ch + 1) & " selected")
             Case Else
-                If Tag.StartsWith("Se") Then
+                If Tag.StartsWith("Man") Then
+                    ' A Technical tab command: a letter, the channel and two words.
+                    Ch = Command(4)
+                    Channels(Ch).Manual(Tag(3), Command(5) * 256 + Command(6), Command(7) * 256 + Command(8))
+                    Out.AddRange(Command)
+                    Add16(Out, Crc16(Command, 4, 5, 1500))
+                    Log(Tag & " " & Ch & ": " & (Command(5) * 256 + Command(6)) & " " & (Command(7) * 256 + Command(8)) & ", mode " & Channels(Ch).Mode)
+                ElseIf Tag.StartsWith("Se") Then
                     ' A button reaches every charger on the link.
                     For I = 0 To 15
                         If I = 0 Or (SlaveMask And (1 << I)) <> 0 Then Channels(I).Button(Tag(3))

@@ -163,13 +163,18 @@ Module Device
 End Module
 
 ' One charger on the link. Mode codes as the program shows them (MainForm.13.vb): 0 waiting,
-' 6 charging, 8 discharging, 9 monitoring, 99 safety code.
+' 6 charging, 8 discharging, 9 monitoring, 30 slave mode, 99 safety code.
 Public Class Channel
     Public Mode, StartMode, ErrorCode, CycleCount As Integer
     Public CellMv() As Double
     Public Amps, SetAmps As Double
     Public MahIn, MahOut, Seconds As Double
     Public Complete, GenerateFuel As Boolean
+    ' Set by the Technical tab's commands: a manual PWM (-1: none, the PWM follows the amps), the
+    ' discharge PWM, the balance-port PWMs and the flags word #2.
+    Public Pwm As Integer = -1
+    Public DschPwm, Flags2 As Integer
+    Public BpPwm(7) As Integer
     ' Modes still to run after the present one (a cycle discharges, then charges).
     Private NextModes As New List(Of Integer)
     Private LastTick As Long = Clock.ElapsedMilliseconds
@@ -205,6 +210,45 @@ Public Class Channel
             Case "F"c
                 Start(0, 6)
                 GenerateFuel = True
+        End Select
+    End Sub
+
+    ' The Technical tab's commands (Man + this letter): balance-port PWMs by pairs (1, 3, 5, 7),
+    ' manual PWM, discharge PWM, cell count, flags; End and Reset go back to waiting, Reset also
+    ' clears a safety code and the run's counts; Slave Mode is mode 30.
+    Public Sub Manual(ByVal Key As Char, ByVal Word1 As Integer, ByVal Word2 As Integer)
+        Dim I As Integer
+        Select Case Key
+            Case "1"c, "3"c, "5"c, "7"c
+                I = AscW(Key) - AscW("1"c)
+                BpPwm(I) = Word1 And &HFF
+                BpPwm(I + 1) = Word2 And &HFF
+            Case "P"c : Pwm = Word1
+            Case "D"c : DschPwm = Word1
+            Case "F"c : Flags2 = Word1
+            Case "C"c
+                I = CellMv.Length
+                ReDim Preserve CellMv(Math.Max(1, Math.Min(8, Word1)) - 1)
+                For I = I To CellMv.Length - 1
+                    CellMv(I) = 3700
+                Next
+            Case "S"c : Mode = 30
+            Case "E"c, "R"c
+                Pwm = -1
+                DschPwm = 0
+                Flags2 = 0
+                Array.Clear(BpPwm, 0, 8)
+                Mode = 0
+                Amps = 0
+                If Key = "R"c Then
+                    ErrorCode = 0
+                    StartMode = 0
+                    MahIn = 0
+                    MahOut = 0
+                    Seconds = 0
+                    CycleCount = 0
+                    Complete = False
+                End If
         End Select
     End Sub
 
@@ -268,7 +312,7 @@ Public Class Channel
         For I = 0 To Math.Min(7, CellMv.Length - 1)
             Put(P, 2 + 2 * I, CInt(CellMv(I) / 4550 * 65536))    ' x BADCMult (4.55 V) / 65536
         Next
-        Put(P, 18, CInt(Math.Abs(Amps) * 100))                   ' PWM
+        Put(P, 18, If(Pwm >= 0, Pwm, CInt(Math.Abs(Amps) * 100)))  ' PWM
         If Mode = 6 Then Put(P, 20, CInt(SetAmps * 600))          ' CSET, 600 per A
         Put(P, 22, 1200 * 16)                                    ' supply 12.00 V (x HADC / 4095 / 16)
         Put(P, 24, 1200)                                         ' supply volts x 100
@@ -288,7 +332,7 @@ Public Class Channel
         If GenerateFuel Then Flags = Flags Or (1 << 5)
         If Complete Then Flags = Flags Or (1 << 8)
         Put(P, 44, Flags)
-        If Mode = 8 Then Put(P, 46, 1 << 1)                      ' discharge enabled
+        Put(P, 46, Flags2 Or If(Mode = 8, 1 << 1, 0))            ' flags #2, bit 1 discharge enabled
         Put(P, 74, CInt(CellMv.Max() / 4550 * 4095 * 16))        ' highest cell volts
         Flags = 1 << 5                                           ' preset good
         If Master And LogLength > 0 Then Flags = Flags Or (1 << 15)   ' safety codes logged
@@ -297,9 +341,13 @@ Public Class Channel
         Put(P, 82, CInt(PackV * 1600))                           ' battery + average volts
         Put32(P, 84, CLng(MahOut * 2160))                         ' Ah out
         If Mode = 8 Then Put(P, 92, CInt(SetAmps * 600))          ' DSET
+        Put(P, 94, DschPwm)
         Put(P, 104, 1200)                                        ' supply at start
         Put(P, 116, CInt(Amps * 600))                            ' slow average amps
         If Master Then Put(P, 120, SlaveMask)
+        For I = 0 To 7
+            P(124 + I) = BpPwm(I)                                ' balance-port PWMs
+        Next
         P(132) = CellMv.Length
         P(133) = Mode
         P(134) = ErrorCode

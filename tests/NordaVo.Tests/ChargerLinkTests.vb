@@ -76,11 +76,11 @@ Public Class ChargerLinkTests
         Me.Line = Line
     End Sub
 
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+    Friend Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
         Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
     End Function
 
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
+    Friend Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
         Dim Field As FieldInfo = GetType(MainForm).GetField(Name, Flags)
         If Field IsNot Nothing Then Return Field.GetValue(F)
         Return GetType(MainForm).GetProperty(Name, Flags).GetValue(F, Nothing)
@@ -98,7 +98,7 @@ Public Class ChargerLinkTests
         Return F
     End Function
 
-    Private Shared Sub Disconnect(ByVal F As MainForm)
+    Friend Shared Sub Disconnect(ByVal F As MainForm)
         ' An empty port name only closes the port.
         Run(F, "openport", "")
         F.Dispose()
@@ -108,7 +108,7 @@ Public Class ChargerLinkTests
     ''' One status poll by DoWork, decoded by ConvertData as the next Timer1 tick does. With
     ''' NoDataCNT at NoDataMAX, DoWork loads no presets or options and polls.
     ''' </summary>
-    Private Shared Sub Poll(ByVal F As MainForm)
+    Friend Shared Sub Poll(ByVal F As MainForm)
         F.NoDataCNT = F.NoDataMAX
         Run(F, "DoWork")
         Assert.Equal(CShort(0), F.SlaveRecievedNum)
