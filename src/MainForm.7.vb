@@ -429,6 +429,8 @@ Partial Public Class MainForm
 
         If (GetSetting(RegTitle, "config", "Show LogBox", "False") = "True") Then
             LogBox.Show()
+            ' Above the tabs, as the Show LogBox button puts it.
+            LogBox.BringToFront()
         End If
 
         ' These options are set only when the entry reads exactly "True". Otherwise they keep
