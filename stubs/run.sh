@@ -3,7 +3,8 @@
 # device. Builds the serial-line shim (stubs/ptyshim.c, gcc) and the stand-in (dotnet build) into
 # stubs/build/, makes a pseudo-terminal pair with socat (one end linked at the port the program
 # lists, the other opened by the stand-in), starts the FTP stand-in if stubs/ftp/start.sh exists,
-# then starts the program (mono, shim preloaded, the reader stand-in stubs/reader first on the
+# the printer stand-in if its packages are there (Debian's cups-daemon with a cups-pdf queue, PDF, as
+# the default printer; printer-driver-cups-pdf), then starts the program (mono, shim preloaded, the reader stand-in stubs/reader first on the
 # PATH, working folder = its build output) and stops
 # everything it started when the program ends.
 #
@@ -105,9 +106,11 @@ if [ "$MODE" = line ]; then
 fi
 
 FTP_STARTED=
+CUPS_PID=
 cleanup() {
     stop_line
     if [ -n "$FTP_STARTED" ] && [ -f "$HERE/ftp/stop.sh" ]; then bash "$HERE/ftp/stop.sh" || true; fi
+    if [ -n "$CUPS_PID" ]; then kill "$CUPS_PID" 2>/dev/null || true; fi
 }
 trap cleanup EXIT
 trap 'exit 130' INT TERM
@@ -115,6 +118,18 @@ trap 'exit 130' INT TERM
 # The FTP stand-in is stopped afterwards only if this script started it.
 if [ -f "$HERE/ftp/start.sh" ] && ! (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then
     bash "$HERE/ftp/start.sh" && FTP_STARTED=1
+fi
+
+# The printer stand-in, stopped afterwards only if this script started cupsd.
+PPD=/usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+if [ -x /usr/sbin/cupsd ] && [ -f "$PPD" ]; then
+    if ! lpstat -r 2>/dev/null | grep -q "scheduler is running"; then
+        /usr/sbin/cupsd -f < /dev/null > /dev/null 2>&1 &
+        CUPS_PID=$!
+        for _ in $(seq 1 50); do lpstat -r 2>/dev/null | grep -q "scheduler is running" && break; sleep 0.1; done
+    fi
+    lpstat -p PDF > /dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P "$PPD"
+    lpoptions -d PDF > /dev/null
 fi
 
 dotnet build "$ROOT/src/NordaVo.vbproj" -nologo -v q

@@ -46,9 +46,13 @@ Module Device
         If SafetyCode > 0 Then
             Channels(0).Mode = 99
             Channels(0).ErrorCode = SafetyCode
-            SafetyLog(0) = SafetyCode
-            SafetyLog(1) = PresetIndex + 1
-            LogLength = 2
+            ' The log holds the status frame of that moment, each word low byte first (the
+            ' program's ReadErrorLogs swaps them back; the core dump view reads it as a frame).
+            Dim Frame() As Byte = Channels(0).Status(True)
+            For P = 0 To 146
+                SafetyLog(P Xor 1) = Frame(P)
+            Next
+            LogLength = 148
         End If
     End Sub
 
@@ -170,12 +174,13 @@ Public Class Channel
     Public Amps, SetAmps As Double
     Public MahIn, MahOut, Seconds As Double
     Public Complete, GenerateFuel As Boolean
-    ' Modes still to run after the present one (a cycle discharges, then charges).
+    ' Cell mV per amp-second, and the mV per amp the shown cell volts carry above the resting ones.
+    Private Pace, Rise As Double
+    ' Modes still to run after the present one (a cycle discharges, then charges; a generate-fuel
+    ' run charges first).
     Private NextModes As New List(Of Integer)
     Private LastTick As Long = Clock.ElapsedMilliseconds
     Private Shared Clock As Stopwatch = Stopwatch.StartNew()
-    ' Cell mV per amp-second, so that a 1 A charge visibly moves the volts.
-    Private Const MvPerAs As Double = 2
 
     Public Sub New(ByVal Cells As Integer)
         Dim I As Integer
@@ -203,8 +208,15 @@ Public Class Channel
             Case "M"c : Start(2, 9)
             Case "Y"c : Start(3, 8, 6)
             Case "F"c
-                Start(0, 6)
+                ' Generate fuel: a charge at half the set current (cycle 1), a discharge of what it
+                ' put in, a charge at the set current (cycle 2). The pack takes 6 mV/s at the set
+                ' current and shows 80 mV of resistance rise there, so each charge lasts about 2 minutes.
+                Start(0, 6, 8, 6)
                 GenerateFuel = True
+                CycleCount = 1
+                Pace = 6 / SetAmps
+                Rise = 80 / SetAmps
+                SetAmps /= 2
         End Select
     End Sub
 
@@ -220,6 +232,9 @@ Public Class Channel
         CycleCount = 0
         Complete = False
         GenerateFuel = False
+        ' Cell mV per amp-second, so that a 1 A charge visibly moves the volts.
+        Pace = 2
+        Rise = 0
         LastTick = Clock.ElapsedMilliseconds
     End Sub
 
@@ -239,11 +254,11 @@ Public Class Channel
             MahIn += Amps * Dt / 3.6
         ElseIf Mode = 8 Then
             Amps = -SetAmps
-            If CellMv.Min() < 3300 Then NextMode()
+            If CellMv.Min() < 3300 Or (GenerateFuel And MahOut >= MahIn) Then NextMode()
             MahOut += SetAmps * Dt / 3.6
         End If
         For I = 0 To CellMv.Length - 1
-            CellMv(I) = Math.Min(4200, CellMv(I) + Amps * Dt * MvPerAs * (1 + I / 50))
+            CellMv(I) = Math.Min(4200, CellMv(I) + Amps * Dt * Pace * (1 + I / 50))
         Next
     End Sub
 
@@ -251,7 +266,12 @@ Public Class Channel
         If NextModes.Count > 0 Then
             Mode = NextModes(0)
             NextModes.RemoveAt(0)
-            CycleCount += 1
+            SetAmps = PresetAmps()
+            ' A charge starts a new cycle, its Ah in counted from 0.
+            If Mode = 6 Then
+                CycleCount += 1
+                MahIn = 0
+            End If
         Else
             Complete = True
         End If
@@ -262,11 +282,12 @@ Public Class Channel
     Public Function Status(ByVal Master As Boolean) As Byte()
         Dim P(146) As Byte
         Dim I, Flags As Integer
-        Dim PackV As Double = CellMv.Sum() / 1000
+        Dim Ir As Double = Amps * Rise
+        Dim PackV As Double = (CellMv.Sum() + Ir * CellMv.Length) / 1000
         Dim Secs As Integer = CInt(Math.Floor(Seconds))
         Put(P, 0, Version)
         For I = 0 To Math.Min(7, CellMv.Length - 1)
-            Put(P, 2 + 2 * I, CInt(CellMv(I) / 4550 * 65536))    ' x BADCMult (4.55 V) / 65536
+            Put(P, 2 + 2 * I, CInt((CellMv(I) + Ir) / 4550 * 65536))    ' x BADCMult (4.55 V) / 65536
         Next
         Put(P, 18, CInt(Math.Abs(Amps) * 100))                   ' PWM
         If Mode = 6 Then Put(P, 20, CInt(SetAmps * 600))          ' CSET, 600 per A
@@ -289,8 +310,9 @@ Public Class Channel
         If Complete Then Flags = Flags Or (1 << 8)
         Put(P, 44, Flags)
         If Mode = 8 Then Put(P, 46, 1 << 1)                      ' discharge enabled
-        Put(P, 74, CInt(CellMv.Max() / 4550 * 4095 * 16))        ' highest cell volts
+        Put(P, 74, CInt((CellMv.Max() + Ir) / 4550 * 4095 * 16)) ' highest cell volts
         Flags = 1 << 5                                           ' preset good
+        If Mode = 6 And CellMv.Max() > 4150 Then Flags = Flags Or (1 << 4)  ' CV stage
         If Master And LogLength > 0 Then Flags = Flags Or (1 << 15)   ' safety codes logged
         Put(P, 76, Flags)
         Put(P, 80, CInt(Math.Abs(PackV * Amps) / 12 * 150))      ' supply amps x 150

@@ -1,0 +1,83 @@
+Imports System.IO
+Imports System.Reflection
+Imports NordaVo
+
+''' <summary>
+''' The fuel table made from a generate-fuel graph (GenerateFuelTable, MainForm.55.vb): the graph is
+''' recorded by the program's own OutputLine and AttachChargeInfo from the values ConvertData sets.
+''' </summary>
+<Collection("MainForm")>
+Public Class FuelTableTests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
+    End Function
+
+    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
+        Dim P As PropertyInfo = GetType(MainForm).GetProperty(Name, Flags)
+        If P IsNot Nothing Then Return P.GetValue(F, Nothing)
+        Return GetType(MainForm).GetField(Name, Flags).GetValue(F)
+    End Function
+
+    ' One charge of N samples: the volts rise with the Ah in, the last 10 samples in the CV stage.
+    Private Shared Sub RecordCharge(ByVal F As MainForm, ByVal Cycle As Short, ByVal Amps As Single, ByVal Volts As Single, ByVal N As Integer)
+        Dim I As Integer
+        F.Mode(0) = 6
+        F.CycleCNT(0) = Cycle
+        F.SetAmps(0) = Amps
+        For I = 1 To N
+            F.AvgCellVolts(0) = Volts + 0.5F * I / N
+            F.AHSUMIN(0) = I * 2160.0F
+            F.CVStarted(0) = I > N - 10
+            Run(F, "OutputLine")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AGenerateFuelGraphFillsTheFuelTable()
+        Dim F As New MainForm()
+        ' A failed analysis says why in a message box (under Mono a form); it is closed and counted.
+        Dim Boxes As Integer
+        Dim Closer As New Timer With {.Interval = 200}
+        AddHandler Closer.Tick, Sub()
+                                    For Each W As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        If W.GetType().Name.Contains("MessageBox") Then Boxes += 1 : W.Close()
+                                    Next
+                                End Sub
+        Closer.Start()
+        Try
+            F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
+            F.Show()
+            Application.DoEvents()
+            CType(Member(F, "Timer1"), Timer).Enabled = False
+            Assert.True(F.StartWithPresets())
+            MainForm.Preset(0) = 1
+            Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
+            DS.Clear()
+            F.GenerateFuel(0) = True
+            ' Cycle 1 charges at half the current of cycle 2, whose volts are 40 mV higher.
+            RecordCharge(F, 1, 0.5F, 3.7F, 70)
+            Run(F, "AttachChargeInfo")
+            F.Mode(0) = 8
+            Run(F, "OutputLine")
+            RecordCharge(F, 2, 1.0F, 3.74F, 70)
+
+            Run(F, "GenerateFuelTable")
+            Assert.Equal(0, Boxes)
+
+            ' Cycle 2's pre-CV samples less the 40 mV offset (0% at most 3.3 V): at 50%, its 31st of
+            ' 60; at 100%, the preset's charge volts.
+            Assert.Equal(40.0F, F.LoadRenrafenOffsetVal(1))
+            Assert.Equal(3.3F, F.LoadFuelTableVal(1, 0), 2)
+            Assert.Equal(3.7F + 0.5F * 31 / 70, F.LoadFuelTableVal(1, 50), 2)
+            Assert.Equal(F.LoadChargeVoltsVal(1), F.LoadFuelTableVal(1, 100), 2)
+            Assert.Equal(1, F.LoadCustomFuelVal(1))
+        Finally
+            Closer.Stop()
+            F.Dispose()
+        End Try
+    End Sub
+
+End Class
