@@ -3,9 +3,9 @@
 # device. Builds the serial-line shim (stubs/ptyshim.c, gcc) and the stand-in (dotnet build) into
 # stubs/build/, makes a pseudo-terminal pair with socat (one end linked at the port the program
 # lists, the other opened by the stand-in), starts the FTP stand-in if stubs/ftp/start.sh exists,
-# the printer stand-in if its packages are there (Debian's cups-daemon with a cups-pdf queue, PDF, as
-# the default printer; printer-driver-cups-pdf), then starts the program (mono, shim preloaded, the reader stand-in stubs/reader first on the
-# PATH, working folder = its build output) and stops
+# the printer stand-in if its packages are there (Debian's cups-daemon with a cups-pdf queue, PDF,
+# as the default printer; printer-driver-cups-pdf), then starts the program (mono, shim preloaded,
+# the reader stand-in stubs/reader first on the PATH, working folder = its build output) and stops
 # everything it started when the program ends.
 #
 #   stubs/run.sh [--port PATH] [stand-in options]    the program with the stand-in

@@ -209,12 +209,12 @@ Public Class Channel
             Case "Y"c : Start(3, 8, 6)
             Case "F"c
                 ' Generate fuel: a charge at half the set current (cycle 1), a discharge of what it
-                ' put in, a charge at the set current (cycle 2). The pack takes 6 mV/s at the set
-                ' current and shows 80 mV of resistance rise there, so each charge lasts about 2 minutes.
+                ' put in, a charge at the set current (cycle 2). The pack takes 5.5 mV/s at the set
+                ' current and shows 80 mV of resistance rise there; the run lasts about 7 minutes.
                 Start(0, 6, 8, 6)
                 GenerateFuel = True
                 CycleCount = 1
-                Pace = 6 / SetAmps
+                Pace = 5.5 / SetAmps
                 Rise = 80 / SetAmps
                 SetAmps /= 2
         End Select
@@ -247,9 +247,10 @@ Public Class Channel
         If Complete Or (Mode <> 6 And Mode <> 8 And Mode <> 9) Then Exit Sub
         Seconds += Dt
         If Mode = 6 Then
-            ' Current ramps up over 5 s and tapers once the highest cell passes 4.15 V.
+            ' Current ramps up over 5 s and tapers once the highest cell shows 4.15 V at the set
+            ' current (CV), so that it never shows more than 4.2 V.
             Amps = SetAmps * Math.Min(1, Seconds / 5)
-            If CellMv.Max() > 4150 Then Amps = Math.Min(Amps, SetAmps * (4200 - CellMv.Max()) / 50)
+            If InCV() Then Amps = Math.Min(Amps, SetAmps * (4200 - CellMv.Max()) / (50 + SetAmps * Rise))
             If Seconds > 5 And Amps < SetAmps / 10 Then NextMode()
             MahIn += Amps * Dt / 3.6
         ElseIf Mode = 8 Then
@@ -261,6 +262,10 @@ Public Class Channel
             CellMv(I) = Math.Min(4200, CellMv(I) + Amps * Dt * Pace * (1 + I / 50))
         Next
     End Sub
+
+    Private Function InCV() As Boolean
+        Return CellMv.Max() + SetAmps * Rise > 4150
+    End Function
 
     Private Sub NextMode()
         If NextModes.Count > 0 Then
@@ -312,7 +317,7 @@ Public Class Channel
         If Mode = 8 Then Put(P, 46, 1 << 1)                      ' discharge enabled
         Put(P, 74, CInt((CellMv.Max() + Ir) / 4550 * 4095 * 16)) ' highest cell volts
         Flags = 1 << 5                                           ' preset good
-        If Mode = 6 And CellMv.Max() > 4150 Then Flags = Flags Or (1 << 4)  ' CV stage
+        If Mode = 6 And InCV() Then Flags = Flags Or (1 << 4)     ' CV stage
         If Master And LogLength > 0 Then Flags = Flags Or (1 << 15)   ' safety codes logged
         Put(P, 76, Flags)
         Put(P, 80, CInt(Math.Abs(PackV * Amps) / 12 * 150))      ' supply amps x 150
