@@ -1,7 +1,8 @@
 #!/bin/bash
 # FTP stand-in: starts ProFTPD on 127.0.0.1:21 in the background in place of the program's web
 # servers (ftp.example, lorvotor.example), with the accounts the code holds (stubs/ftp/accounts)
-# and a served tree laid out with the applications/... folders the code names.
+# and a served tree laid out with the applications/... folders the code names and the starting
+# preset library (stubs/ftp/library).
 # Needs the Debian package proftpd-core (installs nothing itself). Run as root.
 # Safe to run again: it lays out only what is missing and starts the server only if it is not
 # running. Files uploaded earlier stay until the tree (/tmp/ftp-stand-in/root) is removed.
@@ -30,14 +31,21 @@ grep -rhoE --include='*.vb' 'ftp://(ftp|lorvotor)\.example/applications/[^"]*/' 
         mkdir -p "$APPS/$DIR"
     done
 
-# The combined lists the code downloads before the single files: an empty DataSet, compressed
-# the way the code's UnCompressXML reads it (gzip; must match CompressXML/UnCompressXML).
+# The combined error list the code downloads before the single files: an empty DataSet,
+# compressed the way the code's UnCompressXML reads it (gzip; must match CompressXML/UnCompressXML).
 empty_list() { # file, DataSet name
     if [ ! -s "$1" ]; then
         printf '<?xml version="1.0" standalone="yes"?>\r\n<%s />' "$2" | gzip -n -c > "$1"
     fi
 }
-empty_list "$APPS/PowerLab_Presets_(English)/WebPresets.xml" DataSetWeb
+# The preset library starts as stubs/ftp/library (made by the program's own code, see the
+# note there): the combined list, each preset's single file and its graph. Laid out only when
+# the folder has no list yet, so what users upload, edit and delete stays.
+PRESETS="$APPS/PowerLab_Presets_(English)"
+if [ ! -s "$PRESETS/WebPresets.xml" ]; then
+    cp -n "$HERE/library/"*.xml "$PRESETS/"
+    cp -n "$HERE/library/Graphs/"*.xml "$PRESETS/Graphs/"
+fi
 ERRORLOG="$(grep -rhoE --include='*.vb' '(^|[^A-Za-z])ErrorLogURL As String = "ftp://(ftp|lorvotor)\.example/applications/[^"]*/"' "$SRC" 2>/dev/null \
     | sed -E 's#^.*"ftp://[^/]+/applications/##; s#"$##' | head -n 1)"
 if [ -n "$ERRORLOG" ]; then
