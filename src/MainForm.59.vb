@@ -55,7 +55,7 @@ Partial Public Class MainForm
             Try
                 ' This step runs only if the preset file was deleted. A failure here is ignored,
                 ' so a preset without a graph file is still removed from the listing.
-                FtpRequest = CType(WebRequest.Create(WebSubmitWin.EnglishGraphURL & Format(DeleteIDNum, "0") & ".xml"), FtpWebRequest)
+                FtpRequest = CType(WebRequest.Create(WebSubmitWin.EnglishGraphURL & Format(DeleteIDNum, "000000000") & ".xml"), FtpWebRequest)
                 FtpRequest.Method = WebRequestMethods.Ftp.DeleteFile
                 FtpRequest.Credentials = New NetworkCredential(WebSubmitWin.WebUsername, WebSubmitWin.WebPassword)
                 FtpRequest.Timeout = WebSubmitWin.WebTimeout + WebTimeoutLonger

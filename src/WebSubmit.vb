@@ -446,7 +446,7 @@ Public Class WebSubmit
                     If Not IsDBNull(DR.ManufacturerLink) Then ManLinkBox.Text = DR.ManufacturerLink
                     If Not IsDBNull(DR.DistributorLink) Then DistLinkBox.Text = DR.DistributorLink
                     If Not IsDBNull(DR.RatedDschC) Then RatedDschC.Text = DR.RatedDschC
-                    If Not IsDBNull(DR.CostPerCell) Then
+                    If Not IsDBNull(DR("CostPerCell")) Then
                         PackCostBox.Text = Format(DR.CostPerCell * Cells, "$0.00")
                         CostPerCellBox.Text = Format(DR.CostPerCell, "$0.00")
                     End If

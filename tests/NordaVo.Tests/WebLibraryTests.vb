@@ -4,11 +4,13 @@ Imports System.Reflection
 Imports System.Diagnostics
 
 ' Round trips through the FTP stand-in (stubs/ftp/start.sh, started here if it is not running),
-' with the program's own upload and download code.
+' with the program's own upload and download code, against its starting library (stubs/ftp/library).
 Public Class WebLibraryTests
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Private Shared StandInStarted As Boolean
+    ' The presets of the starting library: the CRC32 names of its single files.
+    Private Shared ReadOnly LibraryIDs As New List(Of Long)
 
     Public Sub New()
         If Not StandInStarted Then
@@ -23,6 +25,9 @@ Public Class WebLibraryTests
                 p.WaitForExit()
                 Assert.Equal(0, p.ExitCode)
             End Using
+            For Each f As String In Directory.GetFiles(Path.Combine(folder.FullName, "stubs", "ftp", "library"), "*.xml")
+                If Path.GetFileName(f) <> "WebPresets.xml" Then LibraryIDs.Add(CLng(Path.GetFileNameWithoutExtension(f)))
+            Next
             StandInStarted = True
         End If
     End Sub
@@ -73,11 +78,13 @@ Public Class WebLibraryTests
     End Sub
 
     <Fact>
-    Public Sub WebPresetUploadsAndDownloadsBack()
+    Public Sub WebPresetUploadsDownloadsBackAndIsDeleted()
         Dim main As NordaVo.MainForm = DefaultMainForm()
         Dim web As NordaVo.WebSubmit = CType(Member(main, "WebSubmitWin"), NordaVo.WebSubmit)
-        Dim crc As Long = New Random().Next(100000000, 999999999)
+        ' Fewer than nine digits: the preset's file name is the bare ID, its graph's is padded.
+        Dim crc As Long = New Random().Next(1000000, 99999999)
         Dim presetName As String = Format(crc, "0") & ".xml"
+        Dim graphUrl As String = web.EnglishGraphURL & Format(crc, "000000000") & ".xml"
         Dim description As String = "round trip " & Format(crc, "0")
         Dim localFile As String = Path.GetTempFileName()
         Dim backFile As String = Path.GetTempFileName()
@@ -96,6 +103,7 @@ Public Class WebLibraryTests
             sent.Tables("WebPresets").WriteXml(localFile)
 
             Assert.True(main.UploadWebFile(web.EnglishPresetURL & presetName, localFile))
+            Assert.True(main.UploadWebFile(graphUrl, localFile))
 
             Assert.Contains(presetName, main.GetPresetFileNames())
             Assert.True(main.DownloadWebFile(web.EnglishPresetURL & presetName, backFile))
@@ -111,12 +119,48 @@ Public Class WebLibraryTests
             found = library.Tables("WebPresets").Rows.Find(crc)
             Assert.NotNull(found)
             Assert.Equal(description, CStr(found("Description")))
+            For Each id As Long In LibraryIDs
+                Assert.NotNull(library.Tables("WebPresets").Rows.Find(id))
+            Next
+            ' Show Graph's download of a library preset's graph.
+            Assert.True(main.DownloadWebFile(web.EnglishGraphURL & Format(LibraryIDs(0), "000000000") & ".xml", backFile))
+
+            ' WebEdit's Delete: the preset's file and its graph go, and the list is saved without it.
+            NordaVo.MainForm.DeleteIDNum = crc
+            Run(main, "DeleteWebPreset")
+            Assert.DoesNotContain(presetName, main.GetPresetFileNames())
+            Assert.Equal(-1L, main.GetFileSize(graphUrl))
+            main.DownloadAllWeb(False)
+            Assert.Null(library.Tables("WebPresets").Rows.Find(crc))
+            Assert.NotNull(library.Tables("WebPresets").Rows.Find(LibraryIDs(0)))
         Finally
             closer.Stop()
             DeleteOnServer(web.EnglishPresetURL & presetName, web.WebUsername, web.WebPassword)
+            DeleteOnServer(graphUrl, web.WebUsername, web.WebPassword)
             File.Delete(localFile)
             File.Delete(backFile)
         End Try
+    End Sub
+
+    ' Upload Graph's battery tree: picking a battery whose presets were sent without a cost.
+    <Fact>
+    Public Sub WebSubmitShowsABatteryListedWithoutACost()
+        Dim main As NordaVo.MainForm = DefaultMainForm()
+        Dim web As NordaVo.WebSubmit = CType(Member(main, "WebSubmitWin"), NordaVo.WebSubmit)
+        Dim library As NordaVo.DataSetWeb = CType(Member(main, "DataSetWeb"), NordaVo.DataSetWeb)
+        library.Clear()
+        Dim row As NordaVo.DataSetWeb.WebPresetsRow = CType(library.WebPresets.NewRow(), NordaVo.DataSetWeb.WebPresetsRow)
+        row.CRC32 = 1 : row.Chemistry = "LiPo" : row.BrandName = "Brand" : row.RatedCapacity = "1000mAh"
+        row.ManufacturerLink = "" : row.DistributorLink = "https://shop.example/cells" : row.RatedDschC = "20C"
+        library.WebPresets.AddWebPresetsRow(row)
+        Run(main, "PopulateWebSubmitTree")
+        Dim tree As TreeView = CType(Member(web, "TreeViewWeb"), TreeView)
+        tree.SelectedNode = tree.Nodes(0).Nodes(0).Nodes(0).Nodes(0)
+        web.GetSelectedNode()
+        web.ShowSelectedNode()
+        Assert.Equal("https://shop.example/cells", CType(Member(web, "DistLinkBox"), TextBox).Text)
+        Assert.Equal("", CType(Member(web, "CostPerCellBox"), TextBox).Text)
+        library.Clear()
     End Sub
 
     <Fact>
