@@ -87,6 +87,7 @@ Partial Public Class MainForm
             WrongVersionCNT = 0
             If IxtaroWarningShown = False Then
                 IxtaroWarningShown = True
+                If GetSetting(RegTitle, "config", "Hide Ixtaro Warning", "No") <> "Yes" Then IxtaroWin.Show()
             End If
         End If
 

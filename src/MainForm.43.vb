@@ -358,7 +358,7 @@ Partial Public Class MainForm
 		Return TempStr
 	End Function
 
-	Public Sub SavePresetNameL1(ByVal PNum As Short, ByRef Str As String)
+	Public Sub SavePresetNameL1(ByVal PNum As Short, ByVal Str As String)
 
 		Dim TempBin(8) As Boolean
 		Dim Start As Short
@@ -381,8 +381,8 @@ Partial Public Class MainForm
 		' characters and Mid never reads past the end.
 		If Len(Str) > 28 Then Str = Mid(Str, 1, 28)
 		If Len(Str) < 28 Then Str = Str & Space(28 - Len(Str))
-		' A blank name is stored as all-zero words rather than spaces, and the ByRef Str is handed
-		' back empty.
+		' A blank name is stored as all-zero words rather than spaces. Str is ByVal, so the filtered
+		' and padded text is not handed back to the caller's name box.
 		If Trim(Str) = "" Then
 			Str = ""
 			For LoopCount = 0 To 13

@@ -38,20 +38,20 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' The cell display options toggle and are remembered under the registry keys Form1_Load reads.
+    ''' The cell display options are remembered under the registry keys Form1_Load reads. Show 4
+    ''' Decimals toggles; Show Bypass Percent, Show Balance Current and Show Charge Current are one
+    ''' choice, so choosing one clears the other two.
     ''' </summary>
     Private Sub Show4Decimals_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Show4Decimals.Click
         Show4Decimals.Checked = Not Show4Decimals.Checked
         SaveSetting(RegTitle, "config", "Show 4 Decimals", Show4Decimals.Checked.ToString)
     End Sub
 
-    Private Sub ShowBalanceCurrent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowBalanceCurrent.Click
-        ShowBalanceCurrent.Checked = Not ShowBalanceCurrent.Checked
+    Private Sub ShowCellDisplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowBypassPercent.Click, ShowBalanceCurrent.Click, ShowChargeCurrent.Click
+        ShowBypassPercent.Checked = sender Is ShowBypassPercent
+        ShowBalanceCurrent.Checked = sender Is ShowBalanceCurrent
+        ShowChargeCurrent.Checked = sender Is ShowChargeCurrent
         SaveSetting(RegTitle, "config", "Show Balance Current", ShowBalanceCurrent.Checked.ToString)
-    End Sub
-
-    Private Sub ShowChargeCurrent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowChargeCurrent.Click
-        ShowChargeCurrent.Checked = Not ShowChargeCurrent.Checked
         SaveSetting(RegTitle, "config", "Show Charge Current", ShowChargeCurrent.Checked.ToString)
     End Sub
 

@@ -1682,6 +1682,7 @@ Partial Class MainForm
         '
         Me.ViewCalibration.Index = 1
         Me.ViewCalibration.Text = "&Calibration"
+        Me.ViewCalibration.Visible = False
         '
         'MenuItem4
         '

@@ -132,12 +132,13 @@ Partial Public Class MainForm
 #Region " MEMORY DUMP "
     ''' <summary>
     ''' Manual memory dump asked for from the Help menu. It reads the charger's memory dump into
-    ''' MemoryDump with the same read as the safety-code log (ReadErrorLogs). Runs on the DoWork
-    ''' thread.
+    ''' MemoryDump with the same read as the safety-code log (ReadErrorLogs) and, like that read,
+    ''' leaves Timer1_Tick to open it as a new report. Runs on the DoWork thread.
     ''' </summary>
     Private Sub MemoryDumpNow(ByVal SlaveNum As Short)
         If ReadErrorLogs(SlaveNum) Then
             WriteStatus("Manual Memory Dump...Done")
+            NewErrorRead = True
         End If
     End Sub
 #End Region
