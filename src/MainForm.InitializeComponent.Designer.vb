@@ -2080,7 +2080,7 @@ Partial Class MainForm
         Me.Batt3MLabel.Name = "Batt3MLabel"
         Me.Batt3MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt3MLabel.TabIndex = 6
-        Me.Batt3MLabel.Text = "Batt3 M"
+        Me.Batt3MLabel.Text = "Cell 3 ="
         '
         'Battery3MOUT
         '
@@ -2096,7 +2096,7 @@ Partial Class MainForm
         Me.Batt4MLabel.Name = "Batt4MLabel"
         Me.Batt4MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt4MLabel.TabIndex = 8
-        Me.Batt4MLabel.Text = "Batt4 M"
+        Me.Batt4MLabel.Text = "Cell 4 ="
         '
         'Battery4MOUT
         '
@@ -2112,7 +2112,7 @@ Partial Class MainForm
         Me.Batt5MLabel.Name = "Batt5MLabel"
         Me.Batt5MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt5MLabel.TabIndex = 10
-        Me.Batt5MLabel.Text = "Batt5 M"
+        Me.Batt5MLabel.Text = "Cell 5 ="
         '
         'Battery5MOUT
         '
@@ -2128,7 +2128,7 @@ Partial Class MainForm
         Me.Batt6MLabel.Name = "Batt6MLabel"
         Me.Batt6MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt6MLabel.TabIndex = 12
-        Me.Batt6MLabel.Text = "Batt6 M"
+        Me.Batt6MLabel.Text = "Cell 6 ="
         '
         'Battery6MOUT
         '
@@ -2144,7 +2144,7 @@ Partial Class MainForm
         Me.Batt7MLabel.Name = "Batt7MLabel"
         Me.Batt7MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt7MLabel.TabIndex = 14
-        Me.Batt7MLabel.Text = "Batt7 M"
+        Me.Batt7MLabel.Text = "Cell 7 ="
         '
         'Battery7MOUT
         '
@@ -2160,7 +2160,7 @@ Partial Class MainForm
         Me.Batt8MLabel.Name = "Batt8MLabel"
         Me.Batt8MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt8MLabel.TabIndex = 16
-        Me.Batt8MLabel.Text = "Batt8 M"
+        Me.Batt8MLabel.Text = "Cell 8 ="
         '
         'Battery8MOUT
         '
@@ -2216,7 +2216,7 @@ Partial Class MainForm
         Me.Fuel1MLabel.Name = "Fuel1MLabel"
         Me.Fuel1MLabel.Size = New System.Drawing.Size(150, 18)
         Me.Fuel1MLabel.TabIndex = 23
-        Me.Fuel1MLabel.Text = "Fuel1 M"
+        Me.Fuel1MLabel.Text = "Fuel ="
         '
         'Fuel1MOUT
         '
@@ -2232,7 +2232,7 @@ Partial Class MainForm
         Me.AhInMLabel.Name = "AhInMLabel"
         Me.AhInMLabel.Size = New System.Drawing.Size(150, 18)
         Me.AhInMLabel.TabIndex = 25
-        Me.AhInMLabel.Text = "Ah In M"
+        Me.AhInMLabel.Text = "Ah In ="
         '
         'AhInMOUT
         '
@@ -2248,7 +2248,7 @@ Partial Class MainForm
         Me.AhOutMLabel.Name = "AhOutMLabel"
         Me.AhOutMLabel.Size = New System.Drawing.Size(150, 18)
         Me.AhOutMLabel.TabIndex = 27
-        Me.AhOutMLabel.Text = "Ah Out M"
+        Me.AhOutMLabel.Text = "Ah Out ="
         '
         'AhOutMOUT
         '
@@ -2320,7 +2320,7 @@ Partial Class MainForm
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(150, 18)
         Me.Label28.TabIndex = 36
-        Me.Label28.Text = "Label28"
+        Me.Label28.Text = ""
         '
         'Label21
         '
@@ -2328,7 +2328,7 @@ Partial Class MainForm
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(150, 18)
         Me.Label21.TabIndex = 37
-        Me.Label21.Text = "Label21"
+        Me.Label21.Text = ""
         '
         'CellsSPanel
         '
@@ -2432,7 +2432,7 @@ Partial Class MainForm
         Me.Batt3SLabel.Name = "Batt3SLabel"
         Me.Batt3SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt3SLabel.TabIndex = 7
-        Me.Batt3SLabel.Text = "Batt3 S"
+        Me.Batt3SLabel.Text = "Cell 3 ="
         '
         'Battery3SOUT
         '
@@ -2448,7 +2448,7 @@ Partial Class MainForm
         Me.Batt4SLabel.Name = "Batt4SLabel"
         Me.Batt4SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt4SLabel.TabIndex = 9
-        Me.Batt4SLabel.Text = "Batt4 S"
+        Me.Batt4SLabel.Text = "Cell 4 ="
         '
         'Battery4SOUT
         '
@@ -2464,7 +2464,7 @@ Partial Class MainForm
         Me.Batt5SLabel.Name = "Batt5SLabel"
         Me.Batt5SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt5SLabel.TabIndex = 11
-        Me.Batt5SLabel.Text = "Batt5 S"
+        Me.Batt5SLabel.Text = "Cell 5 ="
         '
         'Battery5SOUT
         '
@@ -2480,7 +2480,7 @@ Partial Class MainForm
         Me.Batt6SLabel.Name = "Batt6SLabel"
         Me.Batt6SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt6SLabel.TabIndex = 13
-        Me.Batt6SLabel.Text = "Batt6 S"
+        Me.Batt6SLabel.Text = "Cell 6 ="
         '
         'Battery6SOUT
         '
@@ -2496,7 +2496,7 @@ Partial Class MainForm
         Me.Batt7SLabel.Name = "Batt7SLabel"
         Me.Batt7SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt7SLabel.TabIndex = 15
-        Me.Batt7SLabel.Text = "Batt7 S"
+        Me.Batt7SLabel.Text = "Cell 7 ="
         '
         'Battery7SOUT
         '
@@ -2512,7 +2512,7 @@ Partial Class MainForm
         Me.Batt8SLabel.Name = "Batt8SLabel"
         Me.Batt8SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Batt8SLabel.TabIndex = 17
-        Me.Batt8SLabel.Text = "Batt8 S"
+        Me.Batt8SLabel.Text = "Cell 8 ="
         '
         'Battery8SOUT
         '
@@ -2528,7 +2528,7 @@ Partial Class MainForm
         Me.PackSumSLabel.Name = "PackSumSLabel"
         Me.PackSumSLabel.Size = New System.Drawing.Size(150, 18)
         Me.PackSumSLabel.TabIndex = 19
-        Me.PackSumSLabel.Text = "Pack Sum S"
+        Me.PackSumSLabel.Text = "Pack Sum ="
         '
         'PackSumSOUT
         '
@@ -2560,7 +2560,7 @@ Partial Class MainForm
         Me.SetAmpsSLabel.Name = "SetAmpsSLabel"
         Me.SetAmpsSLabel.Size = New System.Drawing.Size(150, 18)
         Me.SetAmpsSLabel.TabIndex = 23
-        Me.SetAmpsSLabel.Text = "Set Amps S"
+        Me.SetAmpsSLabel.Text = "Set Amps ="
         '
         'SetAmpsSOUT
         '
@@ -2576,7 +2576,7 @@ Partial Class MainForm
         Me.CyclesSLabel.Name = "CyclesSLabel"
         Me.CyclesSLabel.Size = New System.Drawing.Size(150, 18)
         Me.CyclesSLabel.TabIndex = 25
-        Me.CyclesSLabel.Text = "Cycles S"
+        Me.CyclesSLabel.Text = "Cycles ="
         '
         'CyclesSOUT
         '
@@ -2592,7 +2592,7 @@ Partial Class MainForm
         Me.Fuel1SLabel.Name = "Fuel1SLabel"
         Me.Fuel1SLabel.Size = New System.Drawing.Size(150, 18)
         Me.Fuel1SLabel.TabIndex = 27
-        Me.Fuel1SLabel.Text = "Fuel1 S"
+        Me.Fuel1SLabel.Text = "Fuel ="
         '
         'Fuel1SOUT
         '
@@ -2608,7 +2608,7 @@ Partial Class MainForm
         Me.AhInSLabel.Name = "AhInSLabel"
         Me.AhInSLabel.Size = New System.Drawing.Size(150, 18)
         Me.AhInSLabel.TabIndex = 29
-        Me.AhInSLabel.Text = "Ah In S"
+        Me.AhInSLabel.Text = "Ah In ="
         '
         'AhInSOUT
         '
@@ -2624,7 +2624,7 @@ Partial Class MainForm
         Me.AhOutSLabel.Name = "AhOutSLabel"
         Me.AhOutSLabel.Size = New System.Drawing.Size(150, 18)
         Me.AhOutSLabel.TabIndex = 31
-        Me.AhOutSLabel.Text = "Ah Out S"
+        Me.AhOutSLabel.Text = "Ah Out ="
         '
         'AhOutSOUT
         '
@@ -2700,7 +2700,7 @@ Partial Class MainForm
         Me.mOhm1MLabel.Name = "mOhm1MLabel"
         Me.mOhm1MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm1MLabel.TabIndex = 0
-        Me.mOhm1MLabel.Text = "m Ohm1 M"
+        Me.mOhm1MLabel.Text = "Cell 1 ="
         '
         'mOhm1MOUT
         '
@@ -2716,7 +2716,7 @@ Partial Class MainForm
         Me.mOhm2MLabel.Name = "mOhm2MLabel"
         Me.mOhm2MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm2MLabel.TabIndex = 2
-        Me.mOhm2MLabel.Text = "m Ohm2 M"
+        Me.mOhm2MLabel.Text = "Cell 2 ="
         '
         'mOhm2MOUT
         '
@@ -2732,7 +2732,7 @@ Partial Class MainForm
         Me.mOhm3MLabel.Name = "mOhm3MLabel"
         Me.mOhm3MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm3MLabel.TabIndex = 4
-        Me.mOhm3MLabel.Text = "m Ohm3 M"
+        Me.mOhm3MLabel.Text = "Cell 3 ="
         '
         'mOhm3MOUT
         '
@@ -2748,7 +2748,7 @@ Partial Class MainForm
         Me.mOhm4MLabel.Name = "mOhm4MLabel"
         Me.mOhm4MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm4MLabel.TabIndex = 6
-        Me.mOhm4MLabel.Text = "m Ohm4 M"
+        Me.mOhm4MLabel.Text = "Cell 4 ="
         '
         'mOhm4MOUT
         '
@@ -2764,7 +2764,7 @@ Partial Class MainForm
         Me.mOhm5MLabel.Name = "mOhm5MLabel"
         Me.mOhm5MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm5MLabel.TabIndex = 8
-        Me.mOhm5MLabel.Text = "m Ohm5 M"
+        Me.mOhm5MLabel.Text = "Cell 5 ="
         '
         'mOhm5MOUT
         '
@@ -2780,7 +2780,7 @@ Partial Class MainForm
         Me.mOhm6MLabel.Name = "mOhm6MLabel"
         Me.mOhm6MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm6MLabel.TabIndex = 10
-        Me.mOhm6MLabel.Text = "m Ohm6 M"
+        Me.mOhm6MLabel.Text = "Cell 6 ="
         '
         'mOhm6MOUT
         '
@@ -2796,7 +2796,7 @@ Partial Class MainForm
         Me.mOhm7MLabel.Name = "mOhm7MLabel"
         Me.mOhm7MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm7MLabel.TabIndex = 12
-        Me.mOhm7MLabel.Text = "m Ohm7 M"
+        Me.mOhm7MLabel.Text = "Cell 7 ="
         '
         'mOhm7MOUT
         '
@@ -2812,7 +2812,7 @@ Partial Class MainForm
         Me.mOhm8MLabel.Name = "mOhm8MLabel"
         Me.mOhm8MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm8MLabel.TabIndex = 14
-        Me.mOhm8MLabel.Text = "m Ohm8 M"
+        Me.mOhm8MLabel.Text = "Cell 8 ="
         '
         'mOhm8MOUT
         '
@@ -2868,7 +2868,7 @@ Partial Class MainForm
         Me.mOhm1SLabel.Name = "mOhm1SLabel"
         Me.mOhm1SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm1SLabel.TabIndex = 1
-        Me.mOhm1SLabel.Text = "m Ohm1 S"
+        Me.mOhm1SLabel.Text = "Cell 1 ="
         '
         'mOhm1SOUT
         '
@@ -2884,7 +2884,7 @@ Partial Class MainForm
         Me.mOhm2SLabel.Name = "mOhm2SLabel"
         Me.mOhm2SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm2SLabel.TabIndex = 3
-        Me.mOhm2SLabel.Text = "m Ohm2 S"
+        Me.mOhm2SLabel.Text = "Cell 2 ="
         '
         'mOhm2SOUT
         '
@@ -2900,7 +2900,7 @@ Partial Class MainForm
         Me.mOhm3SLabel.Name = "mOhm3SLabel"
         Me.mOhm3SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm3SLabel.TabIndex = 5
-        Me.mOhm3SLabel.Text = "m Ohm3 S"
+        Me.mOhm3SLabel.Text = "Cell 3 ="
         '
         'mOhm3SOUT
         '
@@ -2916,7 +2916,7 @@ Partial Class MainForm
         Me.mOhm4SLabel.Name = "mOhm4SLabel"
         Me.mOhm4SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm4SLabel.TabIndex = 7
-        Me.mOhm4SLabel.Text = "m Ohm4 S"
+        Me.mOhm4SLabel.Text = "Cell 4 ="
         '
         'mOhm4SOUT
         '
@@ -2932,7 +2932,7 @@ Partial Class MainForm
         Me.mOhm5SLabel.Name = "mOhm5SLabel"
         Me.mOhm5SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm5SLabel.TabIndex = 9
-        Me.mOhm5SLabel.Text = "m Ohm5 S"
+        Me.mOhm5SLabel.Text = "Cell 5 ="
         '
         'mOhm5SOUT
         '
@@ -2948,7 +2948,7 @@ Partial Class MainForm
         Me.mOhm6SLabel.Name = "mOhm6SLabel"
         Me.mOhm6SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm6SLabel.TabIndex = 11
-        Me.mOhm6SLabel.Text = "m Ohm6 S"
+        Me.mOhm6SLabel.Text = "Cell 6 ="
         '
         'mOhm6SOUT
         '
@@ -2964,7 +2964,7 @@ Partial Class MainForm
         Me.mOhm7SLabel.Name = "mOhm7SLabel"
         Me.mOhm7SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm7SLabel.TabIndex = 13
-        Me.mOhm7SLabel.Text = "m Ohm7 S"
+        Me.mOhm7SLabel.Text = "Cell 7 ="
         '
         'mOhm7SOUT
         '
@@ -2980,7 +2980,7 @@ Partial Class MainForm
         Me.mOhm8SLabel.Name = "mOhm8SLabel"
         Me.mOhm8SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm8SLabel.TabIndex = 15
-        Me.mOhm8SLabel.Text = "m Ohm8 S"
+        Me.mOhm8SLabel.Text = "Cell 8 ="
         '
         'mOhm8SOUT
         '
@@ -3065,7 +3065,7 @@ Partial Class MainForm
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(150, 18)
         Me.Label8.TabIndex = 0
-        Me.Label8.Text = "Label8"
+        Me.Label8.Text = ""
         '
         'SupplyMOUT
         '
@@ -3097,7 +3097,7 @@ Partial Class MainForm
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(150, 18)
         Me.Label19.TabIndex = 4
-        Me.Label19.Text = "Label19"
+        Me.Label19.Text = ""
         '
         'SupplyExpOUT
         '
@@ -3144,7 +3144,7 @@ Partial Class MainForm
         Me.SupplySLabel.Name = "SupplySLabel"
         Me.SupplySLabel.Size = New System.Drawing.Size(150, 18)
         Me.SupplySLabel.TabIndex = 1
-        Me.SupplySLabel.Text = "Supply S"
+        Me.SupplySLabel.Text = "Supply ="
         '
         'SupplySOUT
         '
@@ -3176,7 +3176,7 @@ Partial Class MainForm
         Me.PowerStatusSLabel.Name = "PowerStatusSLabel"
         Me.PowerStatusSLabel.Size = New System.Drawing.Size(150, 18)
         Me.PowerStatusSLabel.TabIndex = 5
-        Me.PowerStatusSLabel.Text = "Power Status S"
+        Me.PowerStatusSLabel.Text = "Power Status ="
         '
         'PowerStatusSOUT
         '
@@ -9601,7 +9601,7 @@ Partial Class MainForm
         Me.Label53.Name = "Label53"
         Me.Label53.Size = New System.Drawing.Size(150, 18)
         Me.Label53.TabIndex = 0
-        Me.Label53.Text = "Label53"
+        Me.Label53.Text = "Volume"
         '
         'Volume
         '
@@ -9627,7 +9627,7 @@ Partial Class MainForm
         Me.Label43.Name = "Label43"
         Me.Label43.Size = New System.Drawing.Size(150, 18)
         Me.Label43.TabIndex = 3
-        Me.Label43.Text = "Label43"
+        Me.Label43.Text = ""
         '
         'Label51
         '
@@ -9635,7 +9635,7 @@ Partial Class MainForm
         Me.Label51.Name = "Label51"
         Me.Label51.Size = New System.Drawing.Size(150, 18)
         Me.Label51.TabIndex = 4
-        Me.Label51.Text = "Label51"
+        Me.Label51.Text = "Auto Scroll Sec"
         '
         'AScrollSec
         '
@@ -9652,7 +9652,7 @@ Partial Class MainForm
         Me.Label52.Name = "Label52"
         Me.Label52.Size = New System.Drawing.Size(150, 18)
         Me.Label52.TabIndex = 6
-        Me.Label52.Text = "Label52"
+        Me.Label52.Text = ""
         '
         'Panel7
         '
@@ -9689,7 +9689,7 @@ Partial Class MainForm
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(150, 18)
         Me.Label33.TabIndex = 0
-        Me.Label33.Text = "Label33"
+        Me.Label33.Text = "Battery Type"
         '
         'BatteryTypeList
         '
@@ -9704,7 +9704,7 @@ Partial Class MainForm
         Me.Label42.Name = "Label42"
         Me.Label42.Size = New System.Drawing.Size(150, 18)
         Me.Label42.TabIndex = 2
-        Me.Label42.Text = "Label42"
+        Me.Label42.Text = "Battery Current Limit"
         '
         'BatteryCLimitList
         '
@@ -9719,7 +9719,7 @@ Partial Class MainForm
         Me.Label48.Name = "Label48"
         Me.Label48.Size = New System.Drawing.Size(150, 18)
         Me.Label48.TabIndex = 4
-        Me.Label48.Text = "Label48"
+        Me.Label48.Text = "Battery Cut Off"
         '
         'BatteryCutOffList
         '
@@ -9734,7 +9734,7 @@ Partial Class MainForm
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(150, 18)
         Me.Label50.TabIndex = 6
-        Me.Label50.Text = "Label50"
+        Me.Label50.Text = "Regen Max Amps"
         '
         'RegenMaxAmpsList
         '
@@ -9749,7 +9749,7 @@ Partial Class MainForm
         Me.Label94.Name = "Label94"
         Me.Label94.Size = New System.Drawing.Size(150, 18)
         Me.Label94.TabIndex = 8
-        Me.Label94.Text = "Label94"
+        Me.Label94.Text = "Regen Volts Set"
         '
         'RegenVSetList
         '
@@ -9764,7 +9764,7 @@ Partial Class MainForm
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(150, 18)
         Me.Label49.TabIndex = 10
-        Me.Label49.Text = "Label49"
+        Me.Label49.Text = "Total Current Limit"
         '
         'TotalCLimitOUT
         '
@@ -9889,7 +9889,7 @@ Partial Class MainForm
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(150, 18)
         Me.Label2.TabIndex = 6
-        Me.Label2.Text = "Label2"
+        Me.Label2.Text = ""
         '
         'Label23
         '
@@ -9897,7 +9897,7 @@ Partial Class MainForm
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(150, 18)
         Me.Label23.TabIndex = 7
-        Me.Label23.Text = "Label23"
+        Me.Label23.Text = ""
         '
         'SaveChanges
         '
@@ -9922,7 +9922,7 @@ Partial Class MainForm
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(150, 18)
         Me.Label14.TabIndex = 10
-        Me.Label14.Text = "Label14"
+        Me.Label14.Text = ""
         '
         'DoneBeeps
         '
@@ -9948,7 +9948,7 @@ Partial Class MainForm
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(150, 18)
         Me.Label1.TabIndex = 13
-        Me.Label1.Text = "Label1"
+        Me.Label1.Text = "Cell Decimals"
         '
         'CellDecimals
         '
@@ -10001,7 +10001,7 @@ Partial Class MainForm
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(150, 18)
         Me.Label24.TabIndex = 19
-        Me.Label24.Text = "Label24"
+        Me.Label24.Text = "Scroll Speed"
         '
         'ScrollSPD
         '
@@ -10016,7 +10016,7 @@ Partial Class MainForm
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(150, 18)
         Me.Label25.TabIndex = 21
-        Me.Label25.Text = "Label25"
+        Me.Label25.Text = "Name Line 2 Sec"
         '
         'NameL2Sec
         '
@@ -10033,7 +10033,7 @@ Partial Class MainForm
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(150, 18)
         Me.Label26.TabIndex = 23
-        Me.Label26.Text = "Label26"
+        Me.Label26.Text = "Supply Current Limit"
         '
         'SupplyCLimitList
         '
@@ -10091,7 +10091,7 @@ Partial Class MainForm
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(150, 18)
         Me.Label54.TabIndex = 30
-        Me.Label54.Text = "Label54"
+        Me.Label54.Text = ""
         '
         'Label55
         '
@@ -10099,7 +10099,7 @@ Partial Class MainForm
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(150, 18)
         Me.Label55.TabIndex = 31
-        Me.Label55.Text = "Label55"
+        Me.Label55.Text = ""
         '
         'TabFirmware
         '
@@ -10278,7 +10278,7 @@ Partial Class MainForm
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(150, 18)
         Me.Label3.TabIndex = 0
-        Me.Label3.Text = "Label3"
+        Me.Label3.Text = "Download Instruction"
         '
         'Label5
         '
@@ -10286,7 +10286,7 @@ Partial Class MainForm
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(150, 18)
         Me.Label5.TabIndex = 1
-        Me.Label5.Text = "Label5"
+        Me.Label5.Text = ""
         '
         'DownloadInstruction
         '
@@ -10559,7 +10559,7 @@ Partial Class MainForm
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(150, 18)
         Me.Label16.TabIndex = 0
-        Me.Label16.Text = "Label16"
+        Me.Label16.Text = "Manual PWM"
         '
         'ManualPWM
         '
@@ -10584,7 +10584,7 @@ Partial Class MainForm
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(150, 18)
         Me.Label20.TabIndex = 3
-        Me.Label20.Text = "Label20"
+        Me.Label20.Text = "Manual Dsch PWM"
         '
         'ManualDSCHPWM
         '
@@ -10609,7 +10609,7 @@ Partial Class MainForm
         Me.Label34.Name = "Label34"
         Me.Label34.Size = New System.Drawing.Size(150, 18)
         Me.Label34.TabIndex = 6
-        Me.Label34.Text = "Label34"
+        Me.Label34.Text = "Set Ch1 Cells"
         '
         'SetCh1Cells
         '
@@ -10769,7 +10769,7 @@ Partial Class MainForm
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(150, 18)
         Me.Label29.TabIndex = 9
-        Me.Label29.Text = "Label29"
+        Me.Label29.Text = ""
         '
         'TechSlaveNumBox
         '
@@ -10836,7 +10836,7 @@ Partial Class MainForm
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(150, 18)
         Me.Label27.TabIndex = 10
-        Me.Label27.Text = "Label27"
+        Me.Label27.Text = ""
         '
         'NDFallBackOUT
         '
@@ -10860,7 +10860,7 @@ Partial Class MainForm
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(150, 18)
         Me.Label10.TabIndex = 13
-        Me.Label10.Text = "Label10"
+        Me.Label10.Text = ""
         '
         'Label11
         '
@@ -10868,7 +10868,7 @@ Partial Class MainForm
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(150, 18)
         Me.Label11.TabIndex = 14
-        Me.Label11.Text = "Label11"
+        Me.Label11.Text = ""
         '
         'Label15
         '
@@ -10876,7 +10876,7 @@ Partial Class MainForm
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(150, 18)
         Me.Label15.TabIndex = 15
-        Me.Label15.Text = "Label15"
+        Me.Label15.Text = ""
         '
         'FuelOffsetOUT
         '
@@ -10900,7 +10900,7 @@ Partial Class MainForm
         Me.Label22.Name = "Label22"
         Me.Label22.Size = New System.Drawing.Size(150, 18)
         Me.Label22.TabIndex = 18
-        Me.Label22.Text = "Label22"
+        Me.Label22.Text = ""
         '
         'DschPWMOUT
         '
@@ -10916,7 +10916,7 @@ Partial Class MainForm
         Me.Label30.Name = "Label30"
         Me.Label30.Size = New System.Drawing.Size(150, 18)
         Me.Label30.TabIndex = 20
-        Me.Label30.Text = "Label30"
+        Me.Label30.Text = ""
         '
         'VDropOUT
         '
@@ -10932,7 +10932,7 @@ Partial Class MainForm
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(150, 18)
         Me.Label31.TabIndex = 22
-        Me.Label31.Text = "Label31"
+        Me.Label31.Text = ""
         '
         'BattNegOUT
         '
@@ -10956,7 +10956,7 @@ Partial Class MainForm
         Me.Label36.Name = "Label36"
         Me.Label36.Size = New System.Drawing.Size(150, 18)
         Me.Label36.TabIndex = 25
-        Me.Label36.Text = "Label36"
+        Me.Label36.Text = ""
         '
         'Debug316OUT
         '
@@ -10972,7 +10972,7 @@ Partial Class MainForm
         Me.Label40.Name = "Label40"
         Me.Label40.Size = New System.Drawing.Size(150, 18)
         Me.Label40.TabIndex = 27
-        Me.Label40.Text = "Label40"
+        Me.Label40.Text = ""
         '
         'Debug216OUT
         '
@@ -10988,7 +10988,7 @@ Partial Class MainForm
         Me.Label38.Name = "Label38"
         Me.Label38.Size = New System.Drawing.Size(150, 18)
         Me.Label38.TabIndex = 29
-        Me.Label38.Text = "Label38"
+        Me.Label38.Text = ""
         '
         'SlowAvgAmpsOUT
         '
@@ -11012,7 +11012,7 @@ Partial Class MainForm
         Me.Label45.Name = "Label45"
         Me.Label45.Size = New System.Drawing.Size(150, 18)
         Me.Label45.TabIndex = 32
-        Me.Label45.Text = "Label45"
+        Me.Label45.Text = ""
         '
         'SupplyOUT2
         '
@@ -11028,7 +11028,7 @@ Partial Class MainForm
         Me.Label35.Name = "Label35"
         Me.Label35.Size = New System.Drawing.Size(150, 18)
         Me.Label35.TabIndex = 34
-        Me.Label35.Text = "Label35"
+        Me.Label35.Text = ""
         '
         'LSupplyOUT
         '
@@ -11044,7 +11044,7 @@ Partial Class MainForm
         Me.Label46.Name = "Label46"
         Me.Label46.Size = New System.Drawing.Size(150, 18)
         Me.Label46.TabIndex = 36
-        Me.Label46.Text = "Label46"
+        Me.Label46.Text = ""
         '
         'GenerateFuelOUT
         '
@@ -11068,7 +11068,7 @@ Partial Class MainForm
         Me.Label95.Name = "Label95"
         Me.Label95.Size = New System.Drawing.Size(150, 18)
         Me.Label95.TabIndex = 39
-        Me.Label95.Text = "Label95"
+        Me.Label95.Text = "Max Cell"
         '
         'MaxCellOUT
         '
@@ -11084,7 +11084,7 @@ Partial Class MainForm
         Me.Label39.Name = "Label39"
         Me.Label39.Size = New System.Drawing.Size(150, 18)
         Me.Label39.TabIndex = 41
-        Me.Label39.Text = "Label39"
+        Me.Label39.Text = ""
         '
         'NodataCntOUT
         '
@@ -11108,7 +11108,7 @@ Partial Class MainForm
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(150, 18)
         Me.Label4.TabIndex = 44
-        Me.Label4.Text = "Label4"
+        Me.Label4.Text = ""
         '
         'Label7
         '
@@ -11116,7 +11116,7 @@ Partial Class MainForm
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(150, 18)
         Me.Label7.TabIndex = 45
-        Me.Label7.Text = "Label7"
+        Me.Label7.Text = ""
         '
         'CellsOUT
         '
@@ -11164,7 +11164,7 @@ Partial Class MainForm
         Me.Label32.Name = "Label32"
         Me.Label32.Size = New System.Drawing.Size(150, 18)
         Me.Label32.TabIndex = 51
-        Me.Label32.Text = "Label32"
+        Me.Label32.Text = ""
         '
         'Label6
         '
@@ -11172,7 +11172,7 @@ Partial Class MainForm
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(150, 18)
         Me.Label6.TabIndex = 52
-        Me.Label6.Text = "Label6"
+        Me.Label6.Text = ""
         '
         'BattPosOUT
         '
@@ -11188,7 +11188,7 @@ Partial Class MainForm
         Me.Label37.Name = "Label37"
         Me.Label37.Size = New System.Drawing.Size(150, 18)
         Me.Label37.TabIndex = 54
-        Me.Label37.Text = "Label37"
+        Me.Label37.Text = ""
         '
         'AmpsADCOUT
         '
@@ -11212,7 +11212,7 @@ Partial Class MainForm
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(150, 18)
         Me.Label13.TabIndex = 57
-        Me.Label13.Text = "Label13"
+        Me.Label13.Text = ""
         '
         'Label17
         '
@@ -11220,7 +11220,7 @@ Partial Class MainForm
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(150, 18)
         Me.Label17.TabIndex = 58
-        Me.Label17.Text = "Label17"
+        Me.Label17.Text = ""
         '
         'VRAmpsOUT
         '
@@ -11244,7 +11244,7 @@ Partial Class MainForm
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(150, 18)
         Me.Label12.TabIndex = 61
-        Me.Label12.Text = "Label12"
+        Me.Label12.Text = ""
         '
         'Label18
         '
@@ -11252,7 +11252,7 @@ Partial Class MainForm
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(150, 18)
         Me.Label18.TabIndex = 62
-        Me.Label18.Text = "Label18"
+        Me.Label18.Text = ""
         '
         'LVinOUT
         '
@@ -11268,7 +11268,7 @@ Partial Class MainForm
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(150, 18)
         Me.Label9.TabIndex = 64
-        Me.Label9.Text = "Label9"
+        Me.Label9.Text = ""
         '
         'Debug16OUT
         '
@@ -11284,7 +11284,7 @@ Partial Class MainForm
         Me.Label41.Name = "Label41"
         Me.Label41.Size = New System.Drawing.Size(150, 18)
         Me.Label41.TabIndex = 66
-        Me.Label41.Text = "Label41"
+        Me.Label41.Text = ""
         '
         'Label47
         '
@@ -11292,7 +11292,7 @@ Partial Class MainForm
         Me.Label47.Name = "Label47"
         Me.Label47.Size = New System.Drawing.Size(150, 18)
         Me.Label47.TabIndex = 67
-        Me.Label47.Text = "Label47"
+        Me.Label47.Text = ""
         '
         'TabData
         '
