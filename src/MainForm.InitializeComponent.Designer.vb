@@ -3081,7 +3081,7 @@ Partial Class MainForm
         Me.SupplyWattsMLabel.Name = "SupplyWattsMLabel"
         Me.SupplyWattsMLabel.Size = New System.Drawing.Size(150, 18)
         Me.SupplyWattsMLabel.TabIndex = 2
-        Me.SupplyWattsMLabel.Text = "Supply Watts M"
+        Me.SupplyWattsMLabel.Text = "Output ="
         '
         'WattsMOUT
         '
@@ -3160,7 +3160,7 @@ Partial Class MainForm
         Me.SupplyWattsSLabel.Name = "SupplyWattsSLabel"
         Me.SupplyWattsSLabel.Size = New System.Drawing.Size(150, 18)
         Me.SupplyWattsSLabel.TabIndex = 3
-        Me.SupplyWattsSLabel.Text = "Supply Watts S"
+        Me.SupplyWattsSLabel.Text = "Output ="
         '
         'WattsSOUT
         '

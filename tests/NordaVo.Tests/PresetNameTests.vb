@@ -1,0 +1,74 @@
+Imports System.Reflection
+Imports NordaVo
+
+''' <summary>
+''' A preset name typed into its name box (Preset1NameL1_TextChanged, which saves it while
+''' NameL1KeyPressed is set) and Help > Submit Memory Dump (MemoryDumpNow, then the Timer1 tick
+''' that opens the report), with the charger stand-in on the line for the dump.
+''' </summary>
+<Collection("MainForm")>
+Public Class PresetNameTests
+    Implements IClassFixture(Of ChargerLine)
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+    Private ReadOnly Line As ChargerLine
+
+    Public Sub New(ByVal Line As ChargerLine)
+        Me.Line = Line
+    End Sub
+
+    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
+        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
+    End Function
+
+    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
+        Dim Field As FieldInfo = GetType(MainForm).GetField(Name, Flags)
+        If Field IsNot Nothing Then Return Field.GetValue(F)
+        Return GetType(MainForm).GetProperty(Name, Flags).GetValue(F, Nothing)
+    End Function
+
+    <Fact>
+    Public Sub TypedNameIsSavedAsTyped()
+        Dim F As New MainForm()
+        Dim Saved As Boolean(,) = CType(MainForm.PresetData.Clone(), Boolean(,))
+        Try
+            Dim Box As TextBox = CType(Member(F, "Preset1NameL1"), TextBox)
+            Box.Text = ""
+            For Each C As Char In "LiPo 4S Race 2A"
+                ' Preset1NameL1_KeyPress sets NameL1KeyPressed before each key changes the text.
+                GetType(MainForm).GetField("NameL1KeyPressed", Flags).SetValue(F, True)
+                Box.AppendText(C)
+            Next
+            Assert.Equal("LiPo 4S Race 2A", Box.Text)
+            Assert.Equal("LiPo 4S Race 2A", RTrim(F.PresetNameL1Text(1)))
+        Finally
+            Array.Copy(Saved, MainForm.PresetData, Saved.Length)
+            F.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MemoryDumpOpensTheReport()
+        Dim F As New MainForm()
+        Dim Report As SubmitError = CType(Member(F, "SubmitWin"), SubmitError)
+        Try
+            Run(F, "openport", Line.Port)
+            Threading.Thread.Sleep(500)
+            Run(F, "MemoryDumpNow", CShort(0))
+            ' The next Timer1 tick opens the report; with NoDataCNT at NoDataMAX its DoWork only polls.
+            F.NoDataCNT = F.NoDataMAX
+            Run(F, "Timer1_Tick", Nothing, EventArgs.Empty)
+            Assert.True(Report.Visible)
+            Assert.True(Report.NewError)
+        Finally
+            For i As Integer = 1 To 100
+                If Not CBool(Member(F, "DoWorkBusy")) Then Exit For
+                Threading.Thread.Sleep(50)
+            Next
+            Report.Hide()
+            Run(F, "openport", "")
+            F.Dispose()
+        End Try
+    End Sub
+
+End Class
