@@ -33,7 +33,7 @@ Partial Public Class MainForm
     ''' True while the safety-code MsgBox is open, so timer ticks do not stack a second one.
     ''' </summary>
     Private CoreDumpMessageShowing As Boolean
-    ' True once DoWork has read the safety-code log; Timer1_Tick then opens it as a new report.
+    ' True once DoWork has read the safety-code log or a memory dump; Timer1_Tick then opens it as a new report.
     Private NewErrorRead As Boolean
     ''' <summary>
     ''' The PARALLEL PACKS preset upgrade runs once per run.
