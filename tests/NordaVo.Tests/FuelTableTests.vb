@@ -9,18 +9,6 @@ Imports NordaVo
 <Collection("MainForm")>
 Public Class FuelTableTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim P As PropertyInfo = GetType(MainForm).GetProperty(Name, Flags)
-        If P IsNot Nothing Then Return P.GetValue(F, Nothing)
-        Return GetType(MainForm).GetField(Name, Flags).GetValue(F)
-    End Function
-
     ' One charge of N samples: the volts rise with the Ah in, the last 10 samples in the CV stage.
     Private Shared Sub RecordCharge(ByVal F As MainForm, ByVal Cycle As Short, ByVal Amps As Single, ByVal Volts As Single, ByVal N As Integer)
         Dim I As Integer
@@ -31,7 +19,7 @@ Public Class FuelTableTests
             F.AvgCellVolts(0) = Volts + 0.5F * I / N
             F.AHSUMIN(0) = I * 2160.0F
             F.CVStarted(0) = I > N - 10
-            Run(F, "OutputLine")
+            ChargerLinkTests.Run(F, "OutputLine")
         Next
     End Sub
 
@@ -51,20 +39,20 @@ Public Class FuelTableTests
             F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
             F.Show()
             Application.DoEvents()
-            CType(Member(F, "Timer1"), Timer).Enabled = False
+            CType(ChargerLinkTests.Member(F, "Timer1"), Timer).Enabled = False
             Assert.True(F.StartWithPresets())
             MainForm.Preset(0) = 1
-            Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
+            Dim DS As DataSetRenrafen = CType(ChargerLinkTests.Member(F, "DataSetRenrafen"), DataSetRenrafen)
             DS.Clear()
             F.GenerateFuel(0) = True
             ' Cycle 1 charges at half the current of cycle 2, whose volts are 40 mV higher.
             RecordCharge(F, 1, 0.5F, 3.7F, 70)
-            Run(F, "AttachChargeInfo")
+            ChargerLinkTests.Run(F, "AttachChargeInfo")
             F.Mode(0) = 8
-            Run(F, "OutputLine")
+            ChargerLinkTests.Run(F, "OutputLine")
             RecordCharge(F, 2, 1.0F, 3.74F, 70)
 
-            Run(F, "GenerateFuelTable")
+            ChargerLinkTests.Run(F, "GenerateFuelTable")
             Assert.Equal(0, Boxes)
 
             ' Cycle 2's pre-CV samples less the 40 mV offset (0% at most 3.3 V): at 50%, its 31st of

@@ -17,22 +17,12 @@ Public Class PresetNameTests
         Me.Line = Line
     End Sub
 
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim Field As FieldInfo = GetType(MainForm).GetField(Name, Flags)
-        If Field IsNot Nothing Then Return Field.GetValue(F)
-        Return GetType(MainForm).GetProperty(Name, Flags).GetValue(F, Nothing)
-    End Function
-
     <Fact>
     Public Sub TypedNameIsSavedAsTyped()
         Dim F As New MainForm()
         Dim Saved As Boolean(,) = CType(MainForm.PresetData.Clone(), Boolean(,))
         Try
-            Dim Box As TextBox = CType(Member(F, "Preset1NameL1"), TextBox)
+            Dim Box As TextBox = CType(ChargerLinkTests.Member(F, "Preset1NameL1"), TextBox)
             Box.Text = ""
             For Each C As Char In "LiPo 4S Race 2A"
                 ' Preset1NameL1_KeyPress sets NameL1KeyPressed before each key changes the text.
@@ -50,23 +40,23 @@ Public Class PresetNameTests
     <Fact>
     Public Sub MemoryDumpOpensTheReport()
         Dim F As New MainForm()
-        Dim Report As SubmitError = CType(Member(F, "SubmitWin"), SubmitError)
+        Dim Report As SubmitError = CType(ChargerLinkTests.Member(F, "SubmitWin"), SubmitError)
         Try
-            Run(F, "openport", Line.Port)
+            ChargerLinkTests.Run(F, "openport", Line.Port)
             Threading.Thread.Sleep(500)
-            Run(F, "MemoryDumpNow", CShort(0))
+            ChargerLinkTests.Run(F, "MemoryDumpNow", CShort(0))
             ' The next Timer1 tick opens the report; with NoDataCNT at NoDataMAX its DoWork only polls.
             F.NoDataCNT = F.NoDataMAX
-            Run(F, "Timer1_Tick", Nothing, EventArgs.Empty)
+            ChargerLinkTests.Run(F, "Timer1_Tick", Nothing, EventArgs.Empty)
             Assert.True(Report.Visible)
             Assert.True(Report.NewError)
         Finally
             For i As Integer = 1 To 100
-                If Not CBool(Member(F, "DoWorkBusy")) Then Exit For
+                If Not CBool(ChargerLinkTests.Member(F, "DoWorkBusy")) Then Exit For
                 Threading.Thread.Sleep(50)
             Next
             Report.Hide()
-            Run(F, "openport", "")
+            ChargerLinkTests.Run(F, "openport", "")
             F.Dispose()
         End Try
     End Sub
