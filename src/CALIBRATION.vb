@@ -4,7 +4,8 @@ Imports System.IO.Ports
 ''' </summary>
 Public Class Calibration
 
-    Private Sub SensorTest_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub SensorTest_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Me.Hide()
     End Sub
 

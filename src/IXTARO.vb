@@ -2,6 +2,7 @@ Public Class IXTARO
     Public Command As Short = 0
     Public PackStr As Char = "l"c
     Private Sub START_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Me.Hide()
     End Sub
 

@@ -68,9 +68,11 @@ Partial Public Class MainForm
                                     PresetData(N, c) = PresetTemp(CShort(N - i), c) 'Start at i=0
                                 Next
                             Next
-                            ' Only bits 7 to 11 of row 45 and bits 9 to 13 of row 48 come from the
-                            ' file. The other bits in those rows keep the selected preset's own
-                            ' values.
+                            ' Only bits 7 to 13 of row 45 (the fuel offset) and bits 9 to 13 of row 48
+                            ' come from the file. The other bits in those rows keep the selected
+                            ' preset's own values.
+                            PresetData(CShort(i + 45), 13) = PresetTemp(45, 13)
+                            PresetData(CShort(i + 45), 12) = PresetTemp(45, 12)
                             PresetData(CShort(i + 45), 11) = PresetTemp(45, 11)
                             PresetData(CShort(i + 45), 10) = PresetTemp(45, 10)
                             PresetData(CShort(i + 45), 9) = PresetTemp(45, 9)

@@ -23,6 +23,7 @@ Public Class SubmitPCError
     End Sub
 
     Private Sub START_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Me.Hide()
     End Sub
 

@@ -21,6 +21,7 @@ Public Class WebEdit
     Public DownloadGraphName As String
 
     Private Sub START_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Me.Hide()
     End Sub
 

@@ -43,6 +43,7 @@ Public Class WebSubmit
     Private WebViewN3 As Integer
 
     Private Sub START_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Me.Hide()
     End Sub
 

@@ -68,4 +68,46 @@ Public Class FuelTableTests
         End Try
     End Sub
 
+    ' File > Import Fuel Table > from Preset (ImportFuelfromPreset_Click), the open dialog answered
+    ' with a .PS8 of preset 1 saved by FileSavePresetToFile: preset 2 takes its 7-bit offset.
+    <Fact>
+    Public Sub ImportedFuelTableKeepsTheOffset()
+        Dim F As New MainForm()
+        Dim PS8 As String = Path.Combine(Path.GetTempPath(), "ImportFuel.PS8")
+        Dim Answer As New Timer With {.Interval = 300}
+        AddHandler Answer.Tick, Sub()
+                                    For Each W As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        Dim Name As Control = Find(W, GetType(ComboBox), "")
+                                        Dim Open As Control = Find(W, GetType(Button), "Open")
+                                        If Name IsNot Nothing And Open IsNot Nothing Then Name.Text = PS8 : CType(Open, Button).PerformClick()
+                                    Next
+                                End Sub
+        Try
+            F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
+            F.Show()
+            Application.DoEvents()
+            CType(ChargerLinkTests.Member(F, "Timer1"), Timer).Enabled = False
+            Assert.True(F.StartWithPresets())
+            F.SaveRenrafenOffsetVal(1, 0.036F)
+            F.SaveChecksum(1, F.CalcPresetChecksum(1, False))
+            Assert.True(F.FileSavePresetToFile(PS8, 1, False, "", "", Date.Now, 0, ""))
+            F.ChangePreset(2, True)
+            Answer.Start()
+            ChargerLinkTests.Run(F, "ImportFuelfromPreset_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(36.0F, F.LoadRenrafenOffsetVal(2))
+        Finally
+            Answer.Stop()
+            F.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function Find(ByVal Parent As Control, ByVal Kind As Type, Optional ByVal Text As String = Nothing) As Control
+        For Each C As Control In Parent.Controls
+            If C.GetType() Is Kind And (Text Is Nothing OrElse C.Text = Text) Then Return C
+            Dim Inner As Control = Find(C, Kind, Text)
+            If Inner IsNot Nothing Then Return Inner
+        Next
+        Return Nothing
+    End Function
+
 End Class

@@ -57,4 +57,22 @@ Public Class MainFormViewTests
         End Try
     End Sub
 
+    ' Help > About shows VersionWin, a Calibration window; closed by the user, it only hides.
+    <Fact>
+    Public Sub AboutOpensAgainAfterTheUserClosesIt()
+        Dim F As New MainForm()
+        Dim About As Calibration = CType(Member(F, "VersionWin"), Calibration)
+        Try
+            ChargerLinkTests.Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
+            About.Close()
+            Application.DoEvents()
+            Assert.False(About.Visible)
+            ChargerLinkTests.Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
+            Assert.True(About.Visible)
+        Finally
+            About.Hide()
+            F.Dispose()
+        End Try
+    End Sub
+
 End Class
