@@ -57,6 +57,7 @@ Partial Public Class MainForm
     Friend WithEvents SetAmpsMOUT As System.Windows.Forms.Label
     Friend WithEvents ColdWeatherOUT As System.Windows.Forms.Label
     Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents SetAmpsMLabel As System.Windows.Forms.Label
     Friend WithEvents Fuel1MOUT As System.Windows.Forms.Label
     Friend WithEvents Fuel1MLabel As System.Windows.Forms.Label
     Friend WithEvents Battery4MOUT As System.Windows.Forms.Label

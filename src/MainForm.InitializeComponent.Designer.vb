@@ -1348,6 +1348,7 @@ Partial Class MainForm
         Me.TimerOUT = New System.Windows.Forms.Label()
         Me.PackSumMOUT = New System.Windows.Forms.Label()
         Me.Label28 = New System.Windows.Forms.Label()
+        Me.SetAmpsMLabel = New System.Windows.Forms.Label()
         Me.SetAmpsMOUT = New System.Windows.Forms.Label()
         Me.ColdWeatherOUT = New System.Windows.Forms.Label()
         Me.Label21 = New System.Windows.Forms.Label()
@@ -1783,7 +1784,7 @@ Partial Class MainForm
         'LibraryFileRestorePresets
         '
         Me.LibraryFileRestorePresets.Index = 1
-        Me.LibraryFileRestorePresets.Text = "&Restore Library Presets..."
+        Me.LibraryFileRestorePresets.Text = "&Restore User Presets..."
         '
         'MenuItem17
         '
@@ -2003,6 +2004,7 @@ Partial Class MainForm
         Me.CellsMPanel.Controls.Add(Me.PackSumMOUT)
         Me.CellsMPanel.Controls.Add(Me.CurrentMLabel)
         Me.CellsMPanel.Controls.Add(Me.CurrentMOUT)
+        Me.CellsMPanel.Controls.Add(Me.SetAmpsMLabel)
         Me.CellsMPanel.Controls.Add(Me.SetAmpsMOUT)
         Me.CellsMPanel.Controls.Add(Me.CyclesMOUT)
         Me.CellsMPanel.Controls.Add(Me.Fuel1MLabel)
@@ -2172,7 +2174,7 @@ Partial Class MainForm
         '
         'PackSumMOUT
         '
-        Me.PackSumMOUT.Location = New System.Drawing.Point(184, 304)
+        Me.PackSumMOUT.Location = New System.Drawing.Point(184, 284)
         Me.PackSumMOUT.Name = "PackSumMOUT"
         Me.PackSumMOUT.Size = New System.Drawing.Size(150, 18)
         Me.PackSumMOUT.TabIndex = 18
@@ -2180,7 +2182,7 @@ Partial Class MainForm
         '
         'CurrentMLabel
         '
-        Me.CurrentMLabel.Location = New System.Drawing.Point(184, 224)
+        Me.CurrentMLabel.Location = New System.Drawing.Point(4, 224)
         Me.CurrentMLabel.Name = "CurrentMLabel"
         Me.CurrentMLabel.Size = New System.Drawing.Size(150, 18)
         Me.CurrentMLabel.TabIndex = 19
@@ -2188,7 +2190,7 @@ Partial Class MainForm
         '
         'CurrentMOUT
         '
-        Me.CurrentMOUT.Location = New System.Drawing.Point(4, 244)
+        Me.CurrentMOUT.Location = New System.Drawing.Point(184, 224)
         Me.CurrentMOUT.Name = "CurrentMOUT"
         Me.CurrentMOUT.Size = New System.Drawing.Size(150, 18)
         Me.CurrentMOUT.TabIndex = 20
@@ -2196,7 +2198,7 @@ Partial Class MainForm
         '
         'SetAmpsMOUT
         '
-        Me.SetAmpsMOUT.Location = New System.Drawing.Point(4, 344)
+        Me.SetAmpsMOUT.Location = New System.Drawing.Point(184, 304)
         Me.SetAmpsMOUT.Name = "SetAmpsMOUT"
         Me.SetAmpsMOUT.Size = New System.Drawing.Size(150, 18)
         Me.SetAmpsMOUT.TabIndex = 21
@@ -2284,7 +2286,7 @@ Partial Class MainForm
         '
         'ColdWeatherOUT
         '
-        Me.ColdWeatherOUT.Location = New System.Drawing.Point(4, 224)
+        Me.ColdWeatherOUT.Location = New System.Drawing.Point(184, 364)
         Me.ColdWeatherOUT.Name = "ColdWeatherOUT"
         Me.ColdWeatherOUT.Size = New System.Drawing.Size(150, 18)
         Me.ColdWeatherOUT.TabIndex = 32
@@ -2300,7 +2302,7 @@ Partial Class MainForm
         '
         'NodeChargingOUT
         '
-        Me.NodeChargingOUT.Location = New System.Drawing.Point(4, 304)
+        Me.NodeChargingOUT.Location = New System.Drawing.Point(4, 344)
         Me.NodeChargingOUT.Name = "NodeChargingOUT"
         Me.NodeChargingOUT.Size = New System.Drawing.Size(150, 18)
         Me.NodeChargingOUT.TabIndex = 34
@@ -2316,11 +2318,11 @@ Partial Class MainForm
         '
         'Label28
         '
-        Me.Label28.Location = New System.Drawing.Point(184, 284)
+        Me.Label28.Location = New System.Drawing.Point(4, 244)
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(150, 18)
         Me.Label28.TabIndex = 36
-        Me.Label28.Text = ""
+        Me.Label28.Text = "Cycles ="
         '
         'Label21
         '
@@ -2328,7 +2330,15 @@ Partial Class MainForm
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(150, 18)
         Me.Label21.TabIndex = 37
-        Me.Label21.Text = ""
+        Me.Label21.Text = "Pack Sum ="
+        '
+        'SetAmpsMLabel
+        '
+        Me.SetAmpsMLabel.Location = New System.Drawing.Point(4, 304)
+        Me.SetAmpsMLabel.Name = "SetAmpsMLabel"
+        Me.SetAmpsMLabel.Size = New System.Drawing.Size(150, 18)
+        Me.SetAmpsMLabel.TabIndex = 38
+        Me.SetAmpsMLabel.Text = "Set Amps ="
         '
         'CellsSPanel
         '
@@ -2696,7 +2706,7 @@ Partial Class MainForm
         '
         'mOhm1MLabel
         '
-        Me.mOhm1MLabel.Location = New System.Drawing.Point(184, 4)
+        Me.mOhm1MLabel.Location = New System.Drawing.Point(4, 24)
         Me.mOhm1MLabel.Name = "mOhm1MLabel"
         Me.mOhm1MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm1MLabel.TabIndex = 0
@@ -2704,7 +2714,7 @@ Partial Class MainForm
         '
         'mOhm1MOUT
         '
-        Me.mOhm1MOUT.Location = New System.Drawing.Point(4, 24)
+        Me.mOhm1MOUT.Location = New System.Drawing.Point(184, 24)
         Me.mOhm1MOUT.Name = "mOhm1MOUT"
         Me.mOhm1MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm1MOUT.TabIndex = 1
@@ -2712,7 +2722,7 @@ Partial Class MainForm
         '
         'mOhm2MLabel
         '
-        Me.mOhm2MLabel.Location = New System.Drawing.Point(184, 24)
+        Me.mOhm2MLabel.Location = New System.Drawing.Point(4, 44)
         Me.mOhm2MLabel.Name = "mOhm2MLabel"
         Me.mOhm2MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm2MLabel.TabIndex = 2
@@ -2720,7 +2730,7 @@ Partial Class MainForm
         '
         'mOhm2MOUT
         '
-        Me.mOhm2MOUT.Location = New System.Drawing.Point(4, 44)
+        Me.mOhm2MOUT.Location = New System.Drawing.Point(184, 44)
         Me.mOhm2MOUT.Name = "mOhm2MOUT"
         Me.mOhm2MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm2MOUT.TabIndex = 3
@@ -2728,7 +2738,7 @@ Partial Class MainForm
         '
         'mOhm3MLabel
         '
-        Me.mOhm3MLabel.Location = New System.Drawing.Point(184, 44)
+        Me.mOhm3MLabel.Location = New System.Drawing.Point(4, 64)
         Me.mOhm3MLabel.Name = "mOhm3MLabel"
         Me.mOhm3MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm3MLabel.TabIndex = 4
@@ -2736,7 +2746,7 @@ Partial Class MainForm
         '
         'mOhm3MOUT
         '
-        Me.mOhm3MOUT.Location = New System.Drawing.Point(4, 64)
+        Me.mOhm3MOUT.Location = New System.Drawing.Point(184, 64)
         Me.mOhm3MOUT.Name = "mOhm3MOUT"
         Me.mOhm3MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm3MOUT.TabIndex = 5
@@ -2744,7 +2754,7 @@ Partial Class MainForm
         '
         'mOhm4MLabel
         '
-        Me.mOhm4MLabel.Location = New System.Drawing.Point(184, 64)
+        Me.mOhm4MLabel.Location = New System.Drawing.Point(4, 84)
         Me.mOhm4MLabel.Name = "mOhm4MLabel"
         Me.mOhm4MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm4MLabel.TabIndex = 6
@@ -2752,7 +2762,7 @@ Partial Class MainForm
         '
         'mOhm4MOUT
         '
-        Me.mOhm4MOUT.Location = New System.Drawing.Point(4, 84)
+        Me.mOhm4MOUT.Location = New System.Drawing.Point(184, 84)
         Me.mOhm4MOUT.Name = "mOhm4MOUT"
         Me.mOhm4MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm4MOUT.TabIndex = 7
@@ -2760,7 +2770,7 @@ Partial Class MainForm
         '
         'mOhm5MLabel
         '
-        Me.mOhm5MLabel.Location = New System.Drawing.Point(184, 84)
+        Me.mOhm5MLabel.Location = New System.Drawing.Point(4, 104)
         Me.mOhm5MLabel.Name = "mOhm5MLabel"
         Me.mOhm5MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm5MLabel.TabIndex = 8
@@ -2768,7 +2778,7 @@ Partial Class MainForm
         '
         'mOhm5MOUT
         '
-        Me.mOhm5MOUT.Location = New System.Drawing.Point(4, 104)
+        Me.mOhm5MOUT.Location = New System.Drawing.Point(184, 104)
         Me.mOhm5MOUT.Name = "mOhm5MOUT"
         Me.mOhm5MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm5MOUT.TabIndex = 9
@@ -2776,7 +2786,7 @@ Partial Class MainForm
         '
         'mOhm6MLabel
         '
-        Me.mOhm6MLabel.Location = New System.Drawing.Point(184, 104)
+        Me.mOhm6MLabel.Location = New System.Drawing.Point(4, 124)
         Me.mOhm6MLabel.Name = "mOhm6MLabel"
         Me.mOhm6MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm6MLabel.TabIndex = 10
@@ -2784,7 +2794,7 @@ Partial Class MainForm
         '
         'mOhm6MOUT
         '
-        Me.mOhm6MOUT.Location = New System.Drawing.Point(4, 124)
+        Me.mOhm6MOUT.Location = New System.Drawing.Point(184, 124)
         Me.mOhm6MOUT.Name = "mOhm6MOUT"
         Me.mOhm6MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm6MOUT.TabIndex = 11
@@ -2792,7 +2802,7 @@ Partial Class MainForm
         '
         'mOhm7MLabel
         '
-        Me.mOhm7MLabel.Location = New System.Drawing.Point(184, 124)
+        Me.mOhm7MLabel.Location = New System.Drawing.Point(4, 144)
         Me.mOhm7MLabel.Name = "mOhm7MLabel"
         Me.mOhm7MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm7MLabel.TabIndex = 12
@@ -2800,7 +2810,7 @@ Partial Class MainForm
         '
         'mOhm7MOUT
         '
-        Me.mOhm7MOUT.Location = New System.Drawing.Point(4, 144)
+        Me.mOhm7MOUT.Location = New System.Drawing.Point(184, 144)
         Me.mOhm7MOUT.Name = "mOhm7MOUT"
         Me.mOhm7MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm7MOUT.TabIndex = 13
@@ -2808,7 +2818,7 @@ Partial Class MainForm
         '
         'mOhm8MLabel
         '
-        Me.mOhm8MLabel.Location = New System.Drawing.Point(184, 144)
+        Me.mOhm8MLabel.Location = New System.Drawing.Point(4, 164)
         Me.mOhm8MLabel.Name = "mOhm8MLabel"
         Me.mOhm8MLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm8MLabel.TabIndex = 14
@@ -2816,7 +2826,7 @@ Partial Class MainForm
         '
         'mOhm8MOUT
         '
-        Me.mOhm8MOUT.Location = New System.Drawing.Point(4, 164)
+        Me.mOhm8MOUT.Location = New System.Drawing.Point(184, 164)
         Me.mOhm8MOUT.Name = "mOhm8MOUT"
         Me.mOhm8MOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm8MOUT.TabIndex = 15
@@ -2864,7 +2874,7 @@ Partial Class MainForm
         '
         'mOhm1SLabel
         '
-        Me.mOhm1SLabel.Location = New System.Drawing.Point(184, 4)
+        Me.mOhm1SLabel.Location = New System.Drawing.Point(4, 24)
         Me.mOhm1SLabel.Name = "mOhm1SLabel"
         Me.mOhm1SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm1SLabel.TabIndex = 1
@@ -2872,7 +2882,7 @@ Partial Class MainForm
         '
         'mOhm1SOUT
         '
-        Me.mOhm1SOUT.Location = New System.Drawing.Point(4, 24)
+        Me.mOhm1SOUT.Location = New System.Drawing.Point(184, 24)
         Me.mOhm1SOUT.Name = "mOhm1SOUT"
         Me.mOhm1SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm1SOUT.TabIndex = 2
@@ -2880,7 +2890,7 @@ Partial Class MainForm
         '
         'mOhm2SLabel
         '
-        Me.mOhm2SLabel.Location = New System.Drawing.Point(184, 24)
+        Me.mOhm2SLabel.Location = New System.Drawing.Point(4, 44)
         Me.mOhm2SLabel.Name = "mOhm2SLabel"
         Me.mOhm2SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm2SLabel.TabIndex = 3
@@ -2888,7 +2898,7 @@ Partial Class MainForm
         '
         'mOhm2SOUT
         '
-        Me.mOhm2SOUT.Location = New System.Drawing.Point(4, 44)
+        Me.mOhm2SOUT.Location = New System.Drawing.Point(184, 44)
         Me.mOhm2SOUT.Name = "mOhm2SOUT"
         Me.mOhm2SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm2SOUT.TabIndex = 4
@@ -2896,7 +2906,7 @@ Partial Class MainForm
         '
         'mOhm3SLabel
         '
-        Me.mOhm3SLabel.Location = New System.Drawing.Point(184, 44)
+        Me.mOhm3SLabel.Location = New System.Drawing.Point(4, 64)
         Me.mOhm3SLabel.Name = "mOhm3SLabel"
         Me.mOhm3SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm3SLabel.TabIndex = 5
@@ -2904,7 +2914,7 @@ Partial Class MainForm
         '
         'mOhm3SOUT
         '
-        Me.mOhm3SOUT.Location = New System.Drawing.Point(4, 64)
+        Me.mOhm3SOUT.Location = New System.Drawing.Point(184, 64)
         Me.mOhm3SOUT.Name = "mOhm3SOUT"
         Me.mOhm3SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm3SOUT.TabIndex = 6
@@ -2912,7 +2922,7 @@ Partial Class MainForm
         '
         'mOhm4SLabel
         '
-        Me.mOhm4SLabel.Location = New System.Drawing.Point(184, 64)
+        Me.mOhm4SLabel.Location = New System.Drawing.Point(4, 84)
         Me.mOhm4SLabel.Name = "mOhm4SLabel"
         Me.mOhm4SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm4SLabel.TabIndex = 7
@@ -2920,7 +2930,7 @@ Partial Class MainForm
         '
         'mOhm4SOUT
         '
-        Me.mOhm4SOUT.Location = New System.Drawing.Point(4, 84)
+        Me.mOhm4SOUT.Location = New System.Drawing.Point(184, 84)
         Me.mOhm4SOUT.Name = "mOhm4SOUT"
         Me.mOhm4SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm4SOUT.TabIndex = 8
@@ -2928,7 +2938,7 @@ Partial Class MainForm
         '
         'mOhm5SLabel
         '
-        Me.mOhm5SLabel.Location = New System.Drawing.Point(184, 84)
+        Me.mOhm5SLabel.Location = New System.Drawing.Point(4, 104)
         Me.mOhm5SLabel.Name = "mOhm5SLabel"
         Me.mOhm5SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm5SLabel.TabIndex = 9
@@ -2936,7 +2946,7 @@ Partial Class MainForm
         '
         'mOhm5SOUT
         '
-        Me.mOhm5SOUT.Location = New System.Drawing.Point(4, 104)
+        Me.mOhm5SOUT.Location = New System.Drawing.Point(184, 104)
         Me.mOhm5SOUT.Name = "mOhm5SOUT"
         Me.mOhm5SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm5SOUT.TabIndex = 10
@@ -2944,7 +2954,7 @@ Partial Class MainForm
         '
         'mOhm6SLabel
         '
-        Me.mOhm6SLabel.Location = New System.Drawing.Point(184, 104)
+        Me.mOhm6SLabel.Location = New System.Drawing.Point(4, 124)
         Me.mOhm6SLabel.Name = "mOhm6SLabel"
         Me.mOhm6SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm6SLabel.TabIndex = 11
@@ -2952,7 +2962,7 @@ Partial Class MainForm
         '
         'mOhm6SOUT
         '
-        Me.mOhm6SOUT.Location = New System.Drawing.Point(4, 124)
+        Me.mOhm6SOUT.Location = New System.Drawing.Point(184, 124)
         Me.mOhm6SOUT.Name = "mOhm6SOUT"
         Me.mOhm6SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm6SOUT.TabIndex = 12
@@ -2960,7 +2970,7 @@ Partial Class MainForm
         '
         'mOhm7SLabel
         '
-        Me.mOhm7SLabel.Location = New System.Drawing.Point(184, 124)
+        Me.mOhm7SLabel.Location = New System.Drawing.Point(4, 144)
         Me.mOhm7SLabel.Name = "mOhm7SLabel"
         Me.mOhm7SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm7SLabel.TabIndex = 13
@@ -2968,7 +2978,7 @@ Partial Class MainForm
         '
         'mOhm7SOUT
         '
-        Me.mOhm7SOUT.Location = New System.Drawing.Point(4, 144)
+        Me.mOhm7SOUT.Location = New System.Drawing.Point(184, 144)
         Me.mOhm7SOUT.Name = "mOhm7SOUT"
         Me.mOhm7SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm7SOUT.TabIndex = 14
@@ -2976,7 +2986,7 @@ Partial Class MainForm
         '
         'mOhm8SLabel
         '
-        Me.mOhm8SLabel.Location = New System.Drawing.Point(184, 144)
+        Me.mOhm8SLabel.Location = New System.Drawing.Point(4, 164)
         Me.mOhm8SLabel.Name = "mOhm8SLabel"
         Me.mOhm8SLabel.Size = New System.Drawing.Size(150, 18)
         Me.mOhm8SLabel.TabIndex = 15
@@ -2984,7 +2994,7 @@ Partial Class MainForm
         '
         'mOhm8SOUT
         '
-        Me.mOhm8SOUT.Location = New System.Drawing.Point(4, 164)
+        Me.mOhm8SOUT.Location = New System.Drawing.Point(184, 164)
         Me.mOhm8SOUT.Name = "mOhm8SOUT"
         Me.mOhm8SOUT.Size = New System.Drawing.Size(150, 18)
         Me.mOhm8SOUT.TabIndex = 16
@@ -3069,7 +3079,7 @@ Partial Class MainForm
         '
         'SupplyMOUT
         '
-        Me.SupplyMOUT.Location = New System.Drawing.Point(4, 44)
+        Me.SupplyMOUT.Location = New System.Drawing.Point(184, 44)
         Me.SupplyMOUT.Name = "SupplyMOUT"
         Me.SupplyMOUT.Size = New System.Drawing.Size(150, 18)
         Me.SupplyMOUT.TabIndex = 1
@@ -3077,7 +3087,7 @@ Partial Class MainForm
         '
         'SupplyWattsMLabel
         '
-        Me.SupplyWattsMLabel.Location = New System.Drawing.Point(184, 44)
+        Me.SupplyWattsMLabel.Location = New System.Drawing.Point(4, 64)
         Me.SupplyWattsMLabel.Name = "SupplyWattsMLabel"
         Me.SupplyWattsMLabel.Size = New System.Drawing.Size(150, 18)
         Me.SupplyWattsMLabel.TabIndex = 2
@@ -3085,7 +3095,7 @@ Partial Class MainForm
         '
         'WattsMOUT
         '
-        Me.WattsMOUT.Location = New System.Drawing.Point(4, 64)
+        Me.WattsMOUT.Location = New System.Drawing.Point(184, 64)
         Me.WattsMOUT.Name = "WattsMOUT"
         Me.WattsMOUT.Size = New System.Drawing.Size(150, 18)
         Me.WattsMOUT.TabIndex = 3
@@ -3093,11 +3103,11 @@ Partial Class MainForm
         '
         'Label19
         '
-        Me.Label19.Location = New System.Drawing.Point(4, 4)
+        Me.Label19.Location = New System.Drawing.Point(4, 44)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(150, 18)
         Me.Label19.TabIndex = 4
-        Me.Label19.Text = ""
+        Me.Label19.Text = "Supply ="
         '
         'SupplyExpOUT
         '
@@ -3133,14 +3143,14 @@ Partial Class MainForm
         '
         'SupplySlaveNumBox
         '
-        Me.SupplySlaveNumBox.Location = New System.Drawing.Point(184, 44)
+        Me.SupplySlaveNumBox.Location = New System.Drawing.Point(184, 24)
         Me.SupplySlaveNumBox.Name = "SupplySlaveNumBox"
         Me.SupplySlaveNumBox.Size = New System.Drawing.Size(150, 21)
         Me.SupplySlaveNumBox.TabIndex = 0
         '
         'SupplySLabel
         '
-        Me.SupplySLabel.Location = New System.Drawing.Point(184, 24)
+        Me.SupplySLabel.Location = New System.Drawing.Point(4, 44)
         Me.SupplySLabel.Name = "SupplySLabel"
         Me.SupplySLabel.Size = New System.Drawing.Size(150, 18)
         Me.SupplySLabel.TabIndex = 1
@@ -3148,7 +3158,7 @@ Partial Class MainForm
         '
         'SupplySOUT
         '
-        Me.SupplySOUT.Location = New System.Drawing.Point(4, 44)
+        Me.SupplySOUT.Location = New System.Drawing.Point(184, 44)
         Me.SupplySOUT.Name = "SupplySOUT"
         Me.SupplySOUT.Size = New System.Drawing.Size(150, 18)
         Me.SupplySOUT.TabIndex = 2
@@ -7873,7 +7883,7 @@ Partial Class MainForm
         Me.Inc5mALabel.Name = "Inc5mALabel"
         Me.Inc5mALabel.Size = New System.Drawing.Size(190, 18)
         Me.Inc5mALabel.TabIndex = 16
-        Me.Inc5mALabel.Text = "Inc5m A"
+        Me.Inc5mALabel.Text = "Increment 5mA"
         '
         'Inc5mAList
         '
@@ -7910,7 +7920,7 @@ Partial Class MainForm
         Me.Add8mVLabel.Name = "Add8mVLabel"
         Me.Add8mVLabel.Size = New System.Drawing.Size(190, 18)
         Me.Add8mVLabel.TabIndex = 21
-        Me.Add8mVLabel.Text = "Add8m V"
+        Me.Add8mVLabel.Text = "Add 8mV"
         '
         'AutoAmpsModeLabel
         '
@@ -8807,7 +8817,7 @@ Partial Class MainForm
         Me.BalanceCSETLabel.Name = "BalanceCSETLabel"
         Me.BalanceCSETLabel.Size = New System.Drawing.Size(190, 18)
         Me.BalanceCSETLabel.TabIndex = 8
-        Me.BalanceCSETLabel.Text = "Balance CSET"
+        Me.BalanceCSETLabel.Text = "Bal Amps Limit CSET/10"
         '
         'BalanceCSETList
         '
@@ -8822,7 +8832,7 @@ Partial Class MainForm
         Me.BalanceSpeed16xLabel.Name = "BalanceSpeed16xLabel"
         Me.BalanceSpeed16xLabel.Size = New System.Drawing.Size(190, 18)
         Me.BalanceSpeed16xLabel.TabIndex = 10
-        Me.BalanceSpeed16xLabel.Text = "Balance Speed16x"
+        Me.BalanceSpeed16xLabel.Text = "Balance Speed"
         '
         'BalanceSpeed16xList
         '
@@ -9203,7 +9213,7 @@ Partial Class MainForm
         Me.FuelTable0Label.Name = "FuelTable0Label"
         Me.FuelTable0Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable0Label.TabIndex = 5
-        Me.FuelTable0Label.Text = "Fuel Table0"
+        Me.FuelTable0Label.Text = "Fuel 0%"
         '
         'FuelTable0List
         '
@@ -9218,7 +9228,7 @@ Partial Class MainForm
         Me.FuelTable40Label.Name = "FuelTable40Label"
         Me.FuelTable40Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable40Label.TabIndex = 7
-        Me.FuelTable40Label.Text = "Fuel Table40"
+        Me.FuelTable40Label.Text = "Fuel 40%"
         '
         'FuelTable40List
         '
@@ -9233,7 +9243,7 @@ Partial Class MainForm
         Me.FuelTable30Label.Name = "FuelTable30Label"
         Me.FuelTable30Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable30Label.TabIndex = 9
-        Me.FuelTable30Label.Text = "Fuel Table30"
+        Me.FuelTable30Label.Text = "Fuel 30%"
         '
         'FuelTable30List
         '
@@ -9248,7 +9258,7 @@ Partial Class MainForm
         Me.FuelTable20Label.Name = "FuelTable20Label"
         Me.FuelTable20Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable20Label.TabIndex = 11
-        Me.FuelTable20Label.Text = "Fuel Table20"
+        Me.FuelTable20Label.Text = "Fuel 20%"
         '
         'FuelTable20List
         '
@@ -9263,7 +9273,7 @@ Partial Class MainForm
         Me.FuelTable10Label.Name = "FuelTable10Label"
         Me.FuelTable10Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable10Label.TabIndex = 13
-        Me.FuelTable10Label.Text = "Fuel Table10"
+        Me.FuelTable10Label.Text = "Fuel 10%"
         '
         'FuelTable10List
         '
@@ -9293,7 +9303,7 @@ Partial Class MainForm
         Me.FuelTable100Label.Name = "FuelTable100Label"
         Me.FuelTable100Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable100Label.TabIndex = 17
-        Me.FuelTable100Label.Text = "Fuel Table100"
+        Me.FuelTable100Label.Text = "Fuel 100%"
         '
         'FuelTable100List
         '
@@ -9308,7 +9318,7 @@ Partial Class MainForm
         Me.FuelTable90Label.Name = "FuelTable90Label"
         Me.FuelTable90Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable90Label.TabIndex = 19
-        Me.FuelTable90Label.Text = "Fuel Table90"
+        Me.FuelTable90Label.Text = "Fuel 90%"
         '
         'FuelTable90List
         '
@@ -9323,7 +9333,7 @@ Partial Class MainForm
         Me.FuelTable80Label.Name = "FuelTable80Label"
         Me.FuelTable80Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable80Label.TabIndex = 21
-        Me.FuelTable80Label.Text = "Fuel Table80"
+        Me.FuelTable80Label.Text = "Fuel 80%"
         '
         'FuelTable80List
         '
@@ -9338,7 +9348,7 @@ Partial Class MainForm
         Me.FuelTable70Label.Name = "FuelTable70Label"
         Me.FuelTable70Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable70Label.TabIndex = 23
-        Me.FuelTable70Label.Text = "Fuel Table70"
+        Me.FuelTable70Label.Text = "Fuel 70%"
         '
         'FuelTable70List
         '
@@ -9353,7 +9363,7 @@ Partial Class MainForm
         Me.FuelTable60Label.Name = "FuelTable60Label"
         Me.FuelTable60Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable60Label.TabIndex = 25
-        Me.FuelTable60Label.Text = "Fuel Table60"
+        Me.FuelTable60Label.Text = "Fuel 60%"
         '
         'FuelTable60List
         '
@@ -9368,7 +9378,7 @@ Partial Class MainForm
         Me.FuelTable50Label.Name = "FuelTable50Label"
         Me.FuelTable50Label.Size = New System.Drawing.Size(190, 18)
         Me.FuelTable50Label.TabIndex = 27
-        Me.FuelTable50Label.Text = "Fuel Table50"
+        Me.FuelTable50Label.Text = "Fuel 50%"
         '
         'FuelTable50List
         '
@@ -9568,7 +9578,6 @@ Partial Class MainForm
         Me.TabOptions.Controls.Add(Me.SupplyCutOffList)
         Me.TabOptions.Controls.Add(Me.LoadOptionsBUT)
         Me.TabOptions.Controls.Add(Me.SaveOptionsBUT)
-        Me.TabOptions.Controls.Add(Me.FactoryRestore)
         Me.TabOptions.Controls.Add(Me.HKing)
         Me.TabOptions.Controls.Add(Me.Label54)
         Me.TabOptions.Controls.Add(Me.Label55)
@@ -10069,7 +10078,7 @@ Partial Class MainForm
         '
         'FactoryRestore
         '
-        Me.FactoryRestore.Location = New System.Drawing.Point(6, 416)
+        Me.FactoryRestore.Location = New System.Drawing.Point(6, 442)
         Me.FactoryRestore.Name = "FactoryRestore"
         Me.FactoryRestore.Size = New System.Drawing.Size(110, 23)
         Me.FactoryRestore.TabIndex = 28
@@ -10110,6 +10119,7 @@ Partial Class MainForm
         Me.TabFirmware.Controls.Add(Me.HelpFirmware)
         Me.TabFirmware.Controls.Add(Me.Firmware19KBS)
         Me.TabFirmware.Controls.Add(Me.FatboyWarning)
+        Me.TabFirmware.Controls.Add(Me.FactoryRestore)
         Me.TabFirmware.Controls.Add(Me.FirmwareBox)
         Me.TabFirmware.Location = New System.Drawing.Point(4, 22)
         Me.TabFirmware.Name = "TabFirmware"
@@ -10792,7 +10802,7 @@ Partial Class MainForm
         Me.SelreDex.Name = "SelreDex"
         Me.SelreDex.Size = New System.Drawing.Size(170, 20)
         Me.SelreDex.TabIndex = 5
-        Me.SelreDex.Text = "Selre Dex"
+        Me.SelreDex.Text = "Ham/wrt Commands"
         Me.SelreDex.UseVisualStyleBackColor = True
         '
         'CalOscillator
@@ -11128,7 +11138,7 @@ Partial Class MainForm
         '
         'TempLabel
         '
-        Me.TempLabel.Location = New System.Drawing.Point(471, 602)
+        Me.TempLabel.Location = New System.Drawing.Point(6, 294)
         Me.TempLabel.Name = "TempLabel"
         Me.TempLabel.Size = New System.Drawing.Size(150, 18)
         Me.TempLabel.TabIndex = 47
@@ -11136,7 +11146,7 @@ Partial Class MainForm
         '
         'TempOUT
         '
-        Me.TempOUT.Location = New System.Drawing.Point(6, 624)
+        Me.TempOUT.Location = New System.Drawing.Point(161, 294)
         Me.TempOUT.Name = "TempOUT"
         Me.TempOUT.Size = New System.Drawing.Size(150, 18)
         Me.TempOUT.TabIndex = 48
