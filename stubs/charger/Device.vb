@@ -181,6 +181,11 @@ Public Class Channel
     Public BpPwm(7) As Integer
     ' Cell mV per amp-second, and the mV per amp the shown cell volts carry above the resting ones.
     Private Pace, Rise As Double
+    ' The resistance measurement: each cell's voltage drop (mV) at the charge amps, taken 3 minutes
+    ' into a charge that started below 75% fuel (MeasureAt, its Seconds; -1: none due) and reported
+    ' until the next charge starts.
+    Private VrMv(7) As Double
+    Private VrAmps, MeasureAt As Double
     ' Modes still to run after the present one (a cycle discharges, then charges; a generate-fuel
     ' run charges first).
     Private NextModes As New List(Of Integer)
@@ -276,10 +281,18 @@ Public Class Channel
         CycleCount = 0
         Complete = False
         GenerateFuel = False
-        ' Cell mV per amp-second, so that a 1 A charge visibly moves the volts.
+        ' Cell mV per amp-second, so that a 1 A charge visibly moves the volts, and 80 mV of
+        ' resistance rise at the set current.
         Pace = 2
-        Rise = 0
+        Rise = 80 / SetAmps
         LastTick = Clock.ElapsedMilliseconds
+        If Mode = 6 Then NewCharge()
+    End Sub
+
+    Private Sub NewCharge()
+        Array.Clear(VrMv, 0, 8)
+        VrAmps = 0
+        MeasureAt = If((CellMv.Min() - 3300) / 0.9 < 750, Seconds + 180, -1)
     End Sub
 
     ' Runs the charge model up to now.
@@ -295,6 +308,14 @@ Public Class Channel
             ' current (CV), so that it never shows more than 4.2 V.
             Amps = SetAmps * Math.Min(1, Seconds / 5)
             If InCV() Then Amps = Math.Min(Amps, SetAmps * (4200 - CellMv.Max()) / (50 + SetAmps * Rise))
+            If MeasureAt >= 0 And Seconds >= MeasureAt Then
+                ' Each cell's rise at these amps, with the cells' spread of the charge pace.
+                MeasureAt = -1
+                VrAmps = Amps
+                For I = 0 To CellMv.Length - 1
+                    VrMv(I) = Amps * Rise * (1 + I / 50)
+                Next
+            End If
             If Seconds > 5 And Amps < SetAmps / 10 Then NextMode()
             MahIn += Amps * Dt / 3.6
         ElseIf Mode = 8 Then
@@ -320,6 +341,7 @@ Public Class Channel
             If Mode = 6 Then
                 CycleCount += 1
                 MahIn = 0
+                NewCharge()
             End If
         Else
             Complete = True
@@ -357,8 +379,13 @@ Public Class Channel
         Flags = 0
         If GenerateFuel Then Flags = Flags Or (1 << 5)
         If Complete Then Flags = Flags Or (1 << 8)
+        If VrAmps > 0 Then Flags = Flags Or (1 << 12)            ' ShowVR: resistances measured
         Put(P, 44, Flags)
         Put(P, 46, Flags2 Or If(Mode = 8, 1 << 1, 0))            ' flags #2, bit 1 discharge enabled
+        For I = 0 To 7
+            Put(P, 52 + 2 * I, CInt(VrMv(I) / 4550 * 4095 * 8))  ' cell voltage drops (x BADCMult / 4095 / 8)
+        Next
+        Put(P, 68, CInt(VrAmps * 600))                           ' amps of the measurement
         Put(P, 74, CInt((CellMv.Max() + Ir) / 4550 * 4095 * 16)) ' highest cell volts
         Flags = 1 << 5                                           ' preset good
         If Mode = 6 And InCV() Then Flags = Flags Or (1 << 4)     ' CV stage
@@ -370,6 +397,7 @@ Public Class Channel
         If Mode = 8 Then Put(P, 92, CInt(SetAmps * 600))          ' DSET
         Put(P, 94, DschPwm)
         Put(P, 104, 1200)                                        ' supply at start
+        Put(P, 114, 0)                                           ' VROffset: no lead resistance
         Put(P, 116, CInt(Amps * 600))                            ' slow average amps
         If Master Then Put(P, 120, SlaveMask)
         For I = 0 To 7

@@ -199,4 +199,32 @@ Public Class ChargerLinkTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A stand-in channel's status frame 3 minutes into a 1 A charge from below 75% fuel, decoded by
+    ''' ConvertData: each cell's resistance is the stand-in's rise, 80 mV at the set amps, with its
+    ''' cells' spread; ConvertData takes an eighth off the top cell's.
+    ''' </summary>
+    <Fact>
+    Public Sub ChargeReportsTheCellResistances()
+        Dim Ch As New Charger.Channel(4)
+        Ch.Button("C"c)
+        Ch.Seconds = 180
+        Ch.Advance()
+        Dim Frame() As Byte = Ch.Status(True)
+        Using F As New MainForm()
+            For I = 0 To 146
+                MainForm.MSInBytes(0, I) = Frame(I)
+            Next
+            ' The cell count is read after the resistances, so the second frame knows the top cell.
+            Run(F, "ConvertData", 0S)
+            Run(F, "ConvertData", 0S)
+            Assert.True(F.ShowVR(0))
+            Assert.Equal(0.0F, F.VROffset(0))
+            Assert.Equal(80.0, F.mOhm1(0), 0.1)
+            Assert.Equal(81.6, F.mOhm2(0), 0.1)
+            Assert.Equal(83.2, F.mOhm3(0), 0.1)
+            Assert.Equal(84.8 * 7 / 8, F.mOhm4(0), 0.1)
+        End Using
+    End Sub
+
 End Class
