@@ -65,7 +65,6 @@ Public Class MainFormViewTests
         Try
             ChargerLinkTests.Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
             About.Close()
-            Application.DoEvents()
             Assert.False(About.Visible)
             ChargerLinkTests.Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
             Assert.True(About.Visible)
