@@ -23,6 +23,15 @@ Public Class FuelTableTests
         Next
     End Sub
 
+    ' The main window shown with the example presets of its build folder, its timer stopped.
+    Private Shared Sub ShowWithExamplePresets(ByVal F As MainForm)
+        F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
+        F.Show()
+        Application.DoEvents()
+        CType(ChargerLinkTests.Member(F, "Timer1"), Timer).Enabled = False
+        Assert.True(F.StartWithPresets())
+    End Sub
+
     <Fact>
     Public Sub AGenerateFuelGraphFillsTheFuelTable()
         Dim F As New MainForm()
@@ -36,11 +45,7 @@ Public Class FuelTableTests
                                 End Sub
         Closer.Start()
         Try
-            F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
-            F.Show()
-            Application.DoEvents()
-            CType(ChargerLinkTests.Member(F, "Timer1"), Timer).Enabled = False
-            Assert.True(F.StartWithPresets())
+            ShowWithExamplePresets(F)
             MainForm.Preset(0) = 1
             Dim DS As DataSetRenrafen = CType(ChargerLinkTests.Member(F, "DataSetRenrafen"), DataSetRenrafen)
             DS.Clear()
@@ -83,11 +88,7 @@ Public Class FuelTableTests
                                     Next
                                 End Sub
         Try
-            F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
-            F.Show()
-            Application.DoEvents()
-            CType(ChargerLinkTests.Member(F, "Timer1"), Timer).Enabled = False
-            Assert.True(F.StartWithPresets())
+            ShowWithExamplePresets(F)
             F.SaveRenrafenOffsetVal(1, 0.036F)
             F.SaveChecksum(1, F.CalcPresetChecksum(1, False))
             Assert.True(F.FileSavePresetToFile(PS8, 1, False, "", "", Date.Now, 0, ""))
