@@ -399,6 +399,7 @@ Public Class Channel
         Put(P, 104, 1200)                                        ' supply at start
         Put(P, 114, 0)                                           ' VROffset: no lead resistance
         Put(P, 116, CInt(Amps * 600))                            ' slow average amps
+        Put(P, 118, CInt(If(Mode = 6, SetAmps, PresetAmps()) * 600))   ' charge amps: the charge's, else the preset's
         If Master Then Put(P, 120, SlaveMask)
         For I = 0 To 7
             P(124 + I) = BpPwm(I)                                ' balance-port PWMs

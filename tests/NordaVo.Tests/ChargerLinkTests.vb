@@ -202,7 +202,8 @@ Public Class ChargerLinkTests
     ''' <summary>
     ''' A stand-in channel's status frame 3 minutes into a 1 A charge from below 75% fuel, decoded by
     ''' ConvertData: each cell's resistance is the stand-in's rise, 80 mV at the set amps, with its
-    ''' cells' spread; ConvertData takes an eighth off the top cell's.
+    ''' cells' spread; ConvertData takes an eighth off the top cell's. The charge amps, x 600, are what
+    ''' the preset's second line shows (PresetNameL2AutoTextRAM).
     ''' </summary>
     <Fact>
     Public Sub ChargeReportsTheCellResistances()
@@ -218,6 +219,7 @@ Public Class ChargerLinkTests
             ' The cell count is read after the resistances, so the second frame knows the top cell.
             Run(F, "ConvertData", 0S)
             Run(F, "ConvertData", 0S)
+            Assert.Equal(600.0F, MainForm.ManualRenrafenAmps(0))
             Assert.True(F.ShowVR(0))
             Assert.Equal(0.0F, F.VROffset(0))
             Assert.Equal(80.0, F.mOhm1(0), 0.1)
