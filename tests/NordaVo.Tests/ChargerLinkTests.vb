@@ -69,22 +69,11 @@ End Class
 Public Class ChargerLinkTests
     Implements IClassFixture(Of ChargerLine)
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly Line As ChargerLine
 
     Public Sub New(ByVal Line As ChargerLine)
         Me.Line = Line
     End Sub
-
-    Friend Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
-    Friend Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim Field As FieldInfo = GetType(MainForm).GetField(Name, Flags)
-        If Field IsNot Nothing Then Return Field.GetValue(F)
-        Return GetType(MainForm).GetProperty(Name, Flags).GetValue(F, Nothing)
-    End Function
 
     ''' <summary>
     ''' A main form with its port opened on the stand-in by openport, as the program opens a port.

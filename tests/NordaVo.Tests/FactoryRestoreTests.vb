@@ -12,7 +12,6 @@ Imports NordaVo
 Public Class FactoryRestoreTests
     Implements IClassFixture(Of ChargerLine)
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly Line As ChargerLine
     ' The program's working folder: the data files are copied there with their folders.
     Private ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
@@ -21,16 +20,6 @@ Public Class FactoryRestoreTests
     Public Sub New(ByVal Line As ChargerLine)
         Me.Line = Line
     End Sub
-
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim Field As FieldInfo = GetType(MainForm).GetField(Name, Flags)
-        If Field IsNot Nothing Then Return Field.GetValue(F)
-        Return GetType(MainForm).GetProperty(Name, Flags).GetValue(F, Nothing)
-    End Function
 
     ' Under Mono a message box is a form; this timer, ticking inside the box's modal loop, closes
     ' it as a user pressing OK would, and counts it.

@@ -17,16 +17,6 @@ Public Class FirmwareTests
         Me.Line = Line
     End Sub
 
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim Field As FieldInfo = GetType(MainForm).GetField(Name, Flags)
-        If Field IsNot Nothing Then Return Field.GetValue(F)
-        Return GetType(MainForm).GetProperty(Name, Flags).GetValue(F, Nothing)
-    End Function
-
     ' Under Mono a message box is a form, and this timer (ticking inside the box's modal loop)
     ' answers it as a user would: Yes where there is a Yes, else OK. Each box's text is kept
     ' (msgbox_text and buttons are fields of Mono's message box form).

@@ -10,18 +10,6 @@ Public Class FormsTests
         GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(but, New Object() {EventArgs.Empty})
     End Sub
 
-    ' The MainForm instance the forms use (My.Forms.MainForm).
-    Private Shared Function DefaultMainForm() As NordaVo.MainForm
-        Dim myProject As Type = GetType(NordaVo.MainForm).Assembly.GetType("NordaVo.My.MyProject")
-        Dim forms As Object = myProject.GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
-        Return CType(forms.GetType().GetProperty("MainForm").GetValue(forms, Nothing), NordaVo.MainForm)
-    End Function
-
-    ' A Friend designer member of MainForm (DataSetRenrafen, DataSetLog).
-    Private Shared Function Member(main As NordaVo.MainForm, name As String) As Object
-        Return GetType(NordaVo.MainForm).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(main, Nothing)
-    End Function
-
     ' The start letters DoWork sends for each START.Command, read from src/MainForm.9.vb:
     ' upper case (UseBananas checked) first, then lower case.
     Private Shared Function DoWorkLetters() As Dictionary(Of Short, String)

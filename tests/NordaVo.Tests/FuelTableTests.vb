@@ -19,7 +19,7 @@ Public Class FuelTableTests
             F.AvgCellVolts(0) = Volts + 0.5F * I / N
             F.AHSUMIN(0) = I * 2160.0F
             F.CVStarted(0) = I > N - 10
-            ChargerLinkTests.Run(F, "OutputLine")
+            Run(F, "OutputLine")
         Next
     End Sub
 
@@ -28,7 +28,7 @@ Public Class FuelTableTests
         F.LibraryDirectory = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
         F.Show()
         Application.DoEvents()
-        CType(ChargerLinkTests.Member(F, "Timer1"), Timer).Enabled = False
+        CType(Member(F, "Timer1"), Timer).Enabled = False
         Assert.True(F.StartWithPresets())
     End Sub
 
@@ -47,17 +47,17 @@ Public Class FuelTableTests
         Try
             ShowWithExamplePresets(F)
             MainForm.Preset(0) = 1
-            Dim DS As DataSetRenrafen = CType(ChargerLinkTests.Member(F, "DataSetRenrafen"), DataSetRenrafen)
+            Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
             DS.Clear()
             F.GenerateFuel(0) = True
             ' Cycle 1 charges at half the current of cycle 2, whose volts are 40 mV higher.
             RecordCharge(F, 1, 0.5F, 3.7F, 70)
-            ChargerLinkTests.Run(F, "AttachChargeInfo")
+            Run(F, "AttachChargeInfo")
             F.Mode(0) = 8
-            ChargerLinkTests.Run(F, "OutputLine")
+            Run(F, "OutputLine")
             RecordCharge(F, 2, 1.0F, 3.74F, 70)
 
-            ChargerLinkTests.Run(F, "GenerateFuelTable")
+            Run(F, "GenerateFuelTable")
             Assert.Equal(0, Boxes)
 
             ' Cycle 2's pre-CV samples less the 40 mV offset (0% at most 3.3 V): at 50%, its 31st of
@@ -94,7 +94,7 @@ Public Class FuelTableTests
             Assert.True(F.FileSavePresetToFile(PS8, 1, False, "", "", Date.Now, 0, ""))
             F.ChangePreset(2, True)
             Answer.Start()
-            ChargerLinkTests.Run(F, "ImportFuelfromPreset_Click", Nothing, EventArgs.Empty)
+            Run(F, "ImportFuelfromPreset_Click", Nothing, EventArgs.Empty)
             Assert.Equal(36.0F, F.LoadRenrafenOffsetVal(2))
         Finally
             Answer.Stop()

@@ -12,24 +12,6 @@ Public Class GraphsTests
 
     Private Shared ReadOnly Views() As String = {"ViewAmps", "ViewCellVolts", "ViewFallBack", "ViewFuel", "ViewIR", "ViewCapacity", "ViewPack", "ViewCellvsAhr", "ViewStatistics", "ViewSupply", "ViewSAmps"}
 
-    Private Shared Function Member(ByVal O As Object, ByVal Name As String) As Object
-        Dim P As PropertyInfo = O.GetType().GetProperty(Name, Flags)
-        If P IsNot Nothing Then Return P.GetValue(O, Nothing)
-        Return O.GetType().GetField(Name, Flags).GetValue(O)
-    End Function
-
-    Private Shared Function Run(ByVal O As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return O.GetType().GetMethod(Name, Flags).Invoke(O, Args)
-    End Function
-
-    ''' <summary>
-    ''' My.Forms.MainForm of the program.
-    ''' </summary>
-    Private Shared Function DefaultMainForm() As MainForm
-        Dim Forms As Object = GetType(MainForm).Assembly.GetType("NordaVo.My.MyProject").GetProperty("Forms", Flags).GetValue(Nothing, Nothing)
-        Return CType(Forms.GetType().GetProperty("MainForm", Flags).GetValue(Forms, Nothing), MainForm)
-    End Function
-
     ''' <summary>
     ''' Columns not given keep their default; those without one get an empty value.
     ''' </summary>

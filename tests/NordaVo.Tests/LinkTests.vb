@@ -11,10 +11,6 @@ Public Class LinkTests
 
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
 
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
     ''' <summary>
     ''' Module1.CRC16Byte (Friend) over Frame(First..Last), as DoWork checks a status frame.
     ''' </summary>

@@ -8,14 +8,6 @@ Imports NordaVo
 <Collection("MainForm")>
 Public Class MainFormViewTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim P As PropertyInfo = GetType(MainForm).GetProperty(Name, Flags)
-        If P IsNot Nothing Then Return P.GetValue(F, Nothing)
-        Return GetType(MainForm).GetField(Name, Flags).GetValue(F)
-    End Function
-
     <Fact>
     Public Sub FormConstructsAndLoads()
         Dim F As New MainForm()
@@ -63,10 +55,10 @@ Public Class MainFormViewTests
         Dim F As New MainForm()
         Dim About As Calibration = CType(Member(F, "VersionWin"), Calibration)
         Try
-            ChargerLinkTests.Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
+            Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
             About.Close()
             Assert.False(About.Visible)
-            ChargerLinkTests.Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
+            Run(F, "HelpAbout_Click", Nothing, EventArgs.Empty)
             Assert.True(About.Visible)
         Finally
             About.Hide()

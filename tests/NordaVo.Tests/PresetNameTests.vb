@@ -22,7 +22,7 @@ Public Class PresetNameTests
         Dim F As New MainForm()
         Dim Saved As Boolean(,) = CType(MainForm.PresetData.Clone(), Boolean(,))
         Try
-            Dim Box As TextBox = CType(ChargerLinkTests.Member(F, "Preset1NameL1"), TextBox)
+            Dim Box As TextBox = CType(Member(F, "Preset1NameL1"), TextBox)
             Box.Text = ""
             For Each C As Char In "LiPo 4S Race 2A"
                 ' Preset1NameL1_KeyPress sets NameL1KeyPressed before each key changes the text.
@@ -40,23 +40,23 @@ Public Class PresetNameTests
     <Fact>
     Public Sub MemoryDumpOpensTheReport()
         Dim F As New MainForm()
-        Dim Report As SubmitError = CType(ChargerLinkTests.Member(F, "SubmitWin"), SubmitError)
+        Dim Report As SubmitError = CType(Member(F, "SubmitWin"), SubmitError)
         Try
-            ChargerLinkTests.Run(F, "openport", Line.Port)
+            Run(F, "openport", Line.Port)
             Threading.Thread.Sleep(500)
-            ChargerLinkTests.Run(F, "MemoryDumpNow", CShort(0))
+            Run(F, "MemoryDumpNow", CShort(0))
             ' The next Timer1 tick opens the report; with NoDataCNT at NoDataMAX its DoWork only polls.
             F.NoDataCNT = F.NoDataMAX
-            ChargerLinkTests.Run(F, "Timer1_Tick", Nothing, EventArgs.Empty)
+            Run(F, "Timer1_Tick", Nothing, EventArgs.Empty)
             Assert.True(Report.Visible)
             Assert.True(Report.NewError)
         Finally
             For i As Integer = 1 To 100
-                If Not CBool(ChargerLinkTests.Member(F, "DoWorkBusy")) Then Exit For
+                If Not CBool(Member(F, "DoWorkBusy")) Then Exit For
                 Threading.Thread.Sleep(50)
             Next
             Report.Hide()
-            ChargerLinkTests.Run(F, "openport", "")
+            Run(F, "openport", "")
             F.Dispose()
         End Try
     End Sub

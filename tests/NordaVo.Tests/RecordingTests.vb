@@ -9,18 +9,6 @@ Imports NordaVo
 <Collection("MainForm")>
 Public Class RecordingTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    Private Shared Function Run(ByVal F As MainForm, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return GetType(MainForm).GetMethod(Name, Flags).Invoke(F, Args)
-    End Function
-
-    Private Shared Function Member(ByVal F As MainForm, ByVal Name As String) As Object
-        Dim P As PropertyInfo = GetType(MainForm).GetProperty(Name, Flags)
-        If P IsNot Nothing Then Return P.GetValue(F, Nothing)
-        Return GetType(MainForm).GetField(Name, Flags).GetValue(F)
-    End Function
-
     <Fact>
     Public Sub RecordSaveAndOpenGiveTheSameRows()
         Dim F As New MainForm()

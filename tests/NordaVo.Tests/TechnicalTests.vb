@@ -17,17 +17,17 @@ Public Class TechnicalTests
     <Fact>
     Public Sub BalancePortPWMsReachTheCharger()
         Dim F As New MainForm()
-        ChargerLinkTests.Run(F, "openport", Line.Port)
+        Run(F, "openport", Line.Port)
         Try
             Threading.Thread.Sleep(500)
             ChargerLinkTests.Poll(F)
             Assert.Equal(CByte(0), F.BP2PWM(0))
 
-            CType(ChargerLinkTests.Member(F, "BPPWM1"), NumericUpDown).Value = 12
-            CType(ChargerLinkTests.Member(F, "BPPWM2"), NumericUpDown).Value = 20
+            CType(Member(F, "BPPWM1"), NumericUpDown).Value = 12
+            CType(Member(F, "BPPWM2"), NumericUpDown).Value = 20
             ' The BP12 button's click (PerformClick does nothing on a hidden form).
-            ChargerLinkTests.Run(F, "BP12But_Click", Nothing, EventArgs.Empty)
-            ChargerLinkTests.Run(F, "DoWork")
+            Run(F, "BP12But_Click", Nothing, EventArgs.Empty)
+            Run(F, "DoWork")
             ChargerLinkTests.Poll(F)
             Assert.Equal(CByte(12), F.BP1PWM(0))
             Assert.Equal(CByte(20), F.BP2PWM(0))
@@ -40,12 +40,12 @@ Public Class TechnicalTests
     <Fact>
     Public Sub FlagsWordHasTheCheckedBoxesAtTheReportedBits()
         Using F As New MainForm()
-            CType(ChargerLinkTests.Member(F, "CheckDschEnable"), CheckBox).Checked = True
-            CType(ChargerLinkTests.Member(F, "CheckAmpsDschRange"), CheckBox).Checked = True
+            CType(Member(F, "CheckDschEnable"), CheckBox).Checked = True
+            CType(Member(F, "CheckAmpsDschRange"), CheckBox).Checked = True
             ' Bits 1 and 11, where ConvertData reads DschEnable and AmpsDschRange.
-            Assert.Equal(&H802, CInt(ChargerLinkTests.Run(F, "TechFlags")))
-            CType(ChargerLinkTests.Member(F, "CheckShuntFET"), CheckBox).Checked = True
-            Assert.Equal(&H803, CInt(ChargerLinkTests.Run(F, "TechFlags")))
+            Assert.Equal(&H802, CInt(Run(F, "TechFlags")))
+            CType(Member(F, "CheckShuntFET"), CheckBox).Checked = True
+            Assert.Equal(&H803, CInt(Run(F, "TechFlags")))
         End Using
     End Sub
 

@@ -7,7 +7,6 @@ Imports System.Diagnostics
 ' with the program's own upload and download code, against its starting library (stubs/ftp/library).
 Public Class WebLibraryTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
     Private Shared StandInStarted As Boolean
     ' The presets of the starting library: the CRC32 names of its single files.
     Private Shared ReadOnly LibraryIDs As New List(Of Long)
@@ -31,23 +30,6 @@ Public Class WebLibraryTests
             StandInStarted = True
         End If
     End Sub
-
-    ' The MainForm instance the forms use (My.Forms.MainForm).
-    Private Shared Function DefaultMainForm() As NordaVo.MainForm
-        Dim forms As Object = GetType(NordaVo.MainForm).Assembly.GetType("NordaVo.My.MyProject").GetProperty("Forms", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing, Nothing)
-        Return CType(forms.GetType().GetProperty("MainForm").GetValue(forms, Nothing), NordaVo.MainForm)
-    End Function
-
-    ' A field, or a Friend designer member (WithEvents property), of any form.
-    Private Shared Function Member(ByVal O As Object, ByVal Name As String) As Object
-        Dim f As FieldInfo = O.GetType().GetField(Name, Flags)
-        If f IsNot Nothing Then Return f.GetValue(O)
-        Return O.GetType().GetProperty(Name, Flags).GetValue(O, Nothing)
-    End Function
-
-    Private Shared Function Run(ByVal O As Object, ByVal Name As String, ByVal ParamArray Args() As Object) As Object
-        Return O.GetType().GetMethod(Name, Flags).Invoke(O, Args)
-    End Function
 
     ' The code ends its uploads with a MsgBox; under Mono a message box is a form, and this timer
     ' (ticking inside the box's modal loop) closes it as a user pressing OK would.
