@@ -8405,18 +8405,20 @@ Partial Class MainForm
         '
         'Screen0Example
         '
+        Me.Screen0Example.Multiline = True
         Me.Screen0Example.ReadOnly = True
-        Me.Screen0Example.Location = New System.Drawing.Point(196, 30)
+        Me.Screen0Example.Location = New System.Drawing.Point(192, 30)
         Me.Screen0Example.Name = "Screen0Example"
-        Me.Screen0Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen0Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen0Example.TabIndex = 8
         '
         'Screen1Example
         '
+        Me.Screen1Example.Multiline = True
         Me.Screen1Example.ReadOnly = True
-        Me.Screen1Example.Location = New System.Drawing.Point(196, 63)
+        Me.Screen1Example.Location = New System.Drawing.Point(192, 63)
         Me.Screen1Example.Name = "Screen1Example"
-        Me.Screen1Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen1Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen1Example.TabIndex = 9
         '
         'Screen2List
@@ -8485,66 +8487,74 @@ Partial Class MainForm
         '
         'Screen9Example
         '
+        Me.Screen9Example.Multiline = True
         Me.Screen9Example.ReadOnly = True
-        Me.Screen9Example.Location = New System.Drawing.Point(196, 327)
+        Me.Screen9Example.Location = New System.Drawing.Point(192, 327)
         Me.Screen9Example.Name = "Screen9Example"
-        Me.Screen9Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen9Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen9Example.TabIndex = 19
         '
         'Screen8Example
         '
+        Me.Screen8Example.Multiline = True
         Me.Screen8Example.ReadOnly = True
-        Me.Screen8Example.Location = New System.Drawing.Point(196, 294)
+        Me.Screen8Example.Location = New System.Drawing.Point(192, 294)
         Me.Screen8Example.Name = "Screen8Example"
-        Me.Screen8Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen8Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen8Example.TabIndex = 20
         '
         'Screen7Example
         '
+        Me.Screen7Example.Multiline = True
         Me.Screen7Example.ReadOnly = True
-        Me.Screen7Example.Location = New System.Drawing.Point(196, 261)
+        Me.Screen7Example.Location = New System.Drawing.Point(192, 261)
         Me.Screen7Example.Name = "Screen7Example"
-        Me.Screen7Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen7Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen7Example.TabIndex = 21
         '
         'Screen6Example
         '
+        Me.Screen6Example.Multiline = True
         Me.Screen6Example.ReadOnly = True
-        Me.Screen6Example.Location = New System.Drawing.Point(196, 228)
+        Me.Screen6Example.Location = New System.Drawing.Point(192, 228)
         Me.Screen6Example.Name = "Screen6Example"
-        Me.Screen6Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen6Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen6Example.TabIndex = 22
         '
         'Screen5Example
         '
+        Me.Screen5Example.Multiline = True
         Me.Screen5Example.ReadOnly = True
-        Me.Screen5Example.Location = New System.Drawing.Point(196, 195)
+        Me.Screen5Example.Location = New System.Drawing.Point(192, 195)
         Me.Screen5Example.Name = "Screen5Example"
-        Me.Screen5Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen5Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen5Example.TabIndex = 23
         '
         'Screen4Example
         '
+        Me.Screen4Example.Multiline = True
         Me.Screen4Example.ReadOnly = True
-        Me.Screen4Example.Location = New System.Drawing.Point(196, 162)
+        Me.Screen4Example.Location = New System.Drawing.Point(192, 162)
         Me.Screen4Example.Name = "Screen4Example"
-        Me.Screen4Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen4Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen4Example.TabIndex = 24
         '
         'Screen3Example
         '
+        Me.Screen3Example.Multiline = True
         Me.Screen3Example.ReadOnly = True
-        Me.Screen3Example.Location = New System.Drawing.Point(196, 129)
+        Me.Screen3Example.Location = New System.Drawing.Point(192, 129)
         Me.Screen3Example.Name = "Screen3Example"
-        Me.Screen3Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen3Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen3Example.TabIndex = 25
         '
         'Screen2Example
         '
+        Me.Screen2Example.Multiline = True
         Me.Screen2Example.ReadOnly = True
-        Me.Screen2Example.Location = New System.Drawing.Point(196, 96)
+        Me.Screen2Example.Location = New System.Drawing.Point(192, 96)
         Me.Screen2Example.Name = "Screen2Example"
-        Me.Screen2Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen2Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen2Example.TabIndex = 26
         '
         'Screen9HideList
@@ -8577,10 +8587,11 @@ Partial Class MainForm
         '
         'Screen10Example
         '
+        Me.Screen10Example.Multiline = True
         Me.Screen10Example.ReadOnly = True
-        Me.Screen10Example.Location = New System.Drawing.Point(196, 360)
+        Me.Screen10Example.Location = New System.Drawing.Point(192, 360)
         Me.Screen10Example.Name = "Screen10Example"
-        Me.Screen10Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen10Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen10Example.TabIndex = 31
         '
         'Screen10HideList
@@ -8599,10 +8610,11 @@ Partial Class MainForm
         '
         'Screen11Example
         '
+        Me.Screen11Example.Multiline = True
         Me.Screen11Example.ReadOnly = True
-        Me.Screen11Example.Location = New System.Drawing.Point(196, 393)
+        Me.Screen11Example.Location = New System.Drawing.Point(192, 393)
         Me.Screen11Example.Name = "Screen11Example"
-        Me.Screen11Example.Size = New System.Drawing.Size(140, 20)
+        Me.Screen11Example.Size = New System.Drawing.Size(148, 32)
         Me.Screen11Example.TabIndex = 34
         '
         'Screen11HideList
@@ -9575,6 +9587,7 @@ Partial Class MainForm
         Me.TabOptions.Controls.Add(Me.NameL2Sec)
         Me.TabOptions.Controls.Add(Me.Label26)
         Me.TabOptions.Controls.Add(Me.SupplyCLimitList)
+        Me.TabOptions.Controls.Add(Me.TotalCLimitOUT)
         Me.TabOptions.Controls.Add(Me.SupplyCutOffList)
         Me.TabOptions.Controls.Add(Me.LoadOptionsBUT)
         Me.TabOptions.Controls.Add(Me.SaveOptionsBUT)
@@ -9676,7 +9689,6 @@ Partial Class MainForm
         Me.Panel7.Controls.Add(Me.Label94)
         Me.Panel7.Controls.Add(Me.RegenVSetList)
         Me.Panel7.Controls.Add(Me.Label49)
-        Me.Panel7.Controls.Add(Me.TotalCLimitOUT)
         Me.Panel7.Controls.Add(Me.TotalBatteryCLimitOUT)
         Me.Panel7.Controls.Add(Me.TotalRegenMaxAmpsOUT)
         Me.Panel7.Controls.Add(Me.Battery24VOUT)
@@ -9696,75 +9708,75 @@ Partial Class MainForm
         '
         Me.Label33.Location = New System.Drawing.Point(4, 4)
         Me.Label33.Name = "Label33"
-        Me.Label33.Size = New System.Drawing.Size(150, 18)
+        Me.Label33.Size = New System.Drawing.Size(76, 18)
         Me.Label33.TabIndex = 0
         Me.Label33.Text = "Battery Type"
         '
         'BatteryTypeList
         '
-        Me.BatteryTypeList.Location = New System.Drawing.Point(160, 4)
+        Me.BatteryTypeList.Location = New System.Drawing.Point(80, 4)
         Me.BatteryTypeList.Name = "BatteryTypeList"
-        Me.BatteryTypeList.Size = New System.Drawing.Size(150, 21)
+        Me.BatteryTypeList.Size = New System.Drawing.Size(296, 21)
         Me.BatteryTypeList.TabIndex = 1
         '
         'Label42
         '
         Me.Label42.Location = New System.Drawing.Point(4, 24)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(150, 18)
+        Me.Label42.Size = New System.Drawing.Size(118, 18)
         Me.Label42.TabIndex = 2
         Me.Label42.Text = "Battery Current Limit"
         '
         'BatteryCLimitList
         '
-        Me.BatteryCLimitList.Location = New System.Drawing.Point(160, 24)
+        Me.BatteryCLimitList.Location = New System.Drawing.Point(124, 24)
         Me.BatteryCLimitList.Name = "BatteryCLimitList"
-        Me.BatteryCLimitList.Size = New System.Drawing.Size(150, 21)
+        Me.BatteryCLimitList.Size = New System.Drawing.Size(166, 21)
         Me.BatteryCLimitList.TabIndex = 3
         '
         'Label48
         '
         Me.Label48.Location = New System.Drawing.Point(4, 44)
         Me.Label48.Name = "Label48"
-        Me.Label48.Size = New System.Drawing.Size(150, 18)
+        Me.Label48.Size = New System.Drawing.Size(118, 18)
         Me.Label48.TabIndex = 4
         Me.Label48.Text = "Battery Cut Off"
         '
         'BatteryCutOffList
         '
-        Me.BatteryCutOffList.Location = New System.Drawing.Point(160, 44)
+        Me.BatteryCutOffList.Location = New System.Drawing.Point(124, 44)
         Me.BatteryCutOffList.Name = "BatteryCutOffList"
-        Me.BatteryCutOffList.Size = New System.Drawing.Size(150, 21)
+        Me.BatteryCutOffList.Size = New System.Drawing.Size(166, 21)
         Me.BatteryCutOffList.TabIndex = 5
         '
         'Label50
         '
         Me.Label50.Location = New System.Drawing.Point(4, 64)
         Me.Label50.Name = "Label50"
-        Me.Label50.Size = New System.Drawing.Size(150, 18)
+        Me.Label50.Size = New System.Drawing.Size(118, 18)
         Me.Label50.TabIndex = 6
         Me.Label50.Text = "Regen Max Amps"
         '
         'RegenMaxAmpsList
         '
-        Me.RegenMaxAmpsList.Location = New System.Drawing.Point(160, 64)
+        Me.RegenMaxAmpsList.Location = New System.Drawing.Point(124, 64)
         Me.RegenMaxAmpsList.Name = "RegenMaxAmpsList"
-        Me.RegenMaxAmpsList.Size = New System.Drawing.Size(150, 21)
+        Me.RegenMaxAmpsList.Size = New System.Drawing.Size(166, 21)
         Me.RegenMaxAmpsList.TabIndex = 7
         '
         'Label94
         '
         Me.Label94.Location = New System.Drawing.Point(4, 84)
         Me.Label94.Name = "Label94"
-        Me.Label94.Size = New System.Drawing.Size(150, 18)
+        Me.Label94.Size = New System.Drawing.Size(118, 18)
         Me.Label94.TabIndex = 8
         Me.Label94.Text = "Regen Volts Set"
         '
         'RegenVSetList
         '
-        Me.RegenVSetList.Location = New System.Drawing.Point(160, 84)
+        Me.RegenVSetList.Location = New System.Drawing.Point(124, 84)
         Me.RegenVSetList.Name = "RegenVSetList"
-        Me.RegenVSetList.Size = New System.Drawing.Size(150, 21)
+        Me.RegenVSetList.Size = New System.Drawing.Size(166, 21)
         Me.RegenVSetList.TabIndex = 9
         '
         'Label49
@@ -9773,11 +9785,11 @@ Partial Class MainForm
         Me.Label49.Name = "Label49"
         Me.Label49.Size = New System.Drawing.Size(150, 18)
         Me.Label49.TabIndex = 10
-        Me.Label49.Text = "Total Current Limit"
+        Me.Label49.Text = ""
         '
         'TotalCLimitOUT
         '
-        Me.TotalCLimitOUT.Location = New System.Drawing.Point(160, 104)
+        Me.TotalCLimitOUT.Location = New System.Drawing.Point(318, 392)
         Me.TotalCLimitOUT.Name = "TotalCLimitOUT"
         Me.TotalCLimitOUT.Size = New System.Drawing.Size(150, 18)
         Me.TotalCLimitOUT.TabIndex = 11
@@ -9785,17 +9797,17 @@ Partial Class MainForm
         '
         'TotalBatteryCLimitOUT
         '
-        Me.TotalBatteryCLimitOUT.Location = New System.Drawing.Point(4, 124)
+        Me.TotalBatteryCLimitOUT.Location = New System.Drawing.Point(294, 24)
         Me.TotalBatteryCLimitOUT.Name = "TotalBatteryCLimitOUT"
-        Me.TotalBatteryCLimitOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TotalBatteryCLimitOUT.Size = New System.Drawing.Size(82, 18)
         Me.TotalBatteryCLimitOUT.TabIndex = 12
         Me.TotalBatteryCLimitOUT.Text = ""
         '
         'TotalRegenMaxAmpsOUT
         '
-        Me.TotalRegenMaxAmpsOUT.Location = New System.Drawing.Point(160, 124)
+        Me.TotalRegenMaxAmpsOUT.Location = New System.Drawing.Point(294, 64)
         Me.TotalRegenMaxAmpsOUT.Name = "TotalRegenMaxAmpsOUT"
-        Me.TotalRegenMaxAmpsOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TotalRegenMaxAmpsOUT.Size = New System.Drawing.Size(82, 18)
         Me.TotalRegenMaxAmpsOUT.TabIndex = 13
         Me.TotalRegenMaxAmpsOUT.Text = ""
         '
@@ -9906,13 +9918,13 @@ Partial Class MainForm
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(150, 18)
         Me.Label23.TabIndex = 7
-        Me.Label23.Text = ""
+        Me.Label23.Text = "Done Beeps"
         '
         'SaveChanges
         '
-        Me.SaveChanges.Location = New System.Drawing.Point(162, 296)
+        Me.SaveChanges.Location = New System.Drawing.Point(6, 320)
         Me.SaveChanges.Name = "SaveChanges"
-        Me.SaveChanges.Size = New System.Drawing.Size(170, 20)
+        Me.SaveChanges.Size = New System.Drawing.Size(150, 20)
         Me.SaveChanges.TabIndex = 8
         Me.SaveChanges.Text = "Save Changes"
         Me.SaveChanges.UseVisualStyleBackColor = True
@@ -9937,7 +9949,7 @@ Partial Class MainForm
         '
         Me.DoneBeeps.FormattingEnabled = True
         Me.DoneBeeps.Items.AddRange(New Object() {"None", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "Max"})
-        Me.DoneBeeps.Location = New System.Drawing.Point(6, 320)
+        Me.DoneBeeps.Location = New System.Drawing.Point(162, 296)
         Me.DoneBeeps.Name = "DoneBeeps"
         Me.DoneBeeps.Size = New System.Drawing.Size(150, 21)
         Me.DoneBeeps.TabIndex = 11
@@ -10016,14 +10028,14 @@ Partial Class MainForm
         '
         Me.ScrollSPD.Location = New System.Drawing.Point(162, 368)
         Me.ScrollSPD.Name = "ScrollSPD"
-        Me.ScrollSPD.Size = New System.Drawing.Size(150, 21)
+        Me.ScrollSPD.Size = New System.Drawing.Size(170, 21)
         Me.ScrollSPD.TabIndex = 20
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(318, 368)
+        Me.Label25.Location = New System.Drawing.Point(338, 368)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(150, 18)
+        Me.Label25.Size = New System.Drawing.Size(130, 18)
         Me.Label25.TabIndex = 21
         Me.Label25.Text = "Name Line 2 Sec"
         '
@@ -10053,7 +10065,7 @@ Partial Class MainForm
         '
         'SupplyCutOffList
         '
-        Me.SupplyCutOffList.Location = New System.Drawing.Point(318, 392)
+        Me.SupplyCutOffList.Location = New System.Drawing.Point(454, 416)
         Me.SupplyCutOffList.Name = "SupplyCutOffList"
         Me.SupplyCutOffList.Size = New System.Drawing.Size(150, 21)
         Me.SupplyCutOffList.TabIndex = 25
@@ -10100,7 +10112,7 @@ Partial Class MainForm
         Me.Label54.Name = "Label54"
         Me.Label54.Size = New System.Drawing.Size(150, 18)
         Me.Label54.TabIndex = 30
-        Me.Label54.Text = ""
+        Me.Label54.Text = "Supply Cut Off"
         '
         'Label55
         '
@@ -10689,7 +10701,7 @@ Partial Class MainForm
         Me.Panel6.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Panel6.Location = New System.Drawing.Point(470, 62)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(308, 248)
+        Me.Panel6.Size = New System.Drawing.Size(298, 224)
         Me.Panel6.TabIndex = 2
         '
         'CheckShuntFET
@@ -10834,305 +10846,305 @@ Partial Class MainForm
         '
         'HighTempOUT
         '
-        Me.HighTempOUT.Location = New System.Drawing.Point(471, 360)
+        Me.HighTempOUT.Location = New System.Drawing.Point(582, 35)
         Me.HighTempOUT.Name = "HighTempOUT"
-        Me.HighTempOUT.Size = New System.Drawing.Size(150, 18)
+        Me.HighTempOUT.Size = New System.Drawing.Size(80, 18)
         Me.HighTempOUT.TabIndex = 9
-        Me.HighTempOUT.Text = ""
+        Me.HighTempOUT.Text = "High Temp"
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(316, 426)
+        Me.Label27.Location = New System.Drawing.Point(256, 404)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(150, 18)
+        Me.Label27.Size = New System.Drawing.Size(80, 18)
         Me.Label27.TabIndex = 10
-        Me.Label27.Text = ""
+        Me.Label27.Text = "ND Fallback"
         '
         'NDFallBackOUT
         '
-        Me.NDFallBackOUT.Location = New System.Drawing.Point(161, 558)
+        Me.NDFallBackOUT.Location = New System.Drawing.Point(336, 404)
         Me.NDFallBackOUT.Name = "NDFallBackOUT"
-        Me.NDFallBackOUT.Size = New System.Drawing.Size(150, 18)
+        Me.NDFallBackOUT.Size = New System.Drawing.Size(110, 18)
         Me.NDFallBackOUT.TabIndex = 11
         Me.NDFallBackOUT.Text = ""
         '
         'PresetOUT
         '
-        Me.PresetOUT.Location = New System.Drawing.Point(6, 580)
+        Me.PresetOUT.Location = New System.Drawing.Point(336, 470)
         Me.PresetOUT.Name = "PresetOUT"
-        Me.PresetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PresetOUT.Size = New System.Drawing.Size(110, 18)
         Me.PresetOUT.TabIndex = 12
         Me.PresetOUT.Text = ""
         '
         'Label10
         '
-        Me.Label10.Location = New System.Drawing.Point(316, 382)
+        Me.Label10.Location = New System.Drawing.Point(256, 470)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(150, 18)
+        Me.Label10.Size = New System.Drawing.Size(80, 18)
         Me.Label10.TabIndex = 13
-        Me.Label10.Text = ""
+        Me.Label10.Text = "Preset"
         '
         'Label11
         '
-        Me.Label11.Location = New System.Drawing.Point(471, 382)
+        Me.Label11.Location = New System.Drawing.Point(6, 338)
         Me.Label11.Name = "Label11"
-        Me.Label11.Size = New System.Drawing.Size(150, 18)
+        Me.Label11.Size = New System.Drawing.Size(128, 18)
         Me.Label11.TabIndex = 14
-        Me.Label11.Text = ""
+        Me.Label11.Text = "Raw Amps ADC"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(316, 404)
+        Me.Label15.Location = New System.Drawing.Point(256, 426)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(150, 18)
+        Me.Label15.Size = New System.Drawing.Size(80, 18)
         Me.Label15.TabIndex = 15
-        Me.Label15.Text = ""
+        Me.Label15.Text = "Fuel Offset"
         '
         'FuelOffsetOUT
         '
-        Me.FuelOffsetOUT.Location = New System.Drawing.Point(161, 360)
+        Me.FuelOffsetOUT.Location = New System.Drawing.Point(336, 426)
         Me.FuelOffsetOUT.Name = "FuelOffsetOUT"
-        Me.FuelOffsetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.FuelOffsetOUT.Size = New System.Drawing.Size(110, 18)
         Me.FuelOffsetOUT.TabIndex = 16
         Me.FuelOffsetOUT.Text = ""
         '
         'RawAmpsADCOUT
         '
-        Me.RawAmpsADCOUT.Location = New System.Drawing.Point(161, 580)
+        Me.RawAmpsADCOUT.Location = New System.Drawing.Point(134, 338)
         Me.RawAmpsADCOUT.Name = "RawAmpsADCOUT"
-        Me.RawAmpsADCOUT.Size = New System.Drawing.Size(150, 18)
+        Me.RawAmpsADCOUT.Size = New System.Drawing.Size(116, 18)
         Me.RawAmpsADCOUT.TabIndex = 17
         Me.RawAmpsADCOUT.Text = ""
         '
         'Label22
         '
-        Me.Label22.Location = New System.Drawing.Point(161, 426)
+        Me.Label22.Location = New System.Drawing.Point(6, 426)
         Me.Label22.Name = "Label22"
-        Me.Label22.Size = New System.Drawing.Size(150, 18)
+        Me.Label22.Size = New System.Drawing.Size(128, 18)
         Me.Label22.TabIndex = 18
-        Me.Label22.Text = ""
+        Me.Label22.Text = "Dsch PWM"
         '
         'DschPWMOUT
         '
-        Me.DschPWMOUT.Location = New System.Drawing.Point(6, 360)
+        Me.DschPWMOUT.Location = New System.Drawing.Point(134, 426)
         Me.DschPWMOUT.Name = "DschPWMOUT"
-        Me.DschPWMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.DschPWMOUT.Size = New System.Drawing.Size(116, 18)
         Me.DschPWMOUT.TabIndex = 19
         Me.DschPWMOUT.Text = ""
         '
         'Label30
         '
-        Me.Label30.Location = New System.Drawing.Point(471, 426)
+        Me.Label30.Location = New System.Drawing.Point(256, 382)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(150, 18)
+        Me.Label30.Size = New System.Drawing.Size(80, 18)
         Me.Label30.TabIndex = 20
-        Me.Label30.Text = ""
+        Me.Label30.Text = "V Drop - / +"
         '
         'VDropOUT
         '
-        Me.VDropOUT.Location = New System.Drawing.Point(161, 624)
+        Me.VDropOUT.Location = New System.Drawing.Point(336, 382)
         Me.VDropOUT.Name = "VDropOUT"
-        Me.VDropOUT.Size = New System.Drawing.Size(150, 18)
+        Me.VDropOUT.Size = New System.Drawing.Size(110, 18)
         Me.VDropOUT.TabIndex = 21
         Me.VDropOUT.Text = ""
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(6, 448)
+        Me.Label31.Location = New System.Drawing.Point(256, 360)
         Me.Label31.Name = "Label31"
-        Me.Label31.Size = New System.Drawing.Size(150, 18)
+        Me.Label31.Size = New System.Drawing.Size(80, 18)
         Me.Label31.TabIndex = 22
-        Me.Label31.Text = ""
+        Me.Label31.Text = "Batt -"
         '
         'BattNegOUT
         '
-        Me.BattNegOUT.Location = New System.Drawing.Point(316, 316)
+        Me.BattNegOUT.Location = New System.Drawing.Point(336, 360)
         Me.BattNegOUT.Name = "BattNegOUT"
-        Me.BattNegOUT.Size = New System.Drawing.Size(150, 18)
+        Me.BattNegOUT.Size = New System.Drawing.Size(110, 18)
         Me.BattNegOUT.TabIndex = 23
         Me.BattNegOUT.Text = ""
         '
         'MeasuredDutyOUT
         '
-        Me.MeasuredDutyOUT.Location = New System.Drawing.Point(316, 536)
+        Me.MeasuredDutyOUT.Location = New System.Drawing.Point(134, 448)
         Me.MeasuredDutyOUT.Name = "MeasuredDutyOUT"
-        Me.MeasuredDutyOUT.Size = New System.Drawing.Size(150, 18)
+        Me.MeasuredDutyOUT.Size = New System.Drawing.Size(116, 18)
         Me.MeasuredDutyOUT.TabIndex = 24
         Me.MeasuredDutyOUT.Text = ""
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(471, 448)
+        Me.Label36.Location = New System.Drawing.Point(452, 470)
         Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(150, 18)
+        Me.Label36.Size = New System.Drawing.Size(110, 18)
         Me.Label36.TabIndex = 25
-        Me.Label36.Text = ""
+        Me.Label36.Text = "Debug 3"
         '
         'Debug316OUT
         '
-        Me.Debug316OUT.Location = New System.Drawing.Point(471, 338)
+        Me.Debug316OUT.Location = New System.Drawing.Point(562, 470)
         Me.Debug316OUT.Name = "Debug316OUT"
-        Me.Debug316OUT.Size = New System.Drawing.Size(150, 18)
+        Me.Debug316OUT.Size = New System.Drawing.Size(130, 18)
         Me.Debug316OUT.TabIndex = 26
         Me.Debug316OUT.Text = ""
         '
         'Label40
         '
-        Me.Label40.Location = New System.Drawing.Point(6, 492)
+        Me.Label40.Location = New System.Drawing.Point(452, 448)
         Me.Label40.Name = "Label40"
-        Me.Label40.Size = New System.Drawing.Size(150, 18)
+        Me.Label40.Size = New System.Drawing.Size(110, 18)
         Me.Label40.TabIndex = 27
-        Me.Label40.Text = ""
+        Me.Label40.Text = "Debug 2"
         '
         'Debug216OUT
         '
-        Me.Debug216OUT.Location = New System.Drawing.Point(316, 338)
+        Me.Debug216OUT.Location = New System.Drawing.Point(562, 448)
         Me.Debug216OUT.Name = "Debug216OUT"
-        Me.Debug216OUT.Size = New System.Drawing.Size(150, 18)
+        Me.Debug216OUT.Size = New System.Drawing.Size(130, 18)
         Me.Debug216OUT.TabIndex = 28
         Me.Debug216OUT.Text = ""
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(161, 470)
+        Me.Label38.Location = New System.Drawing.Point(6, 360)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(150, 18)
+        Me.Label38.Size = New System.Drawing.Size(128, 18)
         Me.Label38.TabIndex = 29
-        Me.Label38.Text = ""
+        Me.Label38.Text = "Slow Avg Amps"
         '
         'SlowAvgAmpsOUT
         '
-        Me.SlowAvgAmpsOUT.Location = New System.Drawing.Point(471, 580)
+        Me.SlowAvgAmpsOUT.Location = New System.Drawing.Point(134, 360)
         Me.SlowAvgAmpsOUT.Name = "SlowAvgAmpsOUT"
-        Me.SlowAvgAmpsOUT.Size = New System.Drawing.Size(150, 18)
+        Me.SlowAvgAmpsOUT.Size = New System.Drawing.Size(116, 18)
         Me.SlowAvgAmpsOUT.TabIndex = 30
         Me.SlowAvgAmpsOUT.Text = ""
         '
         'RegenVSetOUT
         '
-        Me.RegenVSetOUT.Location = New System.Drawing.Point(316, 580)
+        Me.RegenVSetOUT.Location = New System.Drawing.Point(562, 382)
         Me.RegenVSetOUT.Name = "RegenVSetOUT"
-        Me.RegenVSetOUT.Size = New System.Drawing.Size(150, 18)
+        Me.RegenVSetOUT.Size = New System.Drawing.Size(130, 18)
         Me.RegenVSetOUT.TabIndex = 31
         Me.RegenVSetOUT.Text = ""
         '
         'Label45
         '
-        Me.Label45.Location = New System.Drawing.Point(316, 492)
+        Me.Label45.Location = New System.Drawing.Point(452, 294)
         Me.Label45.Name = "Label45"
-        Me.Label45.Size = New System.Drawing.Size(150, 18)
+        Me.Label45.Size = New System.Drawing.Size(110, 18)
         Me.Label45.TabIndex = 32
-        Me.Label45.Text = ""
+        Me.Label45.Text = "Supply"
         '
         'SupplyOUT2
         '
-        Me.SupplyOUT2.Location = New System.Drawing.Point(316, 602)
+        Me.SupplyOUT2.Location = New System.Drawing.Point(562, 294)
         Me.SupplyOUT2.Name = "SupplyOUT2"
-        Me.SupplyOUT2.Size = New System.Drawing.Size(150, 18)
+        Me.SupplyOUT2.Size = New System.Drawing.Size(130, 18)
         Me.SupplyOUT2.TabIndex = 33
         Me.SupplyOUT2.Text = "Supply OUT2"
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(316, 448)
+        Me.Label35.Location = New System.Drawing.Point(452, 316)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(150, 18)
+        Me.Label35.Size = New System.Drawing.Size(110, 18)
         Me.Label35.TabIndex = 34
-        Me.Label35.Text = ""
+        Me.Label35.Text = "L Supply"
         '
         'LSupplyOUT
         '
-        Me.LSupplyOUT.Location = New System.Drawing.Point(6, 382)
+        Me.LSupplyOUT.Location = New System.Drawing.Point(562, 316)
         Me.LSupplyOUT.Name = "LSupplyOUT"
-        Me.LSupplyOUT.Size = New System.Drawing.Size(150, 18)
+        Me.LSupplyOUT.Size = New System.Drawing.Size(130, 18)
         Me.LSupplyOUT.TabIndex = 35
         Me.LSupplyOUT.Text = ""
         '
         'Label46
         '
-        Me.Label46.Location = New System.Drawing.Point(471, 492)
+        Me.Label46.Location = New System.Drawing.Point(452, 360)
         Me.Label46.Name = "Label46"
-        Me.Label46.Size = New System.Drawing.Size(150, 18)
+        Me.Label46.Size = New System.Drawing.Size(110, 18)
         Me.Label46.TabIndex = 36
-        Me.Label46.Text = ""
+        Me.Label46.Text = "Start Supply"
         '
         'GenerateFuelOUT
         '
-        Me.GenerateFuelOUT.Location = New System.Drawing.Point(316, 360)
+        Me.GenerateFuelOUT.Location = New System.Drawing.Point(668, 35)
         Me.GenerateFuelOUT.Name = "GenerateFuelOUT"
-        Me.GenerateFuelOUT.Size = New System.Drawing.Size(150, 18)
+        Me.GenerateFuelOUT.Size = New System.Drawing.Size(100, 18)
         Me.GenerateFuelOUT.TabIndex = 37
-        Me.GenerateFuelOUT.Text = ""
+        Me.GenerateFuelOUT.Text = "Generate Fuel"
         '
         'StartSupplyOUT
         '
-        Me.StartSupplyOUT.Location = New System.Drawing.Point(161, 602)
+        Me.StartSupplyOUT.Location = New System.Drawing.Point(562, 360)
         Me.StartSupplyOUT.Name = "StartSupplyOUT"
-        Me.StartSupplyOUT.Size = New System.Drawing.Size(150, 18)
+        Me.StartSupplyOUT.Size = New System.Drawing.Size(130, 18)
         Me.StartSupplyOUT.TabIndex = 38
         Me.StartSupplyOUT.Text = ""
         '
         'Label95
         '
-        Me.Label95.Location = New System.Drawing.Point(6, 536)
+        Me.Label95.Location = New System.Drawing.Point(256, 316)
         Me.Label95.Name = "Label95"
-        Me.Label95.Size = New System.Drawing.Size(150, 18)
+        Me.Label95.Size = New System.Drawing.Size(80, 18)
         Me.Label95.TabIndex = 39
         Me.Label95.Text = "Max Cell"
         '
         'MaxCellOUT
         '
-        Me.MaxCellOUT.Location = New System.Drawing.Point(161, 536)
+        Me.MaxCellOUT.Location = New System.Drawing.Point(336, 316)
         Me.MaxCellOUT.Name = "MaxCellOUT"
-        Me.MaxCellOUT.Size = New System.Drawing.Size(150, 18)
+        Me.MaxCellOUT.Size = New System.Drawing.Size(110, 18)
         Me.MaxCellOUT.TabIndex = 40
         Me.MaxCellOUT.Text = ""
         '
         'Label39
         '
-        Me.Label39.Location = New System.Drawing.Point(316, 470)
+        Me.Label39.Location = New System.Drawing.Point(452, 382)
         Me.Label39.Name = "Label39"
-        Me.Label39.Size = New System.Drawing.Size(150, 18)
+        Me.Label39.Size = New System.Drawing.Size(110, 18)
         Me.Label39.TabIndex = 41
-        Me.Label39.Text = ""
+        Me.Label39.Text = "Regen V Set"
         '
         'NodataCntOUT
         '
-        Me.NodataCntOUT.Location = New System.Drawing.Point(316, 558)
+        Me.NodataCntOUT.Location = New System.Drawing.Point(446, 35)
         Me.NodataCntOUT.Name = "NodataCntOUT"
-        Me.NodataCntOUT.Size = New System.Drawing.Size(150, 18)
+        Me.NodataCntOUT.Size = New System.Drawing.Size(130, 18)
         Me.NodataCntOUT.TabIndex = 42
         Me.NodataCntOUT.Text = ""
         '
         'BadFramesCRCOUT
         '
-        Me.BadFramesCRCOUT.Location = New System.Drawing.Point(161, 316)
+        Me.BadFramesCRCOUT.Location = New System.Drawing.Point(350, 35)
         Me.BadFramesCRCOUT.Name = "BadFramesCRCOUT"
-        Me.BadFramesCRCOUT.Size = New System.Drawing.Size(150, 18)
+        Me.BadFramesCRCOUT.Size = New System.Drawing.Size(90, 18)
         Me.BadFramesCRCOUT.TabIndex = 43
         Me.BadFramesCRCOUT.Text = ""
         '
         'Label4
         '
-        Me.Label4.Location = New System.Drawing.Point(471, 470)
+        Me.Label4.Location = New System.Drawing.Point(240, 35)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(150, 18)
+        Me.Label4.Size = New System.Drawing.Size(110, 18)
         Me.Label4.TabIndex = 44
-        Me.Label4.Text = ""
+        Me.Label4.Text = "Bad CRC / Header"
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(316, 514)
+        Me.Label7.Location = New System.Drawing.Point(256, 294)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(150, 18)
+        Me.Label7.Size = New System.Drawing.Size(80, 18)
         Me.Label7.TabIndex = 45
-        Me.Label7.Text = ""
+        Me.Label7.Text = "Cells"
         '
         'CellsOUT
         '
-        Me.CellsOUT.Location = New System.Drawing.Point(6, 338)
+        Me.CellsOUT.Location = New System.Drawing.Point(336, 294)
         Me.CellsOUT.Name = "CellsOUT"
-        Me.CellsOUT.Size = New System.Drawing.Size(150, 18)
+        Me.CellsOUT.Size = New System.Drawing.Size(110, 18)
         Me.CellsOUT.TabIndex = 46
         Me.CellsOUT.Text = ""
         '
@@ -11140,169 +11152,169 @@ Partial Class MainForm
         '
         Me.TempLabel.Location = New System.Drawing.Point(6, 294)
         Me.TempLabel.Name = "TempLabel"
-        Me.TempLabel.Size = New System.Drawing.Size(150, 18)
+        Me.TempLabel.Size = New System.Drawing.Size(128, 18)
         Me.TempLabel.TabIndex = 47
         Me.TempLabel.Text = "Temp"
         '
         'TempOUT
         '
-        Me.TempOUT.Location = New System.Drawing.Point(161, 294)
+        Me.TempOUT.Location = New System.Drawing.Point(134, 294)
         Me.TempOUT.Name = "TempOUT"
-        Me.TempOUT.Size = New System.Drawing.Size(150, 18)
+        Me.TempOUT.Size = New System.Drawing.Size(116, 18)
         Me.TempOUT.TabIndex = 48
         Me.TempOUT.Text = ""
         '
         'StartFuelOUT
         '
-        Me.StartFuelOUT.Location = New System.Drawing.Point(6, 602)
+        Me.StartFuelOUT.Location = New System.Drawing.Point(336, 448)
         Me.StartFuelOUT.Name = "StartFuelOUT"
-        Me.StartFuelOUT.Size = New System.Drawing.Size(150, 18)
+        Me.StartFuelOUT.Size = New System.Drawing.Size(110, 18)
         Me.StartFuelOUT.TabIndex = 49
         Me.StartFuelOUT.Text = ""
         '
         'MenuOUT
         '
-        Me.MenuOUT.Location = New System.Drawing.Point(471, 536)
+        Me.MenuOUT.Location = New System.Drawing.Point(562, 404)
         Me.MenuOUT.Name = "MenuOUT"
-        Me.MenuOUT.Size = New System.Drawing.Size(150, 18)
+        Me.MenuOUT.Size = New System.Drawing.Size(130, 18)
         Me.MenuOUT.TabIndex = 50
         Me.MenuOUT.Text = ""
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(161, 448)
+        Me.Label32.Location = New System.Drawing.Point(452, 404)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(150, 18)
+        Me.Label32.Size = New System.Drawing.Size(110, 18)
         Me.Label32.TabIndex = 51
-        Me.Label32.Text = ""
+        Me.Label32.Text = "Menu Screen"
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(161, 514)
+        Me.Label6.Location = New System.Drawing.Point(256, 338)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(150, 18)
+        Me.Label6.Size = New System.Drawing.Size(80, 18)
         Me.Label6.TabIndex = 52
-        Me.Label6.Text = ""
+        Me.Label6.Text = "Batt +"
         '
         'BattPosOUT
         '
-        Me.BattPosOUT.Location = New System.Drawing.Point(471, 316)
+        Me.BattPosOUT.Location = New System.Drawing.Point(336, 338)
         Me.BattPosOUT.Name = "BattPosOUT"
-        Me.BattPosOUT.Size = New System.Drawing.Size(150, 18)
+        Me.BattPosOUT.Size = New System.Drawing.Size(110, 18)
         Me.BattPosOUT.TabIndex = 53
         Me.BattPosOUT.Text = ""
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(6, 470)
+        Me.Label37.Location = New System.Drawing.Point(6, 316)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(150, 18)
+        Me.Label37.Size = New System.Drawing.Size(128, 18)
         Me.Label37.TabIndex = 54
-        Me.Label37.Text = ""
+        Me.Label37.Text = "Amps ADC/CSet/DSet"
         '
         'AmpsADCOUT
         '
-        Me.AmpsADCOUT.Location = New System.Drawing.Point(6, 316)
+        Me.AmpsADCOUT.Location = New System.Drawing.Point(134, 316)
         Me.AmpsADCOUT.Name = "AmpsADCOUT"
-        Me.AmpsADCOUT.Size = New System.Drawing.Size(150, 18)
+        Me.AmpsADCOUT.Size = New System.Drawing.Size(116, 18)
         Me.AmpsADCOUT.TabIndex = 55
         Me.AmpsADCOUT.Text = ""
         '
         'PWMOUT
         '
-        Me.PWMOUT.Location = New System.Drawing.Point(471, 558)
+        Me.PWMOUT.Location = New System.Drawing.Point(134, 404)
         Me.PWMOUT.Name = "PWMOUT"
-        Me.PWMOUT.Size = New System.Drawing.Size(150, 18)
+        Me.PWMOUT.Size = New System.Drawing.Size(116, 18)
         Me.PWMOUT.TabIndex = 56
         Me.PWMOUT.Text = ""
         '
         'Label13
         '
-        Me.Label13.Location = New System.Drawing.Point(161, 404)
+        Me.Label13.Location = New System.Drawing.Point(6, 404)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(150, 18)
+        Me.Label13.Size = New System.Drawing.Size(128, 18)
         Me.Label13.TabIndex = 57
-        Me.Label13.Text = ""
+        Me.Label13.Text = "PWM"
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(471, 404)
+        Me.Label17.Location = New System.Drawing.Point(6, 382)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(150, 18)
+        Me.Label17.Size = New System.Drawing.Size(128, 18)
         Me.Label17.TabIndex = 58
-        Me.Label17.Text = ""
+        Me.Label17.Text = "VR Amps"
         '
         'VRAmpsOUT
         '
-        Me.VRAmpsOUT.Location = New System.Drawing.Point(316, 624)
+        Me.VRAmpsOUT.Location = New System.Drawing.Point(134, 382)
         Me.VRAmpsOUT.Name = "VRAmpsOUT"
-        Me.VRAmpsOUT.Size = New System.Drawing.Size(150, 18)
+        Me.VRAmpsOUT.Size = New System.Drawing.Size(116, 18)
         Me.VRAmpsOUT.TabIndex = 59
         Me.VRAmpsOUT.Text = ""
         '
         'ModeOUT
         '
-        Me.ModeOUT.Location = New System.Drawing.Point(6, 558)
+        Me.ModeOUT.Location = New System.Drawing.Point(134, 470)
         Me.ModeOUT.Name = "ModeOUT"
-        Me.ModeOUT.Size = New System.Drawing.Size(150, 18)
+        Me.ModeOUT.Size = New System.Drawing.Size(116, 18)
         Me.ModeOUT.TabIndex = 60
         Me.ModeOUT.Text = ""
         '
         'Label12
         '
-        Me.Label12.Location = New System.Drawing.Point(6, 404)
+        Me.Label12.Location = New System.Drawing.Point(6, 470)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(150, 18)
+        Me.Label12.Size = New System.Drawing.Size(128, 18)
         Me.Label12.TabIndex = 61
-        Me.Label12.Text = ""
+        Me.Label12.Text = "Mode"
         '
         'Label18
         '
-        Me.Label18.Location = New System.Drawing.Point(6, 426)
+        Me.Label18.Location = New System.Drawing.Point(452, 338)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(150, 18)
+        Me.Label18.Size = New System.Drawing.Size(110, 18)
         Me.Label18.TabIndex = 62
-        Me.Label18.Text = ""
+        Me.Label18.Text = "Supply - L Supply"
         '
         'LVinOUT
         '
-        Me.LVinOUT.Location = New System.Drawing.Point(161, 382)
+        Me.LVinOUT.Location = New System.Drawing.Point(562, 338)
         Me.LVinOUT.Name = "LVinOUT"
-        Me.LVinOUT.Size = New System.Drawing.Size(150, 18)
+        Me.LVinOUT.Size = New System.Drawing.Size(130, 18)
         Me.LVinOUT.TabIndex = 63
         Me.LVinOUT.Text = ""
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(471, 514)
+        Me.Label9.Location = New System.Drawing.Point(452, 426)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(150, 18)
+        Me.Label9.Size = New System.Drawing.Size(110, 18)
         Me.Label9.TabIndex = 64
-        Me.Label9.Text = ""
+        Me.Label9.Text = "Debug 1"
         '
         'Debug16OUT
         '
-        Me.Debug16OUT.Location = New System.Drawing.Point(161, 338)
+        Me.Debug16OUT.Location = New System.Drawing.Point(562, 426)
         Me.Debug16OUT.Name = "Debug16OUT"
-        Me.Debug16OUT.Size = New System.Drawing.Size(150, 18)
+        Me.Debug16OUT.Size = New System.Drawing.Size(130, 18)
         Me.Debug16OUT.TabIndex = 65
         Me.Debug16OUT.Text = ""
         '
         'Label41
         '
-        Me.Label41.Location = New System.Drawing.Point(161, 492)
+        Me.Label41.Location = New System.Drawing.Point(6, 448)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(150, 18)
+        Me.Label41.Size = New System.Drawing.Size(128, 18)
         Me.Label41.TabIndex = 66
-        Me.Label41.Text = ""
+        Me.Label41.Text = "Measured Duty"
         '
         'Label47
         '
-        Me.Label47.Location = New System.Drawing.Point(6, 514)
+        Me.Label47.Location = New System.Drawing.Point(256, 448)
         Me.Label47.Name = "Label47"
-        Me.Label47.Size = New System.Drawing.Size(150, 18)
+        Me.Label47.Size = New System.Drawing.Size(80, 18)
         Me.Label47.TabIndex = 67
-        Me.Label47.Text = ""
+        Me.Label47.Text = "Start Fuel"
         '
         'TabData
         '
