@@ -476,9 +476,9 @@ Partial Public Class MainForm
 					' DisRenrafenAmps holds the LoadChargeAmpsVal result in mA. Below 1000 the label is
 					' in mA; otherwise it is in amps, so 2500 gives "Set2.50A" and 12000 gives
 					' "Set12.0A".
-					Case True = DisRenrafenAmps < 1000
+					Case True = (DisRenrafenAmps < 1000)
 						TempStr = TempStr & "Set" & PAD(Format(DisRenrafenAmps, "0"), 3) & "mA"
-					Case True = DisRenrafenAmps < 10000
+					Case True = (DisRenrafenAmps < 10000)
 						TempStr = TempStr & "Set" & Format(DisRenrafenAmps / 1000, "0.00") & "A"
 					Case True
 						TempStr = TempStr & "Set" & Format(DisRenrafenAmps / 1000, "0.0") & "A"
@@ -527,9 +527,9 @@ Partial Public Class MainForm
 				Select Case True
 					Case True = Trickle
 						TempStr = TempStr & "Set" & PAD(Format(DisRenrafenAmps, "0"), 3) & "mA"
-					Case True = DisRenrafenAmps < 1000
+					Case True = (DisRenrafenAmps < 1000)
 						TempStr = TempStr & "Set" & PAD(Format(DisRenrafenAmps, "0"), 3) & "mA"
-					Case True = DisRenrafenAmps < 10000
+					Case True = (DisRenrafenAmps < 10000)
 						TempStr = TempStr & "Set" & Format(DisRenrafenAmps / 1000, "0.00") & "A"
 					Case True
 						TempStr = TempStr & "Set" & Format(DisRenrafenAmps / 1000, "0.0") & "A"

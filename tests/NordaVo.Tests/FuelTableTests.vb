@@ -46,6 +46,8 @@ Public Class FuelTableTests
         Closer.Start()
         Try
             ShowWithExamplePresets(F)
+            ' The 1 A example preset's second line, as the Presets tab shows it.
+            Assert.Equal("Set1.00A BAL 0Cy", F.PresetNameL2AutoText(1))
             MainForm.Preset(0) = 1
             Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
             DS.Clear()
