@@ -1946,7 +1946,7 @@ Partial Class MainForm
         Me.LoadedPresetPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LoadedPresetPanel.Location = New System.Drawing.Point(6, 6)
         Me.LoadedPresetPanel.Name = "LoadedPresetPanel"
-        Me.LoadedPresetPanel.Size = New System.Drawing.Size(770, 56)
+        Me.LoadedPresetPanel.Size = New System.Drawing.Size(762, 56)
         Me.LoadedPresetPanel.TabIndex = 0
         '
         'CurrentPresetOUTL1
@@ -3014,7 +3014,7 @@ Partial Class MainForm
         Me.mOhmBox.ReadOnly = True
         Me.mOhmBox.Location = New System.Drawing.Point(6, 34)
         Me.mOhmBox.Name = "mOhmBox"
-        Me.mOhmBox.Size = New System.Drawing.Size(770, 20)
+        Me.mOhmBox.Size = New System.Drawing.Size(762, 20)
         Me.mOhmBox.TabIndex = 3
         '
         'TextBox3
@@ -3022,7 +3022,7 @@ Partial Class MainForm
         Me.TextBox3.ReadOnly = True
         Me.TextBox3.Location = New System.Drawing.Point(6, 440)
         Me.TextBox3.Name = "TextBox3"
-        Me.TextBox3.Size = New System.Drawing.Size(770, 20)
+        Me.TextBox3.Size = New System.Drawing.Size(762, 20)
         Me.TextBox3.TabIndex = 4
         '
         'VROffsetLabel
@@ -9906,11 +9906,11 @@ Partial Class MainForm
         '
         'Label2
         '
-        Me.Label2.Location = New System.Drawing.Point(474, 272)
+        Me.Label2.Location = New System.Drawing.Point(6, 252)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(150, 18)
         Me.Label2.TabIndex = 6
-        Me.Label2.Text = ""
+        Me.Label2.Text = "Greeting Line 1"
         '
         'Label23
         '
@@ -9939,11 +9939,11 @@ Partial Class MainForm
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(494, 296)
+        Me.Label14.Location = New System.Drawing.Point(6, 440)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(150, 18)
         Me.Label14.TabIndex = 10
-        Me.Label14.Text = ""
+        Me.Label14.Text = "Node Wiring"
         '
         'DoneBeeps
         '
@@ -10011,7 +10011,7 @@ Partial Class MainForm
         '
         Me.XHNodeWiring.FormattingEnabled = True
         Me.XHNodeWiring.Items.AddRange(New Object() {"XH/EH Wiring", "FMA Wiring"})
-        Me.XHNodeWiring.Location = New System.Drawing.Point(534, 344)
+        Me.XHNodeWiring.Location = New System.Drawing.Point(162, 440)
         Me.XHNodeWiring.Name = "XHNodeWiring"
         Me.XHNodeWiring.Size = New System.Drawing.Size(150, 21)
         Me.XHNodeWiring.TabIndex = 18
@@ -10058,6 +10058,8 @@ Partial Class MainForm
         '
         'SupplyCLimitList
         '
+        Me.SupplyCLimitList.FormattingEnabled = True
+        Me.SupplyCLimitList.Items.AddRange(New Object() {"0.0A", "0.5A", "1.0A", "1.5A", "2.0A", "2.5A", "3.0A", "3.5A", "4.0A", "4.5A", "5.0A", "5.5A", "6.0A", "6.5A", "7.0A", "7.5A", "8.0A", "8.5A", "9.0A", "9.5A", "10.0A", "10.5A", "11.0A", "11.5A", "12.0A", "12.5A", "13.0A", "13.5A", "14.0A", "14.5A", "15.0A", "15.5A", "16.0A", "16.5A", "17.0A", "17.5A", "18.0A", "18.5A", "19.0A", "19.5A", "20.0A", "20.5A", "21.0A", "21.5A", "22.0A", "22.5A", "23.0A", "23.5A", "24.0A", "24.5A", "25.0A", "25.5A", "26.0A", "26.5A", "27.0A", "27.5A", "28.0A", "28.5A", "29.0A", "29.5A", "30.0A", "30.5A", "31.0A", "31.5A", "32.0A", "32.5A", "33.0A", "33.5A", "34.0A", "34.5A", "35.0A", "35.5A", "36.0A", "36.5A", "37.0A", "37.5A", "38.0A", "38.5A", "39.0A", "39.5A", "40.0A", "40.5A", "41.0A", "41.5A", "42.0A", "42.5A", "43.0A", "43.5A", "44.0A", "44.5A", "45.0A", "45.5A", "46.0A", "46.5A", "47.0A", "47.5A", "48.0A", "48.5A", "49.0A", "49.5A", "50.0A", "50.5A", "51.0A", "51.5A", "52.0A", "52.5A", "53.0A", "53.5A", "54.0A", "54.5A", "55.0A", "55.5A", "56.0A", "56.5A", "57.0A", "57.5A", "58.0A", "58.5A", "59.0A", "59.5A", "60.0A", "60.5A", "61.0A", "61.5A", "62.0A", "62.5A", "63.0A", "63.5A", "64.0A", "64.5A", "65.0A", "65.5A", "66.0A", "66.5A", "67.0A", "67.5A", "68.0A", "68.5A", "69.0A", "69.5A", "70.0A", "70.5A", "71.0A", "71.5A", "72.0A", "72.5A", "73.0A", "73.5A", "74.0A", "74.5A", "75.0A", "75.5A", "76.0A", "76.5A", "77.0A", "77.5A", "78.0A", "78.5A", "79.0A", "79.5A", "80.0A", "80.5A", "81.0A", "81.5A", "82.0A", "82.5A", "83.0A", "83.5A", "84.0A", "84.5A", "85.0A", "85.5A", "86.0A", "86.5A", "87.0A", "87.5A", "88.0A", "88.5A", "89.0A", "89.5A", "90.0A", "90.5A", "91.0A", "91.5A", "92.0A", "92.5A", "93.0A", "93.5A", "94.0A", "94.5A", "95.0A", "95.5A", "96.0A", "96.5A", "97.0A", "97.5A", "98.0A", "98.5A", "99.0A", "99.5A", "100.0A", "100.5A", "101.0A", "101.5A", "102.0A", "102.5A", "103.0A", "103.5A", "104.0A", "104.5A", "105.0A", "105.5A", "106.0A", "106.5A", "107.0A", "107.5A", "108.0A", "108.5A", "109.0A", "109.5A", "110.0A", "110.5A", "111.0A", "111.5A", "112.0A", "112.5A", "113.0A", "113.5A", "114.0A", "114.5A", "115.0A", "115.5A", "116.0A", "116.5A", "117.0A", "117.5A", "118.0A", "118.5A", "119.0A", "119.5A", "120.0A", "120.5A", "121.0A", "121.5A", "122.0A", "122.5A", "123.0A", "123.5A", "124.0A", "124.5A", "125.0A", "125.5A", "126.0A", "126.5A", "127.0A", "127.5A"})
         Me.SupplyCLimitList.Location = New System.Drawing.Point(162, 392)
         Me.SupplyCLimitList.Name = "SupplyCLimitList"
         Me.SupplyCLimitList.Size = New System.Drawing.Size(150, 21)
@@ -10065,6 +10067,8 @@ Partial Class MainForm
         '
         'SupplyCutOffList
         '
+        Me.SupplyCutOffList.FormattingEnabled = True
+        Me.SupplyCutOffList.Items.AddRange(New Object() {"10.00V", "10.10V", "10.20V", "10.30V", "10.40V", "10.50V", "10.60V", "10.70V", "10.80V", "10.90V", "11.00V", "11.10V", "11.20V", "11.30V", "11.40V", "11.50V", "11.60V", "11.70V", "11.80V", "11.90V", "12.00V", "12.10V", "12.20V", "12.30V", "12.40V", "12.50V", "12.60V", "12.70V", "12.80V", "12.90V", "13.00V", "13.10V", "13.20V", "13.30V", "13.40V", "13.50V", "13.60V", "13.70V", "13.80V", "13.90V", "14.00V", "14.10V", "14.20V", "14.30V", "14.40V", "14.50V", "14.60V", "14.70V", "14.80V", "14.90V", "15.00V", "15.10V", "15.20V", "15.30V", "15.40V", "15.50V", "15.60V", "15.70V", "15.80V", "15.90V", "16.00V", "16.10V", "16.20V", "16.30V", "16.40V", "16.50V", "16.60V", "16.70V", "16.80V", "16.90V", "17.00V", "17.10V", "17.20V", "17.30V", "17.40V", "17.50V", "17.60V", "17.70V", "17.80V", "17.90V", "18.00V", "18.10V", "18.20V", "18.30V", "18.40V", "18.50V", "18.60V", "18.70V", "18.80V", "18.90V", "19.00V", "19.10V", "19.20V", "19.30V", "19.40V", "19.50V", "19.60V", "19.70V", "19.80V", "19.90V", "20.00V", "20.10V", "20.20V", "20.30V", "20.40V", "20.50V", "20.60V", "20.70V", "20.80V", "20.90V", "21.00V", "21.10V", "21.20V", "21.30V", "21.40V", "21.50V", "21.60V", "21.70V", "21.80V", "21.90V", "22.00V", "22.10V", "22.20V", "22.30V", "22.40V", "22.50V", "22.60V", "22.70V", "22.80V", "22.90V", "23.00V", "23.10V", "23.20V", "23.30V", "23.40V", "23.50V", "23.60V", "23.70V", "23.80V", "23.90V", "24.00V", "24.10V", "24.20V", "24.30V", "24.40V", "24.50V", "24.60V", "24.70V", "24.80V", "24.90V", "25.00V", "25.10V", "25.20V", "25.30V", "25.40V", "25.50V", "25.60V", "25.70V", "25.80V", "25.90V", "26.00V", "26.10V", "26.20V", "26.30V", "26.40V", "26.50V", "26.60V", "26.70V", "26.80V", "26.90V", "27.00V", "27.10V", "27.20V", "27.30V", "27.40V", "27.50V", "27.60V", "27.70V", "27.80V", "27.90V", "28.00V", "28.10V", "28.20V", "28.30V", "28.40V", "28.50V", "28.60V", "28.70V", "28.80V", "28.90V", "29.00V", "29.10V", "29.20V", "29.30V", "29.40V", "29.50V", "29.60V", "29.70V", "29.80V", "29.90V", "30.00V", "30.10V", "30.20V", "30.30V", "30.40V", "30.50V", "30.60V", "30.70V", "30.80V", "30.90V", "31.00V", "31.10V", "31.20V", "31.30V", "31.40V", "31.50V", "31.60V", "31.70V", "31.80V", "31.90V", "32.00V", "32.10V", "32.20V", "32.30V", "32.40V", "32.50V", "32.60V", "32.70V", "32.80V", "32.90V", "33.00V", "33.10V", "33.20V", "33.30V", "33.40V", "33.50V", "33.60V", "33.70V", "33.80V", "33.90V", "34.00V", "34.10V", "34.20V", "34.30V", "34.40V", "34.50V", "34.60V", "34.70V", "34.80V", "34.90V", "35.00V", "35.10V", "35.20V", "35.30V", "35.40V", "35.50V"})
         Me.SupplyCutOffList.Location = New System.Drawing.Point(454, 416)
         Me.SupplyCutOffList.Name = "SupplyCutOffList"
         Me.SupplyCutOffList.Size = New System.Drawing.Size(150, 21)
@@ -10116,11 +10120,11 @@ Partial Class MainForm
         '
         'Label55
         '
-        Me.Label55.Location = New System.Drawing.Point(454, 416)
+        Me.Label55.Location = New System.Drawing.Point(162, 252)
         Me.Label55.Name = "Label55"
         Me.Label55.Size = New System.Drawing.Size(150, 18)
         Me.Label55.TabIndex = 31
-        Me.Label55.Text = ""
+        Me.Label55.Text = "Greeting Line 2"
         '
         'TabFirmware
         '
@@ -10474,7 +10478,7 @@ Partial Class MainForm
         'BPPWM2
         '
         Me.BPPWM2.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM2.Location = New System.Drawing.Point(4, 52)
+        Me.BPPWM2.Location = New System.Drawing.Point(70, 4)
         Me.BPPWM2.Name = "BPPWM2"
         Me.BPPWM2.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM2.TabIndex = 2
@@ -10482,14 +10486,14 @@ Partial Class MainForm
         'BPPWM3
         '
         Me.BPPWM3.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM3.Location = New System.Drawing.Point(70, 52)
+        Me.BPPWM3.Location = New System.Drawing.Point(4, 56)
         Me.BPPWM3.Name = "BPPWM3"
         Me.BPPWM3.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM3.TabIndex = 3
         '
         'BP34But
         '
-        Me.BP34But.Location = New System.Drawing.Point(4, 76)
+        Me.BP34But.Location = New System.Drawing.Point(4, 80)
         Me.BP34But.Name = "BP34But"
         Me.BP34But.Size = New System.Drawing.Size(110, 23)
         Me.BP34But.TabIndex = 4
@@ -10499,7 +10503,7 @@ Partial Class MainForm
         'BPPWM4
         '
         Me.BPPWM4.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM4.Location = New System.Drawing.Point(4, 100)
+        Me.BPPWM4.Location = New System.Drawing.Point(70, 56)
         Me.BPPWM4.Name = "BPPWM4"
         Me.BPPWM4.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM4.TabIndex = 5
@@ -10507,14 +10511,14 @@ Partial Class MainForm
         'BPPWM5
         '
         Me.BPPWM5.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM5.Location = New System.Drawing.Point(70, 100)
+        Me.BPPWM5.Location = New System.Drawing.Point(4, 108)
         Me.BPPWM5.Name = "BPPWM5"
         Me.BPPWM5.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM5.TabIndex = 6
         '
         'BP56But
         '
-        Me.BP56But.Location = New System.Drawing.Point(4, 124)
+        Me.BP56But.Location = New System.Drawing.Point(4, 132)
         Me.BP56But.Name = "BP56But"
         Me.BP56But.Size = New System.Drawing.Size(110, 23)
         Me.BP56But.TabIndex = 7
@@ -10524,7 +10528,7 @@ Partial Class MainForm
         'BPPWM6
         '
         Me.BPPWM6.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM6.Location = New System.Drawing.Point(4, 148)
+        Me.BPPWM6.Location = New System.Drawing.Point(70, 108)
         Me.BPPWM6.Name = "BPPWM6"
         Me.BPPWM6.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM6.TabIndex = 8
@@ -10532,14 +10536,14 @@ Partial Class MainForm
         'BPPWM7
         '
         Me.BPPWM7.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM7.Location = New System.Drawing.Point(70, 148)
+        Me.BPPWM7.Location = New System.Drawing.Point(4, 160)
         Me.BPPWM7.Name = "BPPWM7"
         Me.BPPWM7.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM7.TabIndex = 9
         '
         'BP78But
         '
-        Me.BP78But.Location = New System.Drawing.Point(4, 172)
+        Me.BP78But.Location = New System.Drawing.Point(4, 184)
         Me.BP78But.Name = "BP78But"
         Me.BP78But.Size = New System.Drawing.Size(110, 23)
         Me.BP78But.TabIndex = 10
@@ -10549,7 +10553,7 @@ Partial Class MainForm
         'BPPWM8
         '
         Me.BPPWM8.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
-        Me.BPPWM8.Location = New System.Drawing.Point(4, 196)
+        Me.BPPWM8.Location = New System.Drawing.Point(70, 160)
         Me.BPPWM8.Name = "BPPWM8"
         Me.BPPWM8.Size = New System.Drawing.Size(60, 20)
         Me.BPPWM8.TabIndex = 11

@@ -136,4 +136,4 @@ dotnet build "$ROOT/src/NordaVo.vbproj" -nologo -v q
 echo "charger stand-in on $PORT (log: $STATE/charger.log)"
 cd "$PROGRAM_DIR"
 # The reader stand-in (stubs/reader/AcroRd32.exe) answers the Help items.
-PATH="$HERE/reader:$PATH" MONO_IOMAP=all LD_PRELOAD="$SHIM" mono NordaVo.exe
+PATH="$HERE/reader:$PATH" MONO_IOMAP=all LANG=en_US.UTF-8 LD_PRELOAD="$SHIM" mono NordaVo.exe
