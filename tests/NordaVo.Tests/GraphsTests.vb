@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports NordaVo
 
 ''' <summary>
@@ -8,7 +7,6 @@ Imports NordaVo
 <Collection("MainForm")>
 Public Class GraphsTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
 
     Private Shared ReadOnly Views() As String = {"ViewAmps", "ViewCellVolts", "ViewFallBack", "ViewFuel", "ViewIR", "ViewCapacity", "ViewPack", "ViewCellvsAhr", "ViewStatistics", "ViewSupply", "ViewSAmps"}
 

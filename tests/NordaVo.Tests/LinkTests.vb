@@ -9,7 +9,6 @@ Imports NordaVo
 <Collection("MainForm")>
 Public Class LinkTests
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
 
     ''' <summary>
     ''' Module1.CRC16Byte (Friend) over Frame(First..Last), as DoWork checks a status frame.

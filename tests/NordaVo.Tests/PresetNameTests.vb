@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports NordaVo
 
 ''' <summary>
@@ -10,7 +9,6 @@ Imports NordaVo
 Public Class PresetNameTests
     Implements IClassFixture(Of ChargerLine)
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly Line As ChargerLine
 
     Public Sub New(ByVal Line As ChargerLine)

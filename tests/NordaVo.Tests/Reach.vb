@@ -7,7 +7,7 @@ Imports NordaVo
 ''' </summary>
 Friend Module Reach
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+    Friend Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
 
     Function Member(ByVal O As Object, ByVal Name As String) As Object
         Dim P As PropertyInfo = O.GetType().GetProperty(Name, Flags)
