@@ -621,6 +621,7 @@ Partial Public Class Graphs
                 ' The corner is taken as the smaller X and Y, with positive width and height, so
                 ' dragging in any direction draws the same box.
                 Draw.DrawRectangle(DrawPen, LeftX, UpperY, Math.Abs(MouseLoc_RawX - UpperLeft_RawX), Math.Abs(MouseLoc_Rawy - UpperLeft_Rawy))
+                Draw.Dispose() : DrawPen.Dispose()
 
                 ZoomBoxShowing = True
                 ' The count is capped at 1000 so long drags cannot overflow it.
