@@ -233,6 +233,8 @@ Partial Public Class Graphs
             ' The 23 lines from I = 4 to 26 cover 22 gaps, so Y steps from T_Volt down to exactly
             ' B_Volt. Every fifth line gets a label and the 2 pixel pen, and the shade passed to
             ' ShadeLine changes with each row.
+            GridPen.Dispose()
+            CentrePen.Dispose()
             GridPen = New Pen(ShadeLine(I * 3, GridColorDialog.Color), 1)
             CentrePen = New Pen(ShadeLine(I * 3, GridColorDialog.Color), 2)
 
@@ -423,8 +425,8 @@ Partial Public Class Graphs
                 Randomize(0)
 
                 For CellPtr = 1 To 16
-                    OldXPos(CellPtr) = 0
-                    OldYPos(CellPtr) = 0
+                    OldXPos(CellPtr) = B_Volt
+                    OldYPos(CellPtr) = B_Volt
                 Next
 
                 ' CYCLE THROUGH DATA POINTS
@@ -551,6 +553,10 @@ Partial Public Class Graphs
         Next
 
         DrawStats(G, True, PageH, PageW, OnScreen)
+
+        GridPen.Dispose()
+        CentrePen.Dispose()
+        G.Dispose()
 
         Busy = False
 

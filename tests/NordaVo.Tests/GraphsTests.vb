@@ -154,4 +154,31 @@ Public Class GraphsTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub CellVoltsLinesStartAtTheirFirstReading()
+        Dim F As MainForm = DefaultMainForm()
+        Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
+        Try
+            Dim G As Graphs = LoadGraph(F)
+            CType(Member(G, "ViewCellVolts"), MenuItem).PerformClick()
+            Dim B As Bitmap = Picture(G)
+            Dim Bottom As Integer = CInt(Member(G, "B_MouseY"))
+            Dim Colours As New List(Of Integer)
+            For C As Short = 1 To 4
+                Colours.Add(G.CellPen(C).Color.ToArgb())
+            Next
+            ' The lowest reading lies a scale step above the bottom grid line, so no cell's line
+            ' starts on it.
+            For X As Integer = 56 To 68
+                For Y As Integer = Bottom - 4 To Bottom
+                    Assert.DoesNotContain(B.GetPixel(X, Y).ToArgb(), Colours)
+                Next
+            Next
+        Finally
+            DS.Clear()
+            DS.AcceptChanges()
+        End Try
+    End Sub
+
 End Class
