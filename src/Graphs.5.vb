@@ -84,6 +84,8 @@ Partial Public Class Graphs
 
         ' Cell is reused as a gridline counter; 4 to 26 gives 23 lines.
         For Cell = 4 To 26
+            ThinP.Dispose()
+            ThickP.Dispose()
             ThinP = New Pen(ShadeLine(CShort(Cell * 3), GridColorDialog.Color), 1)
             ThickP = New Pen(ShadeLine(CShort(Cell * 3), GridColorDialog.Color), 2)
 
@@ -331,7 +333,7 @@ SecondHalf:
                                     End If
                                     YY1 = CInt(Int(17 + (Top - V1) * VSpan))
                                     YY2 = CInt(Int(17 + (Top - V2) * VSpan))
-                                    If V1 >= Bottom And V1 <= Top And V2 >= Bottom And V2 < Top Then
+                                    If V1 >= Bottom And V1 <= Top And V2 >= Bottom And V2 <= Top Then
                                         G.DrawLine(CellPen(Cell), XX - 4, YY1 + T_Margin, XX, YY2 + T_Margin)
                                     End If
                                 End While
@@ -357,6 +359,9 @@ NextCycle:
         End If
 
         DrawStats(G, True, PageH, PageW, OnScreen)
+        ThinP.Dispose()
+        ThickP.Dispose()
+        G.Dispose()
 
         Busy = False
     End Sub
@@ -390,7 +395,7 @@ NextCycle:
             ' TimeOfDay is under a day, so its string starts with hh:mm:ss. Taking 8 characters
             ' drops any fraction of a second.
             StartTime = Mid(Row.StartDateTime.TimeOfDay.ToString, 1, 8)
-            StartDate = RemoveMidnight(Row.StartDateTime.Date.ToString)
+            StartDate = Row.StartDateTime.Date.ToShortDateString
             PresetLCD = Row.PresetLCD
             Version = Row.Firmware
             Charger = Row.Charger
