@@ -72,6 +72,8 @@ Partial Public Class Graphs
         R_Time = T_Time + MaxXOffset
         'Make the horizontal gridlines
         For I = 4 To 26
+            GridPen.Dispose()
+            BoldGridPen.Dispose()
             GridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 1.0!)
             BoldGridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 2.0!)
             If I / 5 = Int(I / 5) Then
@@ -235,6 +237,9 @@ Partial Public Class Graphs
             End If
         Next Index
         DrawStats(PackGraphics, False, PageH, PageW, OnScreen)
+        GridPen.Dispose()
+        BoldGridPen.Dispose()
+        PackGraphics.Dispose()
         Busy = False
     End Sub
 
@@ -304,6 +309,8 @@ Partial Public Class Graphs
         R_Time = T_Time + MaxXOffset
         'Make the horizontal gridlines
         For I = 4 To 26
+            GridPen.Dispose()
+            BoldGridPen.Dispose()
             GridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 1.0!)
             BoldGridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 2.0!)
             If I / 5 = Int(I / 5) Then
@@ -481,6 +488,9 @@ Partial Public Class Graphs
             End If
         Next Index
         DrawStats(SupplyGraphics, False, PageH, PageW, OnScreen)
+        GridPen.Dispose()
+        BoldGridPen.Dispose()
+        SupplyGraphics.Dispose()
         Busy = False
 
     End Sub
