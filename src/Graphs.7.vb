@@ -257,6 +257,8 @@ Partial Public Class Graphs
         R_Time = T_Time + MaxXOffset
 
         For I = 4 To 26
+            pen.Dispose()
+            gridPen.Dispose()
             pen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 1.0F)
             gridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 2.0F)
             ' Every fifth line (I = 5, 10, 15, 20, 25) is drawn thicker and labelled with the
@@ -441,6 +443,9 @@ Partial Public Class Graphs
         Next S
 
         DrawStats(g, False, PageH, PageW, OnScreen)
+        pen.Dispose()
+        gridPen.Dispose()
+        g.Dispose()
 
         Busy = False
 
