@@ -83,6 +83,8 @@ Partial Public Class Graphs
         ' 23 grid lines for Q 4 to 26; every fifth Q (5, 10, 15, 20, 25) gets a heavier line and a
         ' label.
         For Q = 4 To 26
+            Line.Dispose()
+            TGraphLineFat.Dispose()
             Line = New Pen(ShadeLine((Q * 3), GridColorDialog.Color), 1)
             TGraphLineFat = New Pen(ShadeLine((Q * 3), GridColorDialog.Color), 2)
             If Q / 5 = Int(Q / 5) Then
@@ -176,7 +178,7 @@ Partial Public Class Graphs
             ' lithium only.
             If Not Chem8 = 6 And Not Chem8 = 7 And Not Chem8 = 8 Then
                 For CurCell = 1 To RenrafenCells
-                    g.DrawString("Cell " & Format(CurCell, "0"), graph_font, CellBrush(Done + CurCell), (((CurCell - 1) * 45) + 50 + 30), (LastSlave * 20) - 12 + T_Margin)
+                    g.DrawString("Cell " & Format(CurCell, "0"), graph_font, CellBrush(Done + CurCell), (((CurCell - 1) * 45) + 50 + 30 + If(LastSlave > 0, 45, 0)), (LastSlave * 20) - 12 + T_Margin)
                 Next
             End If
 
@@ -293,8 +295,8 @@ Partial Public Class Graphs
 
                             ' Pixels below the top grid line; T_Margin + 17 = 57 is the top grid
                             ' line, the same as T_MouseY.
-                            Y1 = CInt(Int((YStart - IRD(CurCell, Y1Full)) * Ystep))
-                            Y2 = CInt(Int((YStart - IRD(CurCell, Y1Full + Y2Full)) * Ystep))
+                            Y1 = CInt(Int((YStart - I) * Ystep))
+                            Y2 = CInt(Int((YStart - J) * Ystep))
 
                             If (I >= YSt) And (I <= YStart) And (J >= YSt) And (J <= YStart) Then
                                 g.DrawLine(CellPen(CurCell), Xpos - 4, Y1 + T_Margin + 17, Xpos, Y2 + T_Margin + 17)
@@ -326,6 +328,9 @@ Partial Public Class Graphs
             Done = Done + RenrafenCells
         Next
         DrawStats(g, True, PageH, PageW, OnScreen)
+        Line.Dispose()
+        TGraphLineFat.Dispose()
+        g.Dispose()
         Busy = False
 
     End Sub
@@ -383,6 +388,8 @@ Partial Public Class Graphs
 
 
         For Q = 4 To 26
+            Line.Dispose()
+            TgraphLineFat.Dispose()
             Line = New Pen(ShadeLine((Q * 3), GridColorDialog.Color), 1)
             TgraphLineFat = New Pen(ShadeLine((Q * 3), GridColorDialog.Color), 2)
             If Q / 5 = Int(Q / 5) Then
@@ -524,6 +531,9 @@ Partial Public Class Graphs
             End If
         Next
         DrawStats(g, False, PageH, PageW, OnScreen)
+        Line.Dispose()
+        TgraphLineFat.Dispose()
+        g.Dispose()
         Busy = False
     End Sub
 
