@@ -9,7 +9,6 @@ Partial Public Class Graphs
     ''' </summary>
     Private Sub FileSaveAs_Click(sender As System.Object, e As System.EventArgs) Handles FileSaveAs.Click
         Dim gImage As Bitmap = Nothing
-        Dim G As Graphics = Me.CreateGraphics
         Dim gFormat As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Bmp
         Dim gCases As Boolean
         ' Drops the last four characters, taken to be the extension, before the view name is
