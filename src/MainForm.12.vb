@@ -106,7 +106,7 @@ Partial Public Class MainForm
         ' The low byte of word 54 is read as a signed offset. Example: 250 becomes -6. It is shown
         ' as the CPUTempF difference between raw 1750 plus the offset and raw 1750 alone.
         TempVal = EEPROMlsb(54)
-        If TempVal > 128 Then
+        If TempVal > 127 Then
             TempVal -= CType(256, Short)
         End If
         Tempstr += vbNewLine + "F_TEMPCAL         DB    " + PrintCalU(TempVal) + "    //54   " + Format(CPUTempF(1750 + TempVal) - CPUTempF(1750), "0.0F")
