@@ -121,7 +121,9 @@ Partial Public Class MainForm
         ' DownloadedIDNum is cleared even when the dialog is cancelled. WebGraph is cleared only
         ' when a file is chosen.
         DownloadedIDNum = 0
-        If OpenDialog.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
+        ' With unsaved changes, the user is asked to save first; the graph is opened only if the
+        ' changes were saved or discarded.
+        If OpenDialog.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK AndAlso Not (DataSetRenrafen.HasChanges AndAlso (CheckCloseData() OrElse DataSetRenrafen.HasChanges)) Then
             WebGraph = False
             OpenGraph(OpenDialog.FileName)
         End If
