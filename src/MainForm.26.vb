@@ -100,8 +100,8 @@ Partial Public Class MainForm
                 SavePresetNameL1(29, PresetT4NameL1.Text)
                 SavePresetShow(29, PresetT4ShowList.Text)
             Case 30
-                SavePresetNameL1(TrickleTimeout1Val, PresetT5NameL1.Text)
-                SavePresetShow(TrickleTimeout1Val, PresetT5ShowList.Text)
+                SavePresetNameL1(30, PresetT5NameL1.Text)
+                SavePresetShow(30, PresetT5ShowList.Text)
             Case 31
                 SavePresetNameL1(31, PresetT6NameL1.Text)
                 SavePresetShow(31, PresetT6ShowList.Text)
@@ -190,8 +190,8 @@ Partial Public Class MainForm
                 SavePresetNameL1(59, PresetT34NameL1.Text)
                 SavePresetShow(59, PresetT34ShowList.Text)
             Case 60
-                SavePresetNameL1(TrickleTimeout2Val, PresetT35NameL1.Text)
-                SavePresetShow(TrickleTimeout2Val, PresetT35ShowList.Text)
+                SavePresetNameL1(60, PresetT35NameL1.Text)
+                SavePresetShow(60, PresetT35ShowList.Text)
             Case 61
                 SavePresetNameL1(61, PresetT36NameL1.Text)
                 SavePresetShow(61, PresetT36ShowList.Text)
