@@ -74,7 +74,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PresetT5NameL1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5NameL1.Leave
-        SavePresetNameL1(TrickleTimeout1Val, PresetT5NameL1.Text)
+        SavePresetNameL1(30, PresetT5NameL1.Text)
     End Sub
 
     Private Sub PresetT6NameL1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT6NameL1.Leave
@@ -194,7 +194,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub PresetT35NameL1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT35NameL1.Leave
-        SavePresetNameL1(TrickleTimeout2Val, PresetT35NameL1.Text)
+        SavePresetNameL1(60, PresetT35NameL1.Text)
     End Sub
 
     Private Sub PresetT36NameL1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT36NameL1.Leave
