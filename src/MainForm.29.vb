@@ -861,6 +861,7 @@ Partial Public Class MainForm
             Case Else
                 Value = 15
                 PresetErrorText = "Unknown CV Termination Mode"
+                Exit Sub
         End Select
         Bits = Inttobin(Value)
         Row = 24 + PStart(PresetSelected)
