@@ -378,12 +378,12 @@ Partial Public Class MainForm
         ChangePreset(PresetSelected, True)
     End Sub
     ''' <summary>
-    ''' Here the row argument is TrickleTimeout2Val rather than a literal, so the row written
-    ''' depends on that field's value at the moment of the pick.
+    ''' Here the row argument is the literal 60, so this list always writes row 60 of the
+    ''' fuel table.
     ''' </summary>
     Private Sub FuelTable60List_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles FuelTable60List.SelectionChangeCommitted
         'Save Fuel Table
-        SaveFuelTable(FuelTable60List.SelectedItem.ToString, TrickleTimeout2Val)
+        SaveFuelTable(FuelTable60List.SelectedItem.ToString, 60)
         'Update the screen
         ChangePreset(PresetSelected, True)
     End Sub
@@ -400,12 +400,12 @@ Partial Public Class MainForm
         ChangePreset(PresetSelected, True)
     End Sub
     ''' <summary>
-    ''' Here the row argument is TrickleTimeout1Val rather than a literal, so the row written
-    ''' depends on that field's value at the moment of the pick.
+    ''' Here the row argument is the literal 30, so this list always writes row 30 of the
+    ''' fuel table.
     ''' </summary>
     Private Sub FuelTable30List_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles FuelTable30List.SelectionChangeCommitted
         'Save Fuel Table
-        SaveFuelTable(FuelTable30List.SelectedItem.ToString, TrickleTimeout1Val)
+        SaveFuelTable(FuelTable30List.SelectedItem.ToString, 30)
         'Update the screen
         ChangePreset(PresetSelected, True)
     End Sub
