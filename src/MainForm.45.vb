@@ -108,7 +108,7 @@ Partial Public Class MainForm
                 If LoadLowVoltRestoreAVal(EPNum) > 500.1 Then ERR("should be <= 500mA", LowVoltRestoreAList, LowVoltRestoreALabel)
 
                 Val = LoadDischargeAmpsVal(EPNum)
-                If Val < 0.001 Then ERR("should be >= 10mA", DischargeAmpsList, DischargeAmpsLabel)
+                If Val < 0.01F Then ERR("should be >= 10mA", DischargeAmpsList, DischargeAmpsLabel)
                 If Val > 40.01 Then ERR("should be <= 40A", DischargeAmpsList, DischargeAmpsLabel)
 
                 BadScreen(EPNum)
