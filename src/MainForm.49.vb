@@ -58,7 +58,9 @@ Partial Public Class MainForm
         ' If both were nonzero, copy would win, since the first true case runs.
         Select Case True
             Case CopyPreset > 0 : CopyPastePreset(CopyPreset, PresetSelected, False)
-            Case CutPreset > 0 : CopyPastePreset(CutPreset, PresetSelected, True)
+            Case CutPreset > 0
+                CopyPastePreset(CutPreset, PresetSelected, True)
+                If CutPreset <> PresetSelected Then CutPreset = 0
             Case Else : MsgBox("There is not preset to paste.", MsgBoxStyle.Information, Title)
         End Select
     End Sub

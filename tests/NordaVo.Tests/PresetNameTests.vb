@@ -3,7 +3,8 @@ Imports NordaVo
 ''' <summary>
 ''' A preset name typed into its name box (Preset1NameL1_TextChanged, which saves it while
 ''' NameL1KeyPressed is set) and Help > Submit Memory Dump (MemoryDumpNow, then the Timer1 tick
-''' that opens the report), with the charger stand-in on the line for the dump.
+''' that opens the report), with the charger stand-in on the line for the dump, and Edit > Cut
+''' and Paste of a preset.
 ''' </summary>
 <Collection("MainForm")>
 Public Class PresetNameTests
@@ -55,6 +56,32 @@ Public Class PresetNameTests
             Next
             Report.Hide()
             Run(F, "openport", "")
+            F.Dispose()
+        End Try
+    End Sub
+
+
+    <Fact>
+    Public Sub CutPresetPastesOnce()
+        Dim F As New MainForm()
+        Dim Saved As Boolean(,) = CType(MainForm.PresetData.Clone(), Boolean(,))
+        Try
+            F.Show()
+            Application.DoEvents()
+            CType(Member(F, "Timer1"), Timer).Enabled = False
+            F.SavePresetNameL1(1, "Cut Me")
+            MainForm.PresetSelected = 1
+            Run(F, "EditCut_Click", Nothing, EventArgs.Empty)
+            MainForm.PresetSelected = 2
+            Run(F, "EditPaste_Click", Nothing, EventArgs.Empty)
+            Assert.Equal("Cut Me", RTrim(F.PresetNameL1Text(2)))
+            Assert.Equal("", RTrim(F.PresetNameL1Text(1)))
+            ' The erased preset 1 can't be pasted again over the next preset chosen.
+            Run(F, "UpdateMenu", CShort(0))
+            Assert.False(CType(Member(F, "EditPaste"), MenuItem).Enabled)
+        Finally
+            Array.Copy(Saved, MainForm.PresetData, Saved.Length)
+            MainForm.PresetSelected = 1
             F.Dispose()
         End Try
     End Sub
