@@ -444,7 +444,7 @@ Partial Public Class MainForm
         For Each Cont As Control In TabControl.Controls
             For I As Int16 = 0 To CShort(PresetInitLen)
                 If Cont.Name = PresetInit(I).Name Then
-                    Cont.Location = New Point(Cont.Location.X, PresetInitY(I) + TabControl.VerticalScroll.Value)
+                    Cont.Location = New Point(Cont.Location.X, PresetInitY(I) - TabControl.VerticalScroll.Value)
                 End If
             Next
         Next
