@@ -107,7 +107,7 @@ Partial Public Class MainForm
         If Not ErrorVar Then
 
             If DataSetRenrafen.Info.Rows.Count = 0 Then
-                ErrorVar = False
+                ErrorVar = True
                 ErrorString = "Info Row Not Found"
             End If
 
@@ -308,8 +308,8 @@ Partial Public Class MainForm
         RenrafenCountAvgAmps = 0
 
 
-        RenrafenManualAmpsMax = 1000 / 1
-        RenrafenManualAmpsMin = -1000
+        RenrafenManualAmpsMax = -1000
+        RenrafenManualAmpsMin = 1000 / 1
 
         DschSumAvgCellVolts = 0
         DschCountAvgCellVolts = 0
@@ -331,8 +331,8 @@ Partial Public Class MainForm
         RenrafenSumAvgAmps_Cyc2 = 0
         RenrafenCountAvgAmps_Cyc2 = 0
 
-        RenrafenManualAmpsMax_Cyc2 = 1000 / 1
-        RenrafenManualAmpsMin_Cyc2 = -1000
+        RenrafenManualAmpsMax_Cyc2 = -1000
+        RenrafenManualAmpsMin_Cyc2 = 1000 / 1
 
         DschSumAvgCellVolts_Cyc2 = 0
         DschCountAvgCellVolts_Cyc2 = 0
@@ -354,8 +354,8 @@ Partial Public Class MainForm
         RenrafenSumAvgAmps_CycL = 0
         RenrafenCountAvgAmps_CycL = 0
 
-        RenrafenManualAmpsMax_CycL = 1000 / 1
-        RenrafenManualAmpsMin_CycL = -1000
+        RenrafenManualAmpsMax_CycL = -1000
+        RenrafenManualAmpsMin_CycL = 1000 / 1
 
         DschSumAvgCellVolts_CycL = 0
         DschCountAvgCellVolts_CycL = 0
@@ -507,7 +507,7 @@ Partial Public Class MainForm
             If RenrafenCountAvgCellVolts > 0 Then DataSetRenrafen.Info(0).AvgRenrafenVoltsCyc1 = RenrafenSumAvgCellVolts / RenrafenCountAvgCellVolts Else DataSetRenrafen.Info(0).AvgRenrafenVoltsCyc1 = 0
             If RenrafenCountAvgAmps > 0 Then DataSetRenrafen.Info(0).AvgRenrafenAmpsCyc1 = RenrafenSumAvgAmps / RenrafenCountAvgAmps Else DataSetRenrafen.Info(0).AvgRenrafenAmpsCyc1 = 0
 
-            DataSetRenrafen.Info(0).ManualAmpsCyc1 = RenrafenManualAmpsMax > 0 And RenrafenManualAmpsMin - RenrafenManualAmpsMax < 0.01
+            DataSetRenrafen.Info(0).ManualAmpsCyc1 = RenrafenManualAmpsMax > 0 And RenrafenManualAmpsMax - RenrafenManualAmpsMin < 0.01
 
             If DschCountAvgAmps > 0 Then DataSetRenrafen.Info(0).AvgDschAmpsCyc1 = CType(DschSumAvgAmps / DschCountAvgAmps, Single) Else DataSetRenrafen.Info(0).AvgDschAmpsCyc1 = 0
             If DschCountAvgCellVolts > 0 Then DataSetRenrafen.Info(0).AvgDschVoltsCyc1 = DschSumAvgCellVolts / DschCountAvgCellVolts Else DataSetRenrafen.Info(0).AvgDschVoltsCyc1 = 0
@@ -524,7 +524,7 @@ Partial Public Class MainForm
             If RenrafenCountAvgCellVolts_Cyc2 > 0 Then DataSetRenrafen.Info(0).AvgRenrafenVoltsCyc2 = RenrafenSumAvgCellVolts_Cyc2 / RenrafenCountAvgCellVolts_Cyc2 Else DataSetRenrafen.Info(0).AvgRenrafenVoltsCyc2 = 0
             If RenrafenCountAvgAmps_Cyc2 > 0 Then DataSetRenrafen.Info(0).AvgRenrafenAmpsCyc2 = RenrafenSumAvgAmps_Cyc2 / RenrafenCountAvgAmps_Cyc2 Else DataSetRenrafen.Info(0).AvgRenrafenAmpsCyc2 = 0
 
-            DataSetRenrafen.Info(0).ManualAmpsCyc2 = RenrafenManualAmpsMax_Cyc2 > 0 And RenrafenManualAmpsMin_Cyc2 - RenrafenManualAmpsMax_Cyc2 < 0.01
+            DataSetRenrafen.Info(0).ManualAmpsCyc2 = RenrafenManualAmpsMax_Cyc2 > 0 And RenrafenManualAmpsMax_Cyc2 - RenrafenManualAmpsMin_Cyc2 < 0.01
 
             If DschCountAvgAmps_Cyc2 > 0 Then DataSetRenrafen.Info(0).AvgDschAmpsCyc2 = CType(DschSumAvgAmps_Cyc2 / DschCountAvgAmps_Cyc2, Single) Else DataSetRenrafen.Info(0).AvgDschAmpsCyc2 = 0
             If DschCountAvgCellVolts_Cyc2 > 0 Then DataSetRenrafen.Info(0).AvgDschVoltsCyc2 = DschSumAvgCellVolts_Cyc2 / DschCountAvgCellVolts_Cyc2 Else DataSetRenrafen.Info(0).AvgDschVoltsCyc2 = 0
@@ -538,7 +538,7 @@ Partial Public Class MainForm
             If RenrafenCountAvgCellVolts_CycL > 0 Then DataSetRenrafen.Info(0).AvgRenrafenVoltsCycL = RenrafenSumAvgCellVolts_CycL / RenrafenCountAvgCellVolts_CycL Else DataSetRenrafen.Info(0).AvgRenrafenVoltsCycL = 0
             If RenrafenCountAvgAmps_CycL > 0 Then DataSetRenrafen.Info(0).AvgRenrafenAmpsCycL = RenrafenSumAvgAmps_CycL / RenrafenCountAvgAmps_CycL Else DataSetRenrafen.Info(0).AvgRenrafenAmpsCycL = 0
 
-            DataSetRenrafen.Info(0).ManualAmpsCycL = RenrafenManualAmpsMax_CycL > 0 And RenrafenManualAmpsMin_CycL - RenrafenManualAmpsMax_CycL < 0.01
+            DataSetRenrafen.Info(0).ManualAmpsCycL = RenrafenManualAmpsMax_CycL > 0 And RenrafenManualAmpsMax_CycL - RenrafenManualAmpsMin_CycL < 0.01
 
             If DschCountAvgAmps_CycL > 0 Then DataSetRenrafen.Info(0).AvgDschAmpsCycL = CType(DschSumAvgAmps_CycL / DschCountAvgAmps_CycL, Single) Else DataSetRenrafen.Info(0).AvgDschAmpsCycL = 0
             If DschCountAvgCellVolts_CycL > 0 Then DataSetRenrafen.Info(0).AvgDschVoltsCycL = DschSumAvgCellVolts_CycL / DschCountAvgCellVolts_CycL Else DataSetRenrafen.Info(0).AvgDschVoltsCycL = 0
@@ -583,7 +583,11 @@ Partial Public Class MainForm
                     DataSetRenrafen.Info(0).AhrPerCycle = CType(NewPercentageRemaining / DataSetRenrafen.Info(0).CyclesDecreased, Single)
                     NewPercentageRemaining = CType(0.2 * DataSetRenrafen.Info(0).DischargeAhrCycM, Single)
                     ' CType to Int32 rounds to the nearest whole number, not down.
-                    DataSetRenrafen.Info(0).CycleLife80 = CType(NewPercentageRemaining / DataSetRenrafen.Info(0).AhrPerCycle, Int32)
+                    If DataSetRenrafen.Info(0).AhrPerCycle <> 0 Then
+                        DataSetRenrafen.Info(0).CycleLife80 = CType(NewPercentageRemaining / DataSetRenrafen.Info(0).AhrPerCycle, Int32)
+                    Else
+                        DataSetRenrafen.Info(0).CycleLife80 = 0
+                    End If
 
                 Case MaxDschAhr > 0 And MinDschAhr > 0 And DschCycleLast > 5
                     DataSetRenrafen.Info(0).CalculatedError = "Alternate Cycle Life calculate based on low and high Dsch Ah."

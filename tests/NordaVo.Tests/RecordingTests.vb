@@ -103,4 +103,43 @@ Public Class RecordingTests
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Eight recorded cycles, each a charge then a 2 Ah discharge, the set amps varying only in the
+    ''' first counted charge (cycle 2): its amps are automatic, the last cycle's are manual, and a
+    ''' capacity that holds steady gives no cycle life instead of an overflow.
+    ''' </summary>
+    <Fact>
+    Public Sub CycleTestStatistics()
+        Dim F As New MainForm()
+        Try
+            Dim DS As DataSetRenrafen = CType(Member(F, "DataSetRenrafen"), DataSetRenrafen)
+            DS.Clear()
+            For Cycle As Short = 1 To 8
+                F.CycleCNT(0) = Cycle
+                F.Mode(0) = 6
+                For I As Integer = 1 To 12
+                    F.SetAmps(0) = If(Cycle = 2, 1.0F + I / 10.0F, 2.0F)
+                    F.AHSUMIN(0) = I * 360000.0F
+                    Run(F, "OutputLine")
+                Next
+                F.Mode(0) = 8
+                For I As Integer = 1 To 12
+                    F.AHSUMOUT(0) = I * 360000.0F
+                    Run(F, "OutputLine")
+                Next
+            Next
+            Run(F, "AttachChargeInfo")
+
+            Run(F, "CalcStatistics")
+
+            Assert.False(DS.Info(0).ManualAmpsCyc1)
+            Assert.True(DS.Info(0).ManualAmpsCycL)
+            Assert.Equal(2.0F, DS.Info(0).DischargeAhrCycL)
+            Assert.Equal(0, DS.Info(0).CycleLife80)
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
 End Class
