@@ -77,7 +77,7 @@ Partial Public Class MainForm
         End If
         ' A blank TestedBy cell means the preset has not been factory tested, and such presets are
         ' never copied to the charger.
-        If Trim(DataGridWeb.CurrentRow.Cells("TestedByDataGridViewTextBoxColumn").Value) = "" Then
+        If Trim(Convert.ToString(DataGridWeb.CurrentRow.Cells("TestedByDataGridViewTextBoxColumn").Value)) = "" Then
             MsgBox("The preset has not been factory tested yet.", vbCritical, Title)
             Exit Sub
         End If
@@ -149,6 +149,7 @@ Partial Public Class MainForm
         Dim ErrorCount As Integer
         Dim SkipDownload As Boolean = False
         Dim SkipExtract As Boolean = False
+        Dim MissingFiles As Boolean = False
         Timer1.Enabled = False
         WebBusy = True
         If Trim(InputBox("Enter the Password.", Title)) <> "PASSWORD_PLACEHOLDER" Then Abort = True
@@ -259,6 +260,7 @@ Partial Public Class MainForm
                         Try
                             My.Computer.Network.DownloadFile(SubmitWin.ErrorLogURL & ErrorFile, SubmitWin.TempError, SubmitWin.WebUsername, SubmitWin.WebPassword, False, SubmitWin.WebTimeout, True)
                         Catch ex As Exception
+                            MissingFiles = True
 
                         End Try
                     End If
@@ -267,6 +269,7 @@ Partial Public Class MainForm
                     Try
                         DataSetLog.ErrorLog.ReadXml(SubmitWin.TempError)
                     Catch ex As Exception
+                        MissingFiles = True
 
                     End Try
 
@@ -290,7 +293,7 @@ Partial Public Class MainForm
             DataSetLog.ErrorLog2.Clear()
             DataSetLog.ErrorLog2.AcceptChanges()
 
-            WriteStatus("Downloaded " & Format(ErrorCount, "0") & " Safety Codes")
+            WriteStatus("Downloaded " & Format(ErrorCount, "0") & " Safety Codes" & If(MissingFiles, " (some error files could not be downloaded)", ""))
         End If
 
         ' The timer and busy flag are restored on every path, including aborts.
@@ -488,14 +491,18 @@ Partial Public Class MainForm
             Fail = True
         End Try
         If Not Fail Then
-            Do While returnValue <> -1
-                ' Reads byte by byte and maps each byte with Chr, so names are read as single-byte
-                ' characters.
-                returnValue = responseStream.ReadByte
-                If returnValue <> -1 Then
-                    com = com & Chr(returnValue)
-                End If
-            Loop
+            Try
+                Do While returnValue <> -1
+                    ' Reads byte by byte and maps each byte with Chr, so names are read as single-byte
+                    ' characters.
+                    returnValue = responseStream.ReadByte
+                    If returnValue <> -1 Then
+                        com = com & Chr(returnValue)
+                    End If
+                Loop
+            Catch ex As Exception
+                com = ""
+            End Try
         End If
 
         ' The streams are Nothing when the request failed, so closing is wrapped and its errors
