@@ -162,15 +162,19 @@ Partial Public Class MainForm
         End Try
 
         If Not Exception Then
-            'Read all the responses
-            While True
-                ' Each byte is turned into one character on its own.
-                Myint = RS.ReadByte()
-                If Myint <> -1 Then
-                    Diss += Chr(Myint)
-                Else : Exit While
-                End If
-            End While
+            Try
+                'Read all the responses
+                While True
+                    ' Each byte is turned into one character on its own.
+                    Myint = RS.ReadByte()
+                    If Myint <> -1 Then
+                        Diss += Chr(Myint)
+                    Else : Exit While
+                    End If
+                End While
+            Catch ex As Exception
+                Diss = ""
+            End Try
         End If
 
         'Close Webrequest Response Stream and Responsive
@@ -216,14 +220,18 @@ Partial Public Class MainForm
         End Try
 
         If Not Exception Then
-            'Read all the responses
-            While True
-                Myint = RS.ReadByte()
-                If Myint <> -1 Then
-                    Diss += Chr(Myint)
-                Else : Exit While
-                End If
-            End While
+            Try
+                'Read all the responses
+                While True
+                    Myint = RS.ReadByte()
+                    If Myint <> -1 Then
+                        Diss += Chr(Myint)
+                    Else : Exit While
+                    End If
+                End While
+            Catch ex As Exception
+                Diss = ""
+            End Try
         End If
 
         'Close Webrequest Response Stream and Responsive
@@ -259,14 +267,14 @@ Partial Public Class MainForm
                     Dim time_span As New TimeSpan(7, 0, 0, 0)
                     DateVar = DateVar.Subtract(time_span)
                     ' The comparison is strictly greater than midnight seven days before today.
-                    ErrorLogBindingSource.Filter = "DateTime > #" & DateVar.ToShortDateString() & "#"
+                    ErrorLogBindingSource.Filter = "DateTime > #" & DateVar.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
 
                 Case ErrorLogFilter.SelectedItem.ToString = "Last 30 Days"
                     ' TrickleTimeout1Val is 30, which gives the 30-day span. Changing that
                     ' constant also changes this filter.
                     Dim time_span As New TimeSpan(TrickleTimeout1Val, 0, 0, 0)
                     DateVar = DateVar.Subtract(time_span)
-                    ErrorLogBindingSource.Filter = "DateTime > #" & DateVar.ToShortDateString() & "#"
+                    ErrorLogBindingSource.Filter = "DateTime > #" & DateVar.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
 
                 Case ErrorLogFilter.SelectedItem.ToString = "Latest Revision"
 
@@ -287,7 +295,7 @@ Partial Public Class MainForm
                     ' If no version loads, NewRev ends at 0 and the current filter stays as it
                     ' was. A found version of 250 gives "Firmware = 2.50".
                     If NewRev > 1 Then
-                        ErrorLogBindingSource.Filter = "Firmware = " & Format(NewRev / 100, "0.00")
+                        ErrorLogBindingSource.Filter = "Firmware = " & (NewRev / 100).ToString("0.00", System.Globalization.CultureInfo.InvariantCulture)
                     End If
 
                 ' Any other list entry is applied as a raw filter expression. A bad expression
