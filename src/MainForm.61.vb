@@ -55,7 +55,7 @@ Partial Public Class MainForm
             ' chemistry with no matching rows also ends up custom.
             CustomPreset = True
             For Each R As DataSetWeb.WebPresetsRow In DataSetWeb.WebPresets
-                If R.Chemistry = Chemistry Then
+                If Trim(R.Chemistry) = Chemistry Then
                     If Not DBNull.Value.Equals(R("RenrafenMinutes")) Then
                         If R.RenrafenMinutes <> "" Then CustomPreset = False
                     End If
@@ -78,7 +78,7 @@ Partial Public Class MainForm
             Case Chemistry <> ""
                 ' Single quotes are doubled because the filter expression uses them as string
                 ' delimiters. O'Brien becomes 'O''Brien'.
-                FilterString = "Chemistry = '" & Replace(Chemistry, "'", "''") & "'"
+                FilterString = "TRIM(Chemistry) = '" & Replace(Chemistry, "'", "''") & "'"
         End Select
 
         Select Case True
@@ -86,7 +86,7 @@ Partial Public Class MainForm
                 DataGridWeb.Columns.Item("BrandNameDataGridViewTextBoxColumn").Visible = True
             Case Else
                 DataGridWeb.Columns.Item("BrandNameDataGridViewTextBoxColumn").Visible = False
-                FilterString = FilterString & " And BrandName = '" & Replace(BrandName, "'", "''") & "'"
+                FilterString = FilterString & " And TRIM(BrandName) = '" & Replace(BrandName, "'", "''") & "'"
         End Select
 
         Select Case True
@@ -94,7 +94,7 @@ Partial Public Class MainForm
                 DataGridWeb.Columns.Item("RatedCapacityDataGridViewTextBoxColumn").Visible = True
             Case Else
                 DataGridWeb.Columns.Item("RatedCapacityDataGridViewTextBoxColumn").Visible = False
-                FilterString = FilterString & " And RatedCapacity = '" & Replace(RatedCapacity, "'", "''") & "'"
+                FilterString = FilterString & " And TRIM(RatedCapacity) = '" & Replace(RatedCapacity, "'", "''") & "'"
         End Select
 
         'Now Check WebFIlter
@@ -197,7 +197,7 @@ Partial Public Class MainForm
 
             For Each sRow As DataSetWeb.WebPresetsRow In Me.DataSetWeb.WebPresets
 
-                If sRow.Chemistry = ChemString Then
+                If Trim(sRow.Chemistry) = ChemString Then
                     If sRow.BrandName <> "" Then
 
                         Found = True
@@ -239,7 +239,7 @@ Partial Public Class MainForm
 
                     For Each sRow As DataSetWeb.WebPresetsRow In Me.DataSetWeb.WebPresets
 
-                        If sRow.Chemistry = ChemString And sRow.BrandName = BrandString Then
+                        If Trim(sRow.Chemistry) = ChemString And Trim(sRow.BrandName) = BrandString Then
 
                             If sRow.RatedCapacity <> "" Then
 
@@ -338,7 +338,7 @@ Partial Public Class MainForm
 
             For Each sRow As DataSetWeb.WebPresetsRow In Me.DataSetWeb.WebPresets
 
-                If sRow.Chemistry = ChemString Then
+                If Trim(sRow.Chemistry) = ChemString Then
                     If sRow.BrandName <> "" Then
 
                         Found = True
@@ -377,7 +377,7 @@ Partial Public Class MainForm
 
                     For Each sRow As DataSetWeb.WebPresetsRow In Me.DataSetWeb.WebPresets
 
-                        If sRow.Chemistry = ChemString And sRow.BrandName = BrandString Then
+                        If Trim(sRow.Chemistry) = ChemString And Trim(sRow.BrandName) = BrandString Then
 
                             If sRow.RatedCapacity <> "" Then
 
@@ -469,7 +469,7 @@ Partial Public Class MainForm
     Private Sub ExportText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportText.Click
 
         SaveDialog.FileName = ShortFileNamewoEXT(DFile) & ".txt"
-        SaveDialog.InitialDirectory = CStr(Dir(DFile))
+        SaveDialog.InitialDirectory = GetDirectory(DFile)
         SaveDialog.Filter = "Text Document (*.txt)|*.txt"
         SaveDialog.DefaultExt = "txt"
         SaveDialog.Title = "Export Graph"

@@ -443,7 +443,7 @@ Public Class WebSubmit
             Msg = NodeChemistry & " \ " & NodeBrandName & " \ " & NodeCapacity
             NodeInfoOUT.Text = Msg : NodeInfoOUT.ForeColor = SystemColors.ControlText
             For Each DR As DataSetWeb.WebPresetsRow In MainForm.DataSetWeb.WebPresets
-                If DR.Chemistry = NodeChemistry And DR.BrandName = NodeBrandName And DR.RatedCapacity = NodeCapacity Then
+                If Trim(DR.Chemistry) = NodeChemistry And Trim(DR.BrandName) = NodeBrandName And Trim(DR.RatedCapacity) = NodeCapacity Then
                     If Not IsDBNull(DR.ManufacturerLink) Then ManLinkBox.Text = DR.ManufacturerLink
                     If Not IsDBNull(DR.DistributorLink) Then DistLinkBox.Text = DR.DistributorLink
                     If Not IsDBNull(DR.RatedDschC) Then RatedDschC.Text = DR.RatedDschC
@@ -564,7 +564,7 @@ Public Class WebSubmit
             Case NodeChemistry <> "" And NodeBrandName <> "" And NodeCapacity <> ""
                 If MsgBox("Delete the Selected node   " & NodeCapacity & "   ?", MsgBoxStyle.YesNoCancel, MainForm.Title) = MsgBoxResult.Yes Then
                     For Each DR As DataSetWeb.WebPresetsRow In MainForm.DataSetWeb.WebPresets
-                        If DR.Chemistry = NodeChemistry And DR.BrandName = NodeBrandName And DR.RatedCapacity = NodeCapacity Then
+                        If Trim(DR.Chemistry) = NodeChemistry And Trim(DR.BrandName) = NodeBrandName And Trim(DR.RatedCapacity) = NodeCapacity Then
                             NodeCount = NodeCount + 1
                         End If
                     Next
