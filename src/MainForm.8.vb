@@ -157,8 +157,8 @@ Partial Public Class MainForm
             If SendEndCode = False Then
                 ' The next block is paced so that one block starts every 400 mS on the fast link
                 ' or 1200 mS on the slow one, less the time this block took. The result is clamped
-                ' to 100 to 500 mS. For example, on the slow link a 300 mS send gives 900, which
-                ' is clamped to 500.
+                ' to 100 to 500 mS on the fast link and 100 to 1200 mS on the slow one. For
+                ' example, on the slow link a 300 mS send gives 900.
                 LeftoverPackets = My.Computer.Clock.TickCount - TStart
                 ' The tick counter can wrap between the two reads and give a negative difference,
                 ' so it is clamped to zero.
@@ -172,7 +172,7 @@ Partial Public Class MainForm
                 Else
                     LeftoverPackets = 1200 - LeftoverPackets
                     If LeftoverPackets < 100 Then LeftoverPackets = 100
-                    If LeftoverPackets > 500 Then LeftoverPackets = 500
+                    If LeftoverPackets > 1200 Then LeftoverPackets = 1200
                     TXTimer.Interval = LeftoverPackets
                 End If
 
