@@ -283,12 +283,12 @@ Module Module1
         Temp(34) = 531
         Cel(34) = 125
 
-        ' This is the result when no entry matches. At or below 596 ohm the loop never fires and
+        ' This is the result when no entry matches. At or below 531 ohm the loop never fires and
         ' the result stays 125 C.
         TempC = Cel(34)
         ' Finds the first entry whose resistance is below Ohm; that entry and the one before it
         ' bracket the reading. Setting P1 to 34 ends the loop after the first match.
-        For P1 = 2 To 33
+        For P1 = 2 To 34
             If Ohm > Temp(P1) Then
                 ' Temp(P1) - Temp(P1 - 1) is negative, so the result moves from Cel(P1) back
                 ' toward Cel(P1 - 1). Example: 11000 ohm matches P1 = 14 (10000 ohm, 25 C), giving
