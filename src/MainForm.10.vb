@@ -215,16 +215,16 @@ Partial Public Class MainForm
         Storage = valbin2(B, 28)
         StorageHi = valbin2(B, 78)
         ' 65533 - 734 is 64799 and 65534 - 734 is 64800, so a count of 64900 gives 100 seconds
-        ' plus StorageHi times TrickleTimeout2Val. Lower counts are taken as plain seconds.
+        ' plus StorageHi times 60. Lower counts are taken as plain seconds.
         If Storage >= (65533 - 734) Then
             '   Add in the trickle timeout value of the previous 24 hours
-            ChargeSEC(SlaveNum) = Storage - (65534 - 734) + StorageHi * TrickleTimeout2Val
+            ChargeSEC(SlaveNum) = Storage - (65534 - 734) + StorageHi * 60
         Else
             ChargeSEC(SlaveNum) = Storage
         End If
 
         ' AmpsADCS from bq24745 corresponds to 10mV drop across Rsense resistors
-        AMPSADCS(SlaveNum) = valbin2S(B, TrickleTimeout1Val)
+        AMPSADCS(SlaveNum) = valbin2S(B, 30)
 
         BattPosVolts(SlaveNum) = valbin2(B, 32) * HADC / 4095
 
@@ -293,7 +293,7 @@ Partial Public Class MainForm
         Cell2VR(SlaveNum) = valbin2(B, 54) * BADCMult / 4095 / 8 * 1000
         Cell3VR(SlaveNum) = valbin2(B, 56) * BADCMult / 4095 / 8 * 1000
         Cell4VR(SlaveNum) = valbin2(B, 58) * BADCMult / 4095 / 8 * 1000
-        Cell5VR(SlaveNum) = valbin2(B, TrickleTimeout2Val) * BADCMult / 4095 / 8 * 1000
+        Cell5VR(SlaveNum) = valbin2(B, 60) * BADCMult / 4095 / 8 * 1000
         Cell6VR(SlaveNum) = valbin2(B, 62) * BADCMult / 4095 / 8 * 1000
         Cell7VR(SlaveNum) = valbin2(B, 64) * BADCMult / 4095 / 8 * 1000
         Cell8VR(SlaveNum) = valbin2(B, 66) * BADCMult / 4095 / 8 * 1000
@@ -609,7 +609,7 @@ Partial Public Class MainForm
         '   SlavesFound replaced with SlavesFound
         '   SlavesFound is now used as a debug value that will be changed as
         '   needed.
-        SlavesFound(SlaveNum) = valbin2(B, TrickleTimeout3Val)
+        SlavesFound(SlaveNum) = valbin2(B, 120)
 
         '   Manual discharge is always a positive value.
         ManualDschAmps(SlaveNum) = valbin2S(B, 122)
@@ -628,7 +628,7 @@ Partial Public Class MainForm
         ' back to 3, so the last decoded slave decides.
         If SlaveNum = 0 And Mode(SlaveNum) >= 6 And Mode(SlaveNum) <= 11 Then
             '   8 minute no data time
-            NoDataMAX = TrickleTimeout1Val
+            NoDataMAX = 30
         Else
             '   10 second no data time
             NoDataMAX = 3

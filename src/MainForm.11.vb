@@ -602,9 +602,7 @@ Partial Public Class MainForm
         Hour = Int(Sec / 3600)
         Sec = Sec - Hour * 3600
         Min = Int(Sec / 60)
-        ' TrickleTimeout2Val is 60, so this removes the whole minutes. Changing that constant
-        ' changes the seconds shown.
-        Sec = Sec - Min * TrickleTimeout2Val
+        Sec = Sec - Min * 60
         If Day > 0 Then DTstr = DTstr & Format$(Day, "0") & "D "
         ' Hours are shown whenever there is a day, even when the hour count is zero.
         If Hour > 0 Or Day > 0 Then DTstr = DTstr & PrtZero(Hour) & ":"

@@ -486,9 +486,7 @@ Partial Public Class MainForm
                 Status.Text = "Wait for Button Press"
                 OutputLineMode = "Wait"
 
-            ' Mode is compared with a variable here. If TrickleTimeout1Val ever equals a mode
-            ' tested above, the earlier case wins.
-            Case (Mode(SlaveNum) = TrickleTimeout1Val)
+            Case (Mode(SlaveNum) = 30)
                 Status.Text = "Slave Mode"
                 OutputLineMode = "Slave"
 

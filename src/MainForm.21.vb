@@ -233,8 +233,8 @@ Partial Public Class MainForm
                 If ValidData And Not SubmitWin.ShowCoreDump.Checked And Not SavingFile And Not DecompressingFile And ((Mode(0) = 6 Or Mode(0) = 7 Or Mode(0) = 8 Or Mode(0) = 9 Or Mode(0) = 11) And Not CDComplete(0)) Then
                     ValidData = False
                     ' AttachInfoAt30Sec is used as a Boolean. -1 arms it and 0 disarms it, so the
-                    ' charge info is attached once, when ChargeSEC reaches TrickleTimeout1Val.
-                    If AttachInfoAt30Sec And (ChargeSEC(0) >= TrickleTimeout1Val) Then
+                    ' charge info is attached once, when ChargeSEC reaches 30.
+                    If AttachInfoAt30Sec And (ChargeSEC(0) >= 30) Then
                         AttachInfoAt30Sec = 0
                         WebGraph = False
                         AttachChargeInfo()
@@ -292,18 +292,18 @@ Partial Public Class MainForm
                         FileSaveDialog = False
                     End If
                     ' Compression starts above 10000 rows. Each call's second argument equals the
-                    ' next case's rate, so repeated passes step 1, 10, TrickleTimeout2Val,
-                    ' TrickleTimeout3Val, 240, 1200. A rate of 1200 has no case and gets no
+                    ' next case's rate, so repeated passes step 1, 10, 60, 120, 240,
+                    ' 1200. A rate of 1200 has no case and gets no
                     ' further compression.
                     If DataSetRenrafen.Data.Rows.Count > 10000 And Not DisableCompression.Checked Then
                         Select Case GraphUpdateRateInfo()
                             Case 1
                                 DecompressData(10, 10)
                             Case 10
-                                DecompressData(6, TrickleTimeout2Val)
-                            Case TrickleTimeout2Val
-                                DecompressData(2, TrickleTimeout3Val)
-                            Case TrickleTimeout3Val
+                                DecompressData(6, 60)
+                            Case 60
+                                DecompressData(2, 120)
+                            Case 120
                                 DecompressData(2, 240)
                             Case 240
                                 DecompressData(5, 1200)
@@ -348,9 +348,9 @@ Partial Public Class MainForm
             End If
 
 
-            ' After TrickleTimeout1Val quiet ticks, presets and options are marked not loaded. Any
+            ' After 30 quiet ticks, presets and options are marked not loaded. Any
             ' that hold unsaved edits are kept.
-            If NoDataCNT = TrickleTimeout1Val Then
+            If NoDataCNT = 30 Then
                 If Not PresetsChanged Then PresetsLoaded = False
                 If Not OptionsChanged Then OptionsLoaded = False
                 PopulateLoadedPresets = False
@@ -438,10 +438,10 @@ Partial Public Class MainForm
 
             SkipPresetDetails = False 'only one screen skips this
 
-            ' The counter resets when it exceeds TrickleTimeout2Val. The CRC and info error flags
-            ' therefore clear every TrickleTimeout2Val + 1 ticks and can be reported again.
+            ' The counter resets when it exceeds 60. The CRC and info error flags
+            ' therefore clear every 61 ticks and can be reported again.
             MinTimerCNT += 1
-            If MinTimerCNT > TrickleTimeout2Val Then
+            If MinTimerCNT > 60 Then
                 MinTimerCNT = 0
                 SegmentCRCErrorsFound = False
                 PresetCRCErrorsFound = False

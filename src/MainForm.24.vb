@@ -837,40 +837,35 @@ Partial Public Class MainForm
         Call ChangePreset(29, False)
     End Sub
 
-    ''' <summary>
-    ''' T5 entry passes TrickleTimeout1Val, which holds 30, equal to 25 + 5. The mapping stays in
-    ''' step with the other timed entries only while that constant keeps the value 30.
-    ''' </summary>
     Private Sub PresetT5NameL1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5NameL1.Enter
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     Private Sub PresetT5NameL1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5NameL1.Click
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     Private Sub PresetT5NameL2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5NameL2.Click
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     Private Sub PresetT5Chem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5Chem.Click
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     ''' <summary>
-    ''' Focus on the T5 list selects the same number as every other T5 control, through the same
-    ''' constant.
+    ''' Focus on the T5 list selects the same number as every other T5 control.
     ''' </summary>
     Private Sub PresetT5ShowList_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5ShowList.Enter
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     Private Sub PresetT5ShowList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetT5ShowList.Click
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     Private Sub PresetNumT5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PresetNumT5.Click
-        Call ChangePreset(TrickleTimeout1Val, False)
+        Call ChangePreset(30, False)
     End Sub
 
     ''' <summary>

@@ -474,8 +474,7 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' T34 selects preset 59 (34 + 25). The next group, T35, takes its number from
-    ''' TrickleTimeout2Val.
+    ''' T34 selects preset 59 (34 + 25).
     ''' </summary>
     Private Sub PresetT34NameL1_Enter(sender As Object, e As EventArgs) Handles PresetT34NameL1.Enter
         ChangePreset(59, False)
@@ -505,39 +504,32 @@ Partial Public Class MainForm
         ChangePreset(59, False)
     End Sub
 
-    ''' <summary>
-    ''' T35 selects preset TrickleTimeout2Val, which is 60. Its seven handlers share that one
-    ''' constant, so they stay in step with each other even if the constant changes.
-    ''' </summary>
     Private Sub PresetT35NameL1_Enter(sender As Object, e As EventArgs) Handles PresetT35NameL1.Enter
-        ' This is 60 through TrickleTimeout2Val, the same as the 35 + 25 rule. Editing the
-        ' constant for any other purpose would make T35 select a different preset from its
-        ' neighbours.
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     Private Sub PresetT35NameL1_Click(sender As Object, e As EventArgs) Handles PresetT35NameL1.Click
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     Private Sub PresetT35NameL2_Click(sender As Object, e As EventArgs) Handles PresetT35NameL2.Click
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     Private Sub PresetT35Chem_Click(sender As Object, e As EventArgs) Handles PresetT35Chem.Click
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     Private Sub PresetT35ShowList_Enter(sender As Object, e As EventArgs) Handles PresetT35ShowList.Enter
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     Private Sub PresetT35ShowList_Click(sender As Object, e As EventArgs) Handles PresetT35ShowList.Click
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     Private Sub PresetNumT35_Click(sender As Object, e As EventArgs) Handles PresetNumT35.Click
-        ChangePreset(TrickleTimeout2Val, False)
+        ChangePreset(60, False)
     End Sub
 
     ''' <summary>

@@ -117,15 +117,10 @@ Partial Public Class MainForm
         FuelTable0List.Text = LoadFuelTableText(0)
         FuelTable10List.Text = LoadFuelTableText(10)
         FuelTable20List.Text = LoadFuelTableText(20)
-        ' This passes 30 because TrickleTimeout1Val is 30, not a literal. Changing that constant
-        ' also changes which fuel-table point this row loads, so FuelTable30List would show
-        ' another point's value.
-        FuelTable30List.Text = LoadFuelTableText(TrickleTimeout1Val)
+        FuelTable30List.Text = LoadFuelTableText(30)
         FuelTable40List.Text = LoadFuelTableText(40)
         FuelTable50List.Text = LoadFuelTableText(50)
-        ' This passes 60 through TrickleTimeout2Val in the same way. Editing that constant moves
-        ' this row off the 60 point.
-        FuelTable60List.Text = LoadFuelTableText(TrickleTimeout2Val)
+        FuelTable60List.Text = LoadFuelTableText(60)
         FuelTable70List.Text = LoadFuelTableText(70)
         FuelTable80List.Text = LoadFuelTableText(80)
         FuelTable90List.Text = LoadFuelTableText(90)

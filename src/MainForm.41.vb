@@ -377,10 +377,6 @@ Partial Public Class MainForm
         'Update the screen
         ChangePreset(PresetSelected, True)
     End Sub
-    ''' <summary>
-    ''' Here the row argument is the literal 60, so this list always writes row 60 of the
-    ''' fuel table.
-    ''' </summary>
     Private Sub FuelTable60List_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles FuelTable60List.SelectionChangeCommitted
         'Save Fuel Table
         SaveFuelTable(FuelTable60List.SelectedItem.ToString, 60)
@@ -399,10 +395,6 @@ Partial Public Class MainForm
         'Update the screen
         ChangePreset(PresetSelected, True)
     End Sub
-    ''' <summary>
-    ''' Here the row argument is the literal 30, so this list always writes row 30 of the
-    ''' fuel table.
-    ''' </summary>
     Private Sub FuelTable30List_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles FuelTable30List.SelectionChangeCommitted
         'Save Fuel Table
         SaveFuelTable(FuelTable30List.SelectedItem.ToString, 30)

@@ -915,10 +915,10 @@ Partial Public Class MainForm
         End If
 
         If PNum = 30 Or ForceAll Then
-            PresetT5NameL1.Text = PresetNameL1Text(TrickleTimeout1Val)
-            PresetT5NameL2.Text = PresetNameL2AutoText(TrickleTimeout1Val)
-            PresetT5ShowList.Text = PresetShowText(TrickleTimeout1Val)
-            PresetT5Chem.Text = PresetChem4(TrickleTimeout1Val)
+            PresetT5NameL1.Text = PresetNameL1Text(30)
+            PresetT5NameL2.Text = PresetNameL2AutoText(30)
+            PresetT5ShowList.Text = PresetShowText(30)
+            PresetT5Chem.Text = PresetChem4(30)
 
             ' This cursor follows the same developer rule as the other T rows.
             If MyDeveloper Then
@@ -929,7 +929,7 @@ Partial Public Class MainForm
             ' The freezing conditions share one Case and come first. Moving the Hide case above
             ' them would let non-developers unhide this row.
             Select Case True
-                Case PresetT5ShowList.Text = "Empty" Or Not MyDeveloper Or LoadLockPresetVal(TrickleTimeout1Val)
+                Case PresetT5ShowList.Text = "Empty" Or Not MyDeveloper Or LoadLockPresetVal(30)
                     PresetT5ShowList.ForeColor = SystemColors.WindowText
                     PresetT5NameL1.ReadOnly = True
                     PresetT5ShowList.Enabled = False
@@ -1795,10 +1795,10 @@ Partial Public Class MainForm
 
 
         If PNum = 60 Or ForceAll Then
-            PresetT35NameL1.Text = PresetNameL1Text(TrickleTimeout2Val)
-            PresetT35NameL2.Text = PresetNameL2AutoText(TrickleTimeout2Val)
-            PresetT35ShowList.Text = PresetShowText(TrickleTimeout2Val)
-            PresetT35Chem.Text = PresetChem4(TrickleTimeout2Val)
+            PresetT35NameL1.Text = PresetNameL1Text(60)
+            PresetT35NameL2.Text = PresetNameL2AutoText(60)
+            PresetT35ShowList.Text = PresetShowText(60)
+            PresetT35Chem.Text = PresetChem4(60)
 
             ' The cursor follows developer mode like the other T rows.
             If MyDeveloper Then
@@ -1808,7 +1808,7 @@ Partial Public Class MainForm
             End If
             ' Freeze first, then Hide, then editable, the same as every T row.
             Select Case True
-                Case PresetT35ShowList.Text = "Empty" Or Not MyDeveloper Or LoadLockPresetVal(TrickleTimeout2Val)
+                Case PresetT35ShowList.Text = "Empty" Or Not MyDeveloper Or LoadLockPresetVal(60)
                     PresetT35ShowList.ForeColor = SystemColors.WindowText
                     PresetT35NameL1.ReadOnly = True
                     PresetT35ShowList.Enabled = False

@@ -407,7 +407,7 @@ Partial Public Class MainForm
                 If PresetInit(I).Name = ContAdd(J).Name Then
                     ' Only controls at content Y 30 or lower on the page are sent home. Those
                     ' above that line stay on Properties.
-                    If ContAdd(J).Location.Y + Properties.VerticalScroll.Value >= TrickleTimeout1Val Then
+                    If ContAdd(J).Location.Y + Properties.VerticalScroll.Value >= 30 Then
                         ' The control is re-parented before its Y is set, so the position applies
                         ' to its home tab.
                         PresetInitParent(I).Controls.Add(ContAdd(J))
@@ -461,7 +461,7 @@ Partial Public Class MainForm
         Dim IdxLast As Int16 = -1
         Dim A As Boolean
         For Each Cont1 As Control In TabControl.Controls
-            If Cont1.Location.Y + TabControl.VerticalScroll.Value >= TrickleTimeout1Val And Cont1.Tag Then
+            If Cont1.Location.Y + TabControl.VerticalScroll.Value >= 30 And Cont1.Tag Then
                 IdxLast += 1
                 Cont(IdxLast) = Cont1
             End If
@@ -480,7 +480,7 @@ Partial Public Class MainForm
             Next
         End If
         If IdxLast >= 0 Then
-            Dim Y As Int16 = TrickleTimeout1Val
+            Dim Y As Int16 = 30
             For J = 0 To IdxLast
                 ' X < 80 is the left column and X > 80 the right one. A control exactly at X 80 is
                 ' in neither column and never moves.
@@ -519,7 +519,7 @@ Partial Public Class MainForm
     Public Function CheckTabEmpty(ByVal TabControl As TabPage) As Boolean
         Dim Empty As Boolean = True
         For Each Cont As Control In TabControl.Controls
-            If Cont.Location.Y + TabControl.VerticalScroll.Value >= TrickleTimeout1Val And Cont.Tag Then Empty = False
+            If Cont.Location.Y + TabControl.VerticalScroll.Value >= 30 And Cont.Tag Then Empty = False
         Next
         Return Empty
     End Function

@@ -58,11 +58,10 @@ Partial Public Class MainForm
                     Else
                         If True Then    'Validate Fuel and Citerion
                             i = PStart(PresetSelected)
-                            ' Row offsets are relative to the preset's start, PStart.
-                            ' TrickleTimeout1Val is used here as the row offset 30, not as
-                            ' minutes. So rows i+30 through i+40 (11 rows, 16 bits each) are taken
+                            ' Row offsets are relative to the preset's start, PStart. Rows
+                            ' i+30 through i+40 (11 rows, 16 bits each) are taken
                             ' from the same rows 30 to 40 of the loaded file.
-                            tmr = CShort(i + TrickleTimeout1Val)
+                            tmr = CShort(i + 30)
                             For N = tmr To CShort(i + 40)
                                 For c As Short = 0 To 15
                                     PresetData(N, c) = PresetTemp(CShort(N - i), c) 'Start at i=0
@@ -328,12 +327,10 @@ Partial Public Class MainForm
                         End If
                         If N = MaxFuel(1) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 10)
                         If N = MaxFuel(2) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 20)
-                        ' TrickleTimeout1Val and TrickleTimeout2Val hold 30 and 60, so these give
-                        ' the 30% and 60% entries.
-                        If N = MaxFuel(3) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, TrickleTimeout1Val)
+                        If N = MaxFuel(3) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 30)
                         If N = MaxFuel(4) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 40)
                         If N = MaxFuel(5) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 50)
-                        If N = MaxFuel(6) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, TrickleTimeout2Val)
+                        If N = MaxFuel(6) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 60)
                         If N = MaxFuel(7) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 70)
                         If N = MaxFuel(8) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 80)
                         If N = MaxFuel(9) Then Call SaveFuelTableVal(.AvgCellVolts - RenrafenOffset, 90)

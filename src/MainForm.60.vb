@@ -270,9 +270,7 @@ Partial Public Class MainForm
                     ErrorLogBindingSource.Filter = "DateTime > #" & DateVar.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
 
                 Case ErrorLogFilter.SelectedItem.ToString = "Last 30 Days"
-                    ' TrickleTimeout1Val is 30, which gives the 30-day span. Changing that
-                    ' constant also changes this filter.
-                    Dim time_span As New TimeSpan(TrickleTimeout1Val, 0, 0, 0)
+                    Dim time_span As New TimeSpan(30, 0, 0, 0)
                     DateVar = DateVar.Subtract(time_span)
                     ErrorLogBindingSource.Filter = "DateTime > #" & DateVar.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
 
