@@ -77,7 +77,7 @@ Partial Public Class Graphs
             GridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 1.0!)
             BoldGridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 2.0!)
             If I / 5 = Int(I / 5) Then
-                PackGraphics.DrawString(ScaleVolts(Y, V), graph_font, ColorBrush(TextColorDialog.Color), CType(5, Single), X)
+                PackGraphics.DrawString(ScaleVolts(Y, V), graph_font, ColorBrush(TextColorDialog.Color), 5, X)
                 PackGraphics.DrawLine(BoldGridPen, 60, X + 7, PageW - 30 - 30, X + 7)
             Else
                 PackGraphics.DrawLine(GridPen, 60, X + 7, PageW - 30 - 30, X + 7)
@@ -170,10 +170,10 @@ Partial Public Class Graphs
             MainForm.GraphBindingSource.Filter = "SlaveNum = " & Format(SlaveNum, "0")
 
             If Index = 0 Then
-                PackGraphics.DrawString("Pack Voltage", graph_font, CellBrush(1), CType(80, Single), 28)
+                PackGraphics.DrawString("Pack Voltage", graph_font, CellBrush(1), 80, 28)
             Else
                 ' Legend rows step 20 px down from y = 28, so Index 1 lands at 48.
-                PackGraphics.DrawString("Pack Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(CShort(Index + 1)), CType(80, Single), (Index * 20) - 12 + T_Margin)
+                PackGraphics.DrawString("Pack Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(CShort(Index + 1)), 80, (Index * 20) - 12 + T_Margin)
             End If
 
             If MainForm.GraphBindingSource.Count > 0 Then
@@ -314,7 +314,7 @@ Partial Public Class Graphs
             GridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 1.0!)
             BoldGridPen = New Pen(ShadeLine(CShort(I * 3), GridColorDialog.Color), 2.0!)
             If I / 5 = Int(I / 5) Then
-                SupplyGraphics.DrawString(ScaleVolts(Y, V), graph_font, ColorBrush(TextColorDialog.Color), CType(5, Single), X)
+                SupplyGraphics.DrawString(ScaleVolts(Y, V), graph_font, ColorBrush(TextColorDialog.Color), 5, X)
                 SupplyGraphics.DrawLine(BoldGridPen, 60, X + 7, PageW - 30 - 30, X + 7)
             Else
                 SupplyGraphics.DrawLine(GridPen, 60, X + 7, PageW - 30 - 30, X + 7)
@@ -398,14 +398,14 @@ Partial Public Class Graphs
             MainForm.GraphBindingSource.Filter = "SlaveNum = " & Format(SlaveNum, "0")
 
             If Index = 0 Then
-                SupplyGraphics.DrawString("Supply Voltage", graph_font, CellBrush(1), CType(80, Single), 28)
-                SupplyGraphics.DrawString("Loaded Supply Voltage", graph_font, CellBrush(2), CType(210, Single), 28)
-                SupplyGraphics.DrawString("Noise = Supply - LoadedSupply", graph_font, CellBrush(1), CType(410, Single), 28)
+                SupplyGraphics.DrawString("Supply Voltage", graph_font, CellBrush(1), 80, 28)
+                SupplyGraphics.DrawString("Loaded Supply Voltage", graph_font, CellBrush(2), 210, 28)
+                SupplyGraphics.DrawString("Noise = Supply - LoadedSupply", graph_font, CellBrush(1), 410, 28)
             Else
                 ' Each unit uses two colour slots, 2 * Index + 1 for supply and 2 * Index + 2 for
                 ' loaded, so no two traces share a colour. For example, Index 1 uses 3 and 4.
-                SupplyGraphics.DrawString("Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(CShort((Index * 2) + 1)), CType(80, Single), (Index * 20) - 12 + T_Margin)
-                SupplyGraphics.DrawString("Loaded Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(CShort((Index * 2) + 2)), CType(210, Single), (Index * 20) - 12 + T_Margin)
+                SupplyGraphics.DrawString("Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(CShort((Index * 2) + 1)), 80, (Index * 20) - 12 + T_Margin)
+                SupplyGraphics.DrawString("Loaded Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(CShort((Index * 2) + 2)), 210, (Index * 20) - 12 + T_Margin)
             End If
 
             If MainForm.GraphBindingSource.Count > 0 Then

@@ -107,7 +107,7 @@ Partial Public Class MainForm
         ' as the CPUTempF difference between raw 1750 plus the offset and raw 1750 alone.
         TempVal = EEPROMlsb(54)
         If TempVal > 127 Then
-            TempVal -= CType(256, Short)
+            TempVal -= 256
         End If
         Tempstr += vbNewLine + "F_TEMPCAL         DB    " + PrintCalU(TempVal) + "    //54   " + Format(CPUTempF(1750 + TempVal) - CPUTempF(1750), "0.0F")
         Tempstr += vbNewLine + "                  DB    " + PrintCalU(EEPROMmsb(54))
@@ -126,7 +126,7 @@ Partial Public Class MainForm
         For TempVal = 0 To 62
             CalsChecksum += EEPROM(TempVal)
             If CalsChecksum > 65535 Then
-                CalsChecksum -= CType(65536, Integer)
+                CalsChecksum -= 65536
             End If
         Next
         ' A mismatch is only reported. The stored word 63 is left as it is.
@@ -198,7 +198,7 @@ Partial Public Class MainForm
         For TempVal = 64 To 92
             CalsChecksum += EEPROM(TempVal)
             If CalsChecksum > 65535 Then
-                CalsChecksum -= CType(65536, Integer)
+                CalsChecksum -= 65536
             End If
         Next
         If EEPROM(95) <> CalsChecksum Then

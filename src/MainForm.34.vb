@@ -526,7 +526,7 @@ Partial Public Class MainForm
         Dim val As Integer
 
         ' Assigning a Single to Integer rounds to nearest rather than truncating.
-        val = V * 1000 / 1
+        val = V * 1000
         BinAray = Inttobin(val)
         start = 45 + PStart(PNum)
         col = 0

@@ -626,9 +626,7 @@ Partial Public Class MainForm
                 PresetErrorText = "Unknown Fast Average Discharge"
         End Select
     End Function
-    '****************CHANGE39 Begin
     Public Sub SaveFastAvgDsch(ByVal Str As String, ByVal None As Boolean)
-        '****************CHANGE39 End
         Dim Intvalue(16) As Boolean
         Dim Temp As Integer
         Dim RowNum As Short

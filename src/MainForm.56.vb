@@ -90,7 +90,7 @@ Partial Public Class MainForm
         Dim MaxDschAhr As Single = 0
 
         ' Starts at 1000 so the first real AhrOUT below it replaces it.
-        Dim MinDschAhr As Single = 1000 / 1
+        Dim MinDschAhr As Single = 1000
         Dim MinCycNum As Int16 = -1
 
         ' Shared flag, raised for the whole run and lowered only at the end of this method.
@@ -309,7 +309,7 @@ Partial Public Class MainForm
 
 
         RenrafenManualAmpsMax = -1000
-        RenrafenManualAmpsMin = 1000 / 1
+        RenrafenManualAmpsMin = 1000
 
         DschSumAvgCellVolts = 0
         DschCountAvgCellVolts = 0
@@ -332,7 +332,7 @@ Partial Public Class MainForm
         RenrafenCountAvgAmps_Cyc2 = 0
 
         RenrafenManualAmpsMax_Cyc2 = -1000
-        RenrafenManualAmpsMin_Cyc2 = 1000 / 1
+        RenrafenManualAmpsMin_Cyc2 = 1000
 
         DschSumAvgCellVolts_Cyc2 = 0
         DschCountAvgCellVolts_Cyc2 = 0
@@ -355,7 +355,7 @@ Partial Public Class MainForm
         RenrafenCountAvgAmps_CycL = 0
 
         RenrafenManualAmpsMax_CycL = -1000
-        RenrafenManualAmpsMin_CycL = 1000 / 1
+        RenrafenManualAmpsMin_CycL = 1000
 
         DschSumAvgCellVolts_CycL = 0
         DschCountAvgCellVolts_CycL = 0
@@ -646,8 +646,8 @@ Partial Public Class MainForm
                 ' Only reached when the last discharge is within 2% of the peak.
                 Case DschCycleLast - CycMax < 5
                     DataSetRenrafen.Info(0).CalculatedError = "At least 5 cycles past the peek Discharge mAh are required for Cycle Life Calculation."
-                    DataSetRenrafen.Info(0).CyclesDecreased = CType(0, Int16)
-                    DataSetRenrafen.Info(0).CycleLife80 = CType(0, Int32)
+                    DataSetRenrafen.Info(0).CyclesDecreased = 0
+                    DataSetRenrafen.Info(0).CycleLife80 = 0
                     DataSetRenrafen.Info(0).AhrPerCycle = 0
                 Case True
                     DataSetRenrafen.Info(0).CalculatedError = "Could not calculate cycle life.  Try 10 or 20 cycles."
