@@ -1,6 +1,6 @@
 ' The released firmware images are not part of this source and cannot be had. Every LoadVnnn
 ' below therefore loads the same blank placeholder image: PlaceholderLen zero bytes. It lets a
-' firmware update run end to end (StartUpdate, then OnTimedEvent in MainForm.8.vb) against a
+' firmware update run end to end (StartUpdate, then OnTimedEvent in MainForm.SerialFormEvents.vb) against a
 ' charger stand-in; it is not working charger firmware.
 Partial Module Firmware
 

@@ -2,8 +2,8 @@
 ' device holds and that Charger.vb answers from. The 75-preset memory, the options words and the
 ' safety-code log, and one channel per charger (the master, 0, and expansion chargers 1 to 15) with
 ' a plain charge model that makes the cell volts, amps and Ah move. Layouts and scales follow the
-' program's own code: ConvertData (src/MainForm.10.vb), ReadPresetSegments and ReadInfoSegments
-' (src/MainForm.11.vb), PStart, CRC16Byte and RollLeftC (src/Module1.vb), BADCMult and HADC.
+' program's own code: ConvertData (src/MainForm.StatusFrameDecode.vb), ReadPresetSegments and ReadInfoSegments
+' (src/MainForm.SegmentLogTransfer.vb), PStart, CRC16Byte and RollLeftC (src/Module1.vb), BADCMult and HADC.
 Module Device
 
     ' Firmware version x100 in every status frame; the newest the program knows.
@@ -166,7 +166,7 @@ Module Device
 
 End Module
 
-' One charger on the link. Mode codes as the program shows them (MainForm.13.vb): 0 waiting,
+' One charger on the link. Mode codes as the program shows them (MainForm.MasterViewerUpdate.vb): 0 waiting,
 ' 6 charging, 8 discharging, 9 monitoring, 30 slave mode, 99 safety code.
 Public Class Channel
     Public Mode, StartMode, ErrorCode, CycleCount As Integer

@@ -14,7 +14,7 @@ Public Class DataSetTests
     End Function
 
     ' A graph written with WriteXml comes back through ReadXmlSchema + ReadXml the way
-    ' MainForm.22.vb opens it, Info and Data values included.
+    ' MainForm.GraphFilesMinMax.vb opens it, Info and Data values included.
     <Fact>
     Public Sub GraphRoundTripsThroughSchemaFile()
         Dim started As New Date(2024, 3, 5, 14, 30, 15)

@@ -10,17 +10,17 @@ Public Class FormsTests
         GetType(Button).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(but, New Object() {EventArgs.Empty})
     End Sub
 
-    ' The start letters DoWork sends for each START.Command, read from src/MainForm.9.vb:
+    ' The start letters DoWork sends for each START.Command, read from src/MainForm.DoWorkPolling.vb:
     ' upper case (UseBananas checked) first, then lower case.
     Private Shared Function DoWorkLetters() As Dictionary(Of Short, String)
         Dim folder As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        While folder IsNot Nothing AndAlso Not File.Exists(Path.Combine(folder.FullName, "src", "MainForm.9.vb"))
+        While folder IsNot Nothing AndAlso Not File.Exists(Path.Combine(folder.FullName, "src", "MainForm.DoWorkPolling.vb"))
             folder = folder.Parent
         End While
         Assert.NotNull(folder)
         Dim letters As New Dictionary(Of Short, String)
         Dim cmd As Short = 0
-        For Each line As String In File.ReadAllLines(Path.Combine(folder.FullName, "src", "MainForm.9.vb"))
+        For Each line As String In File.ReadAllLines(Path.Combine(folder.FullName, "src", "MainForm.DoWorkPolling.vb"))
             Dim m As Match = Regex.Match(line, "If StartWin\.Command = (\d) Then")
             If m.Success Then
                 cmd = CShort(m.Groups(1).Value)

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports NordaVo
 
 ''' <summary>
-''' The fuel table made from a generate-fuel graph (GenerateFuelTable, MainForm.55.vb): the graph is
+''' The fuel table made from a generate-fuel graph (GenerateFuelTable, MainForm.FuelTableGenerator.vb): the graph is
 ''' recorded by the program's own OutputLine and AttachChargeInfo from the values ConvertData sets.
 ''' </summary>
 <Collection("MainForm")>
