@@ -231,8 +231,8 @@ Partial Public Class Graphs
                 Rnd(-1)
                 Randomize(0)
                 For CurCell = 1 To 16
-                    I_Values(CurCell) = 0
-                    J_Values(CurCell) = 0
+                    I_Values(CurCell) = YSt
+                    J_Values(CurCell) = YSt
                 Next CurCell
 
                 For Xpos = 64 To (PageW - 30) - 30 Step 4
@@ -278,8 +278,8 @@ Partial Public Class Graphs
                             J = IRD(CurCell, Y1Full + Y2Full)
                             ' When a value crosses the top or bottom of the scale relative to this
                             ' cell's previous value, it is pinned to that edge. I_Values and
-                            ' J_Values hold the previous pinned values and are reset to 0 for each
-                            ' unit.
+                            ' J_Values hold the previous pinned values and start at the scale's
+                            ' bottom for each unit.
                             If I < YSt And I_Values(CurCell) > YSt Then I = YSt
                             If I > YStart And I_Values(CurCell) < YStart Then I = YStart
                             If I > YSt And I_Values(CurCell) < YSt Then I = YSt
