@@ -407,19 +407,6 @@ NextCycle:
 
 
     ''' <summary>
-    ''' Strings longer than 15 characters lose their last 12, the length of " 12:00:00 AM". Shorter
-    ''' ones come back unchanged. The cut is by length only.
-    ''' </summary>
-    Public Function RemoveMidnight(ByVal Txt As String) As String
-        RemoveMidnight = ""
-        If Len(Txt) > 15 Then
-            RemoveMidnight = Mid(Txt, 1, Len(Txt) - 12) 'remove 12 midnight
-        Else
-            RemoveMidnight = Txt 'in case I change label location later
-        End If
-    End Function
-
-    ''' <summary>
     ''' Maps X on a 0..1000 scale to a row between x1 and X2, which are L_Time and R_Time as
     ''' fractions of T_Time times the row count. Example: 600 rows, L_Time 0 and R_Time = T_Time, so
     ''' X = 500 gives row 300. The index is clamped to 0..Count - 1, so at least one row must be
