@@ -292,9 +292,8 @@ Partial Public Class MainForm
                         FileSaveDialog = False
                     End If
                     ' Compression starts above 10000 rows. Each call's second argument equals the
-                    ' next case's rate, so repeated passes step 1, 10, 60, 120, 240,
-                    ' 1200. A rate of 1200 has no case and gets no
-                    ' further compression.
+                    ' next case's rate, so repeated passes step 1, 10, 60, 120, 240, 1200. A rate of
+                    ' 1200 has no case and gets no further compression.
                     If DataSetRenrafen.Data.Rows.Count > 10000 And Not DisableCompression.Checked Then
                         Select Case GraphUpdateRateInfo()
                             Case 1
