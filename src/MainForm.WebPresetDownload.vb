@@ -41,7 +41,11 @@ Partial Public Class MainForm
             WebSubmitWin.LCD2 = PresetNameL2AutoText(PresetSelected)
             WebSubmitWin.RenrafenVolts = LoadChargeVoltsVal(PresetSelected)
             WebSubmitWin.DschVolts = LoadDischargeVoltsVal(PresetSelected)
-            If DataSetRenrafen.Info(0).AvgDschVoltsCyc2 > 0 Then
+            ' The average discharge voltage and its C rate are the loaded graph's, sent with it;
+            ' with no graph loaded they are 0.
+            If DataSetRenrafen.Info.Rows.Count = 0 Then
+                WebSubmitWin.AvgDschVolts = 0
+            ElseIf DataSetRenrafen.Info(0).AvgDschVoltsCyc2 > 0 Then
                 WebSubmitWin.AvgDschVolts = DataSetRenrafen.Info(0).AvgDschVoltsCyc2
             Else
                 WebSubmitWin.AvgDschVolts = DataSetRenrafen.Info(0).AvgDschVoltsCyc1
@@ -55,7 +59,7 @@ Partial Public Class MainForm
                 WebSubmitWin.RenrafenVoltsOUT.Text = "n/a"
             End If
             WebSubmitWin.DschVoltsOUT.Text = Format(WebSubmitWin.DschVolts, "0.00V") & " @ " & Format(0, "0.0C")
-            WebSubmitWin.AvgDschVoltsOUT.Text = Format(WebSubmitWin.AvgDschVolts, "0.000V") & " @ " & Format(DataSetRenrafen.Info(0).DschC, "0.0C")
+            WebSubmitWin.AvgDschVoltsOUT.Text = Format(WebSubmitWin.AvgDschVolts, "0.000V") & " @ " & Format(If(DataSetRenrafen.Info.Rows.Count = 0, 0, DataSetRenrafen.Info(0).DschC), "0.0C")
             WebSubmitWin.PresetSummary.Text = WebSubmitWin.LCD1 & vbNewLine & WebSubmitWin.LCD2
             WebSubmitWin.PresetNum = PresetSelected
         End If

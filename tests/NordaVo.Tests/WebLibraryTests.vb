@@ -145,6 +145,23 @@ Public Class WebLibraryTests
         library.Clear()
     End Sub
 
+    ' The Upload window follows the selected preset; a preset picked after Close Graph has no
+    ' measured average discharge voltage.
+    <Fact>
+    Public Sub WebSubmitFollowsAPresetPickedWithNoGraphLoaded()
+        Dim main As NordaVo.MainForm = DefaultMainForm()
+        Dim web As NordaVo.WebSubmit = CType(Member(main, "WebSubmitWin"), NordaVo.WebSubmit)
+        CType(Member(main, "DataSetRenrafen"), DataSet).Clear()
+        web.Show()
+        Try
+            web.PresetNum = NordaVo.MainForm.PresetSelected + 1
+            main.ShowPresetNumber()
+            Assert.Equal("0.000V @ 0.0C", CType(Member(web, "AvgDschVoltsOUT"), Label).Text)
+        Finally
+            web.Hide()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PCErrorReportUploadsAndDownloadsBack()
         Dim main As NordaVo.MainForm = DefaultMainForm()
