@@ -159,21 +159,24 @@ Partial Public Class MainForm
         If Trim(InputBox("Enter the Password.", Title)) <> "PASSWORD_PLACEHOLDER" Then Abort = True
         ErrorLogBindingSource.RemoveFilter()
         ErrorLogFilter.Text = "Filter Error Log"
-        ' WebTimeout is in milliseconds, so it is divided by 1000 to show seconds.
-        WriteStatus("Logging IN may take up to " & Format(SubmitWin.WebTimeout / 1000, "0") & " seconds.")
-        PresetStatusSec = 0
-        ErrorFiles = GetErrorFileNames()
-        ErrorCount = 0
-        ' Split on an empty listing still gives one element, so one element or fewer means the
-        ' login or listing failed. The listing is retried once before giving up.
-        If ErrorFiles.Length <= 1 Then
-            WriteStatus("Attempt 2:  Logging IN may take up to " & Format(SubmitWin.WebTimeout / 1000, "0") & " seconds.")
+        ' A wrong password stops here, before the server is contacted.
+        If Not Abort Then
+            ' WebTimeout is in milliseconds, so it is divided by 1000 to show seconds.
+            WriteStatus("Logging IN may take up to " & Format(SubmitWin.WebTimeout / 1000, "0") & " seconds.")
             PresetStatusSec = 0
             ErrorFiles = GetErrorFileNames()
-        End If
-        If ErrorFiles.Length <= 1 Then
-            Abort = True
-            MsgBox("Could not connect to the web server.", vbInformation, Title)
+            ErrorCount = 0
+            ' Split on an empty listing still gives one element, so one element or fewer means the
+            ' login or listing failed. The listing is retried once before giving up.
+            If ErrorFiles.Length <= 1 Then
+                WriteStatus("Attempt 2:  Logging IN may take up to " & Format(SubmitWin.WebTimeout / 1000, "0") & " seconds.")
+                PresetStatusSec = 0
+                ErrorFiles = GetErrorFileNames()
+            End If
+            If ErrorFiles.Length <= 1 Then
+                Abort = True
+                MsgBox("Could not connect to the web server.", vbInformation, Title)
+            End If
         End If
         If Not Abort Then
             Timer1.Enabled = False

@@ -104,7 +104,7 @@ Public Class FuelTableTests
         End Try
     End Sub
 
-    Private Shared Function Find(ByVal Parent As Control, ByVal Kind As Type, Optional ByVal Text As String = Nothing) As Control
+    Friend Shared Function Find(ByVal Parent As Control, ByVal Kind As Type, Optional ByVal Text As String = Nothing) As Control
         For Each C As Control In Parent.Controls
             If C.GetType() Is Kind And (Text Is Nothing OrElse C.Text = Text) Then Return C
             Dim Inner As Control = Find(C, Kind, Text)

@@ -162,6 +162,28 @@ Public Class WebLibraryTests
         End Try
     End Sub
 
+    ' The Error Log tab's Download Errors: a wrong password stops before the server is contacted.
+    <Fact>
+    Public Sub DownloadErrorsWithAWrongPasswordContactsNoServer()
+        Dim main As NordaVo.MainForm = DefaultMainForm()
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub()
+                                    For Each w As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                        Dim box As Control = FuelTableTests.Find(w, GetType(TextBox))
+                                        Dim ok As Control = FuelTableTests.Find(w, GetType(Button), "OK")
+                                        If w IsNot main And box IsNot Nothing And ok IsNot Nothing Then box.Text = "wrong" : CType(ok, Button).PerformClick()
+                                    Next
+                                End Sub
+        main.WriteStatus("")
+        answer.Start()
+        Try
+            Run(main, "DownloadErrorsBut_Click", Nothing, EventArgs.Empty)
+            Assert.Equal("", CType(Member(main, "PresetStatus"), Control).Text)
+        Finally
+            answer.Stop()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PCErrorReportUploadsAndDownloadsBack()
         Dim main As NordaVo.MainForm = DefaultMainForm()
