@@ -173,7 +173,7 @@ Partial Public Class MainForm
     '--------------------------------------------------
     Public Function UploadWebFile(ByVal RFN As String, ByVal LFN As String) As Boolean
         ' Sends LFN to RFN over FTP in binary mode. Returns False if the local file is missing or
-        ' a read or write throws. Timer1 and WebBusy are restored on every path that reaches the
+        ' a read, a write or the closing of the transfer throws. Timer1 and WebBusy are restored on every path that reaches the
         ' end.
         Timer1.Enabled = False
         WebBusy = True
@@ -234,11 +234,12 @@ Partial Public Class MainForm
             Loop While Not (BytesRead = 0)
 
             'Close Streams
+            ' Closing ends the transfer; a server that refuses it then fails the upload.
             Try
                 FtpStream.Close()
                 FtpStream.Dispose()
             Catch ex As Exception
-
+                Cancel = True
             End Try
             Try
                 FtpFileStream.Flush()
@@ -280,7 +281,8 @@ Partial Public Class MainForm
     End Function
     '--------------------------------------------------
     Public Function DownloadWebFile(ByVal RFN As String, ByVal LFN As String) As Boolean
-        ' Saves RFN to LFN. Returns False if the size request fails or a read or write throws.
+        ' Saves RFN to LFN. Returns False if the size request fails, the download is refused or a
+        ' read or write throws.
         Timer1.Enabled = False
         WebBusy = True
         Dim Cancel As Boolean
@@ -310,57 +312,62 @@ Partial Public Class MainForm
 
             End If
 
-            Using Response As FtpWebResponse = CType(FtpRequest.GetResponse(), FtpWebResponse)
-                Using ResponseStream As Stream = Response.GetResponseStream()
-                    Dim Size As String = CStr(Response.ContentLength)
-                    Using FileStream As New FileStream(LFN, FileMode.Create)
-                        Dim FileInBytes As Byte() = New Byte(2047) {}
-                        Dim BytesRead As Integer = 0
-                        Dim StrTemp As String = ""
-                        Dim DownloadAmount, BytesDone As Long
-                        BytesDone = 0
-                        Dim SW As New Stopwatch
-                        SW.Reset()
-                        SW.Start()
-                        Do
+            ' A refused or dropped download fails it as a failed read does.
+            Try
+                Using Response As FtpWebResponse = CType(FtpRequest.GetResponse(), FtpWebResponse)
+                    Using ResponseStream As Stream = Response.GetResponseStream()
+                        Dim Size As String = CStr(Response.ContentLength)
+                        Using FileStream As New FileStream(LFN, FileMode.Create)
+                            Dim FileInBytes As Byte() = New Byte(2047) {}
+                            Dim BytesRead As Integer = 0
+                            Dim StrTemp As String = ""
+                            Dim DownloadAmount, BytesDone As Long
+                            BytesDone = 0
+                            Dim SW As New Stopwatch
+                            SW.Reset()
+                            SW.Start()
+                            Do
+                                Try
+                                    BytesRead = ResponseStream.Read(FileInBytes, 0, FileInBytes.Length)
+                                    BytesDone = BytesDone + BytesRead
+                                    FileStream.Write(FileInBytes, 0, BytesRead)
+                                Catch ex As Exception
+                                    Cancel = True
+                                    Exit Do
+                                End Try
+
+                                ' Same once-a-second throttle. Remaining KB is based on the size from
+                                ' the SIZE request, not on the response's ContentLength.
+                                If SW.ElapsedMilliseconds > 1000 Then
+                                    SW.Reset()
+                                    SW.Start()
+                                    DownloadAmount = BytesSize - BytesDone
+                                    StrTemp = "Downloading...  ( " & Format(DownloadAmount / 1024, "0 KB") & " Remain )"
+                                    WriteStatus(StrTemp)
+                                End If
+                            Loop While Not BytesRead = 0
                             Try
-                                BytesRead = ResponseStream.Read(FileInBytes, 0, FileInBytes.Length)
-                                BytesDone = BytesDone + BytesRead
-                                FileStream.Write(FileInBytes, 0, BytesRead)
+                                ResponseStream.Close()
                             Catch ex As Exception
-                                Cancel = True
-                                Exit Do
+
                             End Try
+                            Try
+                                FileStream.Flush()
+                            Catch ex As Exception
 
-                            ' Same once-a-second throttle. Remaining KB is based on the size from
-                            ' the SIZE request, not on the response's ContentLength.
-                            If SW.ElapsedMilliseconds > 1000 Then
-                                SW.Reset()
-                                SW.Start()
-                                DownloadAmount = BytesSize - BytesDone
-                                StrTemp = "Downloading...  ( " & Format(DownloadAmount / 1024, "0 KB") & " Remain )"
-                                WriteStatus(StrTemp)
-                            End If
-                        Loop While Not BytesRead = 0
-                        Try
-                            ResponseStream.Close()
-                        Catch ex As Exception
+                            End Try
+                            Try
+                                FileStream.Close()
+                            Catch ex As Exception
 
-                        End Try
-                        Try
-                            FileStream.Flush()
-                        Catch ex As Exception
-
-                        End Try
-                        Try
-                            FileStream.Close()
-                        Catch ex As Exception
-
-                        End Try
+                            End Try
+                        End Using
+                        ResponseStream.Close()
                     End Using
-                    ResponseStream.Close()
                 End Using
-            End Using
+            Catch ex As Exception
+                Cancel = True
+            End Try
         End If
 
         Timer1.Enabled = True

@@ -106,6 +106,12 @@ Public Class WebLibraryTests
             Next
             ' Show Graph's download of a library preset's graph.
             Assert.True(main.DownloadWebFile(web.EnglishGraphURL & Format(LibraryIDs(0), "000000000") & ".xml", backFile))
+            ' A graph the server lists but refuses to send (unreadable in the stand-in's tree): the
+            ' download fails, and the timer and busy flag are given back.
+            Process.Start("chmod", "000 ""/tmp/ftp-stand-in/root" & Uri.UnescapeDataString(New Uri(graphUrl).AbsolutePath) & """").WaitForExit()
+            Assert.False(main.DownloadWebFile(graphUrl, backFile))
+            Assert.False(NordaVo.MainForm.WebBusy)
+            Assert.True(CType(Member(main, "Timer1"), Timer).Enabled)
 
             ' WebEdit's Delete: the preset's file and its graph go, and the list is saved without it.
             NordaVo.MainForm.DeleteIDNum = crc
