@@ -41,6 +41,10 @@ Partial Public Class Graphs
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
+        If disposing Then
+            graph_font.Dispose()
+            stats_font.Dispose()
+        End If
         MyBase.Dispose(disposing)
     End Sub
 
