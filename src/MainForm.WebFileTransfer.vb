@@ -173,8 +173,8 @@ Partial Public Class MainForm
     '--------------------------------------------------
     Public Function UploadWebFile(ByVal RFN As String, ByVal LFN As String) As Boolean
         ' Sends LFN to RFN over FTP in binary mode. Returns False if the local file is missing or
-        ' a read, a write or the closing of the transfer throws. Timer1 and WebBusy are restored on every path that reaches the
-        ' end.
+        ' a read, a write or the closing of the transfer throws. Timer1 and WebBusy are restored
+        ' on every path that reaches the end.
         Timer1.Enabled = False
         WebBusy = True
         ' A missing local file returns False without contacting the server.
